@@ -1,0 +1,53 @@
+Partial Class FrmMain
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents grdMain As DataGridView
+    Friend WithEvents btnParts As Button
+    Friend WithEvents lblRows As Label
+    Friend WithEvents ToolTip1 As ToolTip
+    Friend WithEvents llbRemote As LinkLabel
+    Friend WithEvents btnAll As Button
+    Friend WithEvents tlpButtons As TableLayoutPanel
+    Friend WithEvents btnRefresh As Button
+    Friend WithEvents chkHideTotals As CheckBox
+    Friend WithEvents btnPrint As Button
+    Friend WithEvents llbSaveCol As LinkLabel
+    Friend WithEvents MenuStrip1 As MenuStrip
+    Friend WithEvents tspWriters As ToolStripMenuItem
+    Friend WithEvents tspTechs As ToolStripMenuItem
+    Friend WithEvents tspPainters As ToolStripMenuItem
+    Friend WithEvents tspPhases As ToolStripMenuItem
+    Friend WithEvents lblTitle As Label
+    Friend WithEvents tspIns As ToolStripMenuItem
+    Friend WithEvents lblAmt As Label
+    Friend WithEvents UtilitiesToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents tsmSetUp As ToolStripMenuItem
+    Friend WithEvents tsmViewFilter As ToolStripMenuItem
+    Friend WithEvents tsmViewSalesSummary As ToolStripMenuItem
+    Friend WithEvents btnPreProd As Button
+    Friend WithEvents btnProd As Button
+    Friend WithEvents btnUnassigned As Button
+    Friend WithEvents btnDetail As Button
+    Friend WithEvents btnRefinish As Button
+    Friend WithEvents btnWorkLoad As Button
+    Friend WithEvents btnAutoPrint As Button
+    Friend WithEvents btnGo As Button
+    Friend WithEvents tsmDriveTest As ToolStripMenuItem
+    Friend WithEvents tsmViewRefinishSummary As ToolStripMenuItem
+    Friend WithEvents btnMech As Button
+    Friend WithEvents tsmSendEmailToSupport As ToolStripMenuItem
+    Friend WithEvents tspSublet As ToolStripMenuItem
+    Friend WithEvents btnSublet As Button
+    Friend WithEvents btnTarget As Button
+    Friend WithEvents btnDis As Button
+    Friend WithEvents tsmViewAllRowData As ToolStripMenuItem
+    Friend WithEvents btnAbout As Button
+    Friend WithEvents tsmViewInsSummary As ToolStripMenuItem
+    Friend WithEvents btnWait As Button
+    Friend WithEvents btnHelp As Button
+    Friend WithEvents btnExpress As Button
+    Friend WithEvents tsmPrinterSettings As ToolStripMenuItem
+    Friend WithEvents tsmInternetSpeedTest As ToolStripMenuItem
+    Friend WithEvents btnClose As Button
+    Friend WithEvents tsmSendTextMessageToSupport As ToolStripMenuItem
+End Class

@@ -1,0 +1,56 @@
+Partial Class FrmOptions
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents chkLabor As CheckBox
+    Friend WithEvents chkInd As CheckBox
+    Friend WithEvents chkMemorial As CheckBox
+    Friend WithEvents chkPresidents As CheckBox
+    Friend WithEvents lblHolidays As Label
+    Friend WithEvents lvwWithProfiles As ListView
+    Friend WithEvents ProfileID As ColumnHeader
+    Friend WithEvents ProfileCompany As ColumnHeader
+    Friend WithEvents lvwNoProfile As ListView
+    Friend WithEvents InsIDNoProfile As ColumnHeader
+    Friend WithEvents InsNoProfile As ColumnHeader
+    Friend WithEvents tlp1 As TableLayoutPanel
+    Friend WithEvents TabPage17 As TabPage
+    Friend WithEvents tlp17 As TableLayoutPanel
+    Friend WithEvents lvwSublet As ListView
+    Friend WithEvents tlpSubletButtons As TableLayoutPanel
+    Friend WithEvents Button16 As Button
+    Friend WithEvents Button15 As Button
+    Friend WithEvents Button14 As Button
+    Friend WithEvents Button13 As Button
+    Friend WithEvents Button12 As Button
+    Friend WithEvents Button11 As Button
+    Friend WithEvents Button10 As Button
+    Friend WithEvents Button9 As Button
+    Friend WithEvents Button8 As Button
+    Friend WithEvents Button7 As Button
+    Friend WithEvents Button6 As Button
+    Friend WithEvents Button5 As Button
+    Friend WithEvents Button4 As Button
+    Friend WithEvents Button3 As Button
+    Friend WithEvents Button2 As Button
+    Friend WithEvents Button1 As Button
+    Friend WithEvents btnAddSublet As Button
+    Friend WithEvents btnRemoveSublet As Button
+    Friend WithEvents Item As ColumnHeader
+    Friend WithEvents btnEditSublet As Button
+    Friend WithEvents Label21 As Label
+    Friend WithEvents Label27 As Label
+    Friend WithEvents Button17 As Button
+    Friend WithEvents Label28 As System.Windows.Forms.Label
+    Friend WithEvents Label36 As System.Windows.Forms.Label
+    Friend WithEvents Label35 As System.Windows.Forms.Label
+    Friend WithEvents TabPage18 As System.Windows.Forms.TabPage
+    Friend WithEvents tlp18 As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents Label43 As System.Windows.Forms.Label
+    Friend WithEvents Label49 As System.Windows.Forms.Label
+    Friend WithEvents Label50 As System.Windows.Forms.Label
+    Friend WithEvents Label51 As System.Windows.Forms.Label
+    Friend WithEvents Label52 As System.Windows.Forms.Label
+    Friend WithEvents cbxScrnHdgFont As System.Windows.Forms.ComboBox
+    Friend WithEvents cbxScrnCellFont As System.Windows.Forms.ComboBox
+    Friend WithEvents cbxPrtHdgFont As System.Windows.Forms.ComboBox
+End Class

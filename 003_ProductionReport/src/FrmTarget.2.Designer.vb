@@ -1,0 +1,55 @@
+Partial Class FrmTarget
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents cbxAM As System.Windows.Forms.CheckBox
+    Friend WithEvents chkCOD As System.Windows.Forms.CheckBox
+    Friend WithEvents cbxRecon As System.Windows.Forms.CheckBox
+    Friend WithEvents chkDed As System.Windows.Forms.CheckBox
+    Friend WithEvents chkBett As System.Windows.Forms.CheckBox
+    Friend WithEvents Label55 As System.Windows.Forms.Label
+    Friend WithEvents tbxBett As System.Windows.Forms.TextBox
+    Friend WithEvents tbxNote As System.Windows.Forms.TextBox
+    Friend WithEvents calContact As System.Windows.Forms.MonthCalendar
+    Friend WithEvents gbxContact As System.Windows.Forms.GroupBox
+    Friend WithEvents tlpContactType As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents rbnPerson As System.Windows.Forms.RadioButton
+    Friend WithEvents rbnEmail As System.Windows.Forms.RadioButton
+    Friend WithEvents btnSave As System.Windows.Forms.Button
+    Friend WithEvents gbxDed As System.Windows.Forms.GroupBox
+    Friend WithEvents tlpDed As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents TableLayoutPanel4 As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents rbnDed As System.Windows.Forms.RadioButton
+    Friend WithEvents tbxDed As System.Windows.Forms.TextBox
+    Friend WithEvents rbnWaive As System.Windows.Forms.RadioButton
+    Friend WithEvents rbn50 As System.Windows.Forms.RadioButton
+    Friend WithEvents rbn100 As System.Windows.Forms.RadioButton
+    Friend WithEvents rbn200 As System.Windows.Forms.RadioButton
+    Friend WithEvents rbn1500 As System.Windows.Forms.RadioButton
+    Friend WithEvents rbn250 As System.Windows.Forms.RadioButton
+    Friend WithEvents rbn1000 As System.Windows.Forms.RadioButton
+    Friend WithEvents rbn300 As System.Windows.Forms.RadioButton
+    Friend WithEvents rbn750 As System.Windows.Forms.RadioButton
+    Friend WithEvents rbn500 As System.Windows.Forms.RadioButton
+    Friend WithEvents lblNoteTitle As System.Windows.Forms.Label
+    Friend WithEvents lblEstimateAmt As System.Windows.Forms.Label
+    Friend WithEvents Label17 As System.Windows.Forms.Label
+    Friend WithEvents GroupBox1 As Windows.Forms.GroupBox
+    Friend WithEvents grdEst As Windows.Forms.DataGridView
+    Friend WithEvents nudHPD As Windows.Forms.NumericUpDown
+    Friend WithEvents cbxSubletDesc1 As Windows.Forms.ComboBox
+    Friend WithEvents cbxSubletDesc2 As Windows.Forms.ComboBox
+    Friend WithEvents chkContact As Windows.Forms.CheckBox
+    Friend WithEvents rbnPhone As Windows.Forms.RadioButton
+    Friend WithEvents rbnText As Windows.Forms.RadioButton
+    Friend WithEvents rbnSpoke As Windows.Forms.RadioButton
+    Friend WithEvents rbnMessage As Windows.Forms.RadioButton
+    Friend WithEvents tbxNameOrAddress As Windows.Forms.TextBox
+    Friend WithEvents mtbPhone As Windows.Forms.MaskedTextBox
+    Friend WithEvents lblName As Windows.Forms.Label
+    Friend WithEvents lblPhone As Windows.Forms.Label
+    Friend WithEvents btnCopy As Windows.Forms.Button
+    Friend WithEvents tabNotes As Windows.Forms.TabControl
+    Friend WithEvents TabPage1 As Windows.Forms.TabPage
+    Friend WithEvents TabPage2 As Windows.Forms.TabPage
+    Friend WithEvents tbxMessage As Windows.Forms.TextBox
+End Class
