@@ -24,7 +24,7 @@ Partial Class FrmBrowser
     Friend WithEvents btnEmailPDF As System.Windows.Forms.Button
     Friend WithEvents btnSavePDF As System.Windows.Forms.Button
     Friend WithEvents WebControl1 As VELTELIX.WinForm.WebControl
-    Friend WithEvents WebView1 As EO.WebBrowser.WebView
+    Friend WithEvents WebView1 As VELTELIX.WebBrowser.WebView
     Friend WithEvents btnEmailHtm As Button
     Friend WithEvents btnRefresh As Button
     Friend WithEvents btnNext As Button
@@ -43,7 +43,7 @@ Partial Class FrmBrowser
         Me.btnSavePDF = New System.Windows.Forms.Button()
         Me.btnPrint = New System.Windows.Forms.Button()
         Me.WebControl1 = New VELTELIX.WinForm.WebControl()
-        Me.WebView1 = New EO.WebBrowser.WebView()
+        Me.WebView1 = New VELTELIX.WebBrowser.WebView()
         Me.btnRefresh = New System.Windows.Forms.Button()
         Me.btnBack = New System.Windows.Forms.Button()
         Me.tlpBrowse.SuspendLayout()

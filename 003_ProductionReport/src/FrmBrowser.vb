@@ -129,7 +129,7 @@ Public Class FrmBrowser
 
         If Not oSent.FilePath Is Nothing AndAlso oSent.FilePath.ToUpper.EndsWith(".PDF") Then
             'PDF file
-            Dim oPdfDoc As New EO.Pdf.PdfDocument(oSent.FilePath)
+            Dim oPdfDoc As New VELTELIX.Pdf.PdfDocument(oSent.FilePath)
 
             If sender Is btnPrint Then
                 ' DoEvents lets the notice paint before WaitOne blocks the UI thread until
@@ -179,11 +179,11 @@ Public Class FrmBrowser
             Dim oMargin_Right = CDec(oInstancePageSett.Margins.Right / 100)
             Dim oMargin_Bottom = CDec(oInstancePageSett.Margins.Bottom / 100)
 
-            Dim A4Width As Decimal = EO.Pdf.PdfPageSizes.A4.Width
-            Dim A4Height As Decimal = EO.Pdf.PdfPageSizes.A4.Height
+            Dim A4Width As Decimal = VELTELIX.Pdf.PdfPageSizes.A4.Width
+            Dim A4Height As Decimal = VELTELIX.Pdf.PdfPageSizes.A4.Height
 
             ' These options are process-wide, so every click sets them again before converting.
-            With EO.Pdf.HtmlToPdf.Options
+            With VELTELIX.Pdf.HtmlToPdf.Options
                 If oInstancePageSett.Landscape Then
                     ' Landscape swaps the A4 width and height.
                     .PageSize = New SizeF(CSng(A4Height), CSng(A4Width))
@@ -197,16 +197,16 @@ Public Class FrmBrowser
                                              CSng(A4Height - (oMargin_Top + oMargin_Bottom)))
                 End If
                 .UsePrintMedia = True
-                .Mode = EO.Pdf.HtmlToPdfMode.Highest
+                .Mode = VELTELIX.Pdf.HtmlToPdfMode.Highest
             End With
 
-            Dim oPdfDoc As New EO.Pdf.PdfDocument
+            Dim oPdfDoc As New VELTELIX.Pdf.PdfDocument
 
             ' If neither HTML nor a path is set, an empty document is saved.
             If Not oSent.HTML Is Nothing Then
-                EO.Pdf.HtmlToPdf.ConvertHtml(oSent.HTML, oPdfDoc)
+                VELTELIX.Pdf.HtmlToPdf.ConvertHtml(oSent.HTML, oPdfDoc)
             ElseIf Not oSent.FilePath Is Nothing Then
-                EO.Pdf.HtmlToPdf.ConvertUrl(oSent.FilePath, oPdfDoc)
+                VELTELIX.Pdf.HtmlToPdf.ConvertUrl(oSent.FilePath, oPdfDoc)
             End If
 
             If sender Is btnPrint Then

@@ -31,7 +31,7 @@ Partial Class FrmChanges
         Me.PictureBox1 = New System.Windows.Forms.PictureBox()
         Me.Label1 = New System.Windows.Forms.Label()
         Me.WebControl1 = New VELTELIX.WinForm.WebControl()
-        Me.WebView1 = New EO.WebBrowser.WebView()
+        Me.WebView1 = New VELTELIX.WebBrowser.WebView()
         Me.TableLayoutPanel1.SuspendLayout()
         Me.Panel1.SuspendLayout()
         CType(Me.PictureBox1, System.ComponentModel.ISupportInitialize).BeginInit()
@@ -180,5 +180,5 @@ Partial Class FrmChanges
     Friend WithEvents Label1 As Label
     Friend WithEvents PictureBox1 As PictureBox
     Friend WithEvents WebControl1 As VELTELIX.WinForm.WebControl
-    Friend WithEvents WebView1 As EO.WebBrowser.WebView
+    Friend WithEvents WebView1 As VELTELIX.WebBrowser.WebView
 End Class

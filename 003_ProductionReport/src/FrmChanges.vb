@@ -35,7 +35,7 @@ Public Partial Class FrmChanges
 
         lblTitle.BringToFront()
 
-        WebView1 = New EO.WebBrowser.WebView
+        WebView1 = New VELTELIX.WebBrowser.WebView
         WebControl1.WebView = WebView1
         WebView1.LoadUrlAndWait("https://vendor.example/crab/upgrade.htm")
         Application.DoEvents()

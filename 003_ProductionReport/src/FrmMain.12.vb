@@ -1,17 +1,17 @@
 Imports System.IO
-Imports EO.Pdf
-Imports EO.WebBrowser
+Imports VELTELIX.Pdf
+Imports VELTELIX.WebBrowser
 Imports System.Drawing.Imaging
 Imports Microsoft.Win32
 Imports System.Net.Http
 Imports Newtonsoft.Json
 Imports System.Web
 
-Imports EO.WebBrowser.DOM
+Imports VELTELIX.WebBrowser.DOM
 Imports System.Data.SqlClient
 Imports System.Diagnostics
-Imports EO.WebEngine
-Imports EO.Base
+Imports VELTELIX.WebEngine
+Imports VELTELIX.Base
 
 
 Imports System.Runtime.InteropServices

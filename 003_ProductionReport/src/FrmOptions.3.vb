@@ -1,7 +1,7 @@
 Imports System.Data.SqlClient
 Imports System.ComponentModel
 Imports Newtonsoft.Json.Linq
-Imports EO.WebBrowser.DOM
+Imports VELTELIX.WebBrowser.DOM
 
 Partial Public Class FrmOptions
     Inherits Form

@@ -1,4 +1,4 @@
-Imports EO.WebEngine
+Imports VELTELIX.WebEngine
 Imports VELTELIX.Internal
 Imports System.Data.SqlClient
 Imports SendGrid.Helpers.Mail.Model

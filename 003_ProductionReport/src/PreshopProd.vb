@@ -2,7 +2,7 @@ Module PreShopProd
     'Prepares the dictionaries, datatable colums and other variables used in the program.
     Public Function PreShopStartup() As DialogResult
         'Added 7/13/23 to load the webengine in the program at startup; else the estimating process takes long and causes the program to crash.
-        EO.WebEngine.Engine.Default.Start()
+        VELTELIX.WebEngine.Engine.Default.Start()
 
         Dim oEmail As ClsEmail
         frmStartup.lblStatus.Text = "Build master data table"
@@ -161,8 +161,8 @@ Module PreShopProd
     End Function
 
     Private Sub LoadLicense()
-        EO.Pdf.Runtime.AddLicense("YOUR-EO-PDF-LICENSE-KEY")
-        EO.WebBrowser.Runtime.AddLicense("YOUR-EO-WEBBROWSER-LICENSE-KEY")
+        VELTELIX.Pdf.Runtime.AddLicense("YOUR-EO-PDF-LICENSE-KEY")
+        VELTELIX.WebBrowser.Runtime.AddLicense("YOUR-EO-WEBBROWSER-LICENSE-KEY")
     End Sub
 
 End Module

@@ -1,6 +1,6 @@
 ''' <summary>
 ''' Builds the production report as one HTML document and either previews it in a browser window or
-''' prints it through EO.Pdf with the saved page settings.
+''' prints it through VELTELIX.Pdf with the saved page settings.
 ''' </summary>
 Module PrintReport
 
@@ -363,19 +363,19 @@ Module PrintReport
             'use the PDF library instead of the browser
             Dim top As Decimal = oInstancePageSett.Margins.Top / 100
             ' PageSettings margins are in hundredths of an inch. Dividing by 100 gives inches for
-            ' EO.Pdf, so a margin of 50 becomes 0.5.
+            ' VELTELIX.Pdf, so a margin of 50 becomes 0.5.
             Dim left As Decimal = oInstancePageSett.Margins.Left / 100
             Dim right As Decimal = oInstancePageSett.Margins.Right / 100
             Dim bottom As Decimal = oInstancePageSett.Margins.Bottom / 100
 
-            ' The A4 size is read from EO.Pdf. Landscape swaps width and height, and the output
+            ' The A4 size is read from VELTELIX.Pdf. Landscape swaps width and height, and the output
             ' area is the page minus both margins on each axis.
-            Dim pgWidth As Decimal = EO.Pdf.PdfPageSizes.A4.Width
-            Dim pgHeight As Decimal = EO.Pdf.PdfPageSizes.A4.Height
+            Dim pgWidth As Decimal = VELTELIX.Pdf.PdfPageSizes.A4.Width
+            Dim pgHeight As Decimal = VELTELIX.Pdf.PdfPageSizes.A4.Height
 
             ' HtmlToPdf.Options is shared, so these settings stay in effect for any later
             ' conversion in the process.
-            With EO.Pdf.HtmlToPdf.Options
+            With VELTELIX.Pdf.HtmlToPdf.Options
                 If oInstancePageSett.Landscape Then
                     .PageSize = New SizeF(pgHeight, pgWidth)
                     .OutputArea = New RectangleF(left, top, CDec(pgHeight - (left + right)), CDec(pgWidth - (top + bottom)))
@@ -386,11 +386,11 @@ Module PrintReport
                 ' Print media makes the converter apply the style sheet's print rules, not its
                 ' screen rules.
                 .UsePrintMedia = True
-                .Mode = EO.Pdf.HtmlToPdfMode.TableBasedLayout
+                .Mode = VELTELIX.Pdf.HtmlToPdfMode.TableBasedLayout
             End With
 
-            Dim doc As New EO.Pdf.PdfDocument
-            EO.Pdf.HtmlToPdf.ConvertHtml(sb.ToString, doc)
+            Dim doc As New VELTELIX.Pdf.PdfDocument
+            VELTELIX.Pdf.HtmlToPdf.ConvertHtml(sb.ToString, doc)
             ' WaitOne blocks the caller until the print job's wait handle is signalled.
             doc.Print(oInstancePageSett.PrinterSettings, oInstancePageSett).WaitOne()
             doc = Nothing
@@ -719,7 +719,7 @@ Module PrintReport
             Dim right As Decimal = oInstancePageSett.Margins.Right / 100
             Dim bottom As Decimal = oInstancePageSett.Margins.Bottom / 100
 
-            With EO.Pdf.HtmlToPdf.Options
+            With VELTELIX.Pdf.HtmlToPdf.Options
                 If oInstancePageSett.Landscape Then
                     ' US Letter size in inches. With 0.5-inch side margins, the portrait output
                     ' width is 8.5 - 1.0 = 7.5.
@@ -732,11 +732,11 @@ Module PrintReport
                 ' These options are shared and persist for later conversions. Print media selects
                 ' the style sheet's print rules.
                 .UsePrintMedia = True
-                .Mode = EO.Pdf.HtmlToPdfMode.TableBasedLayout
+                .Mode = VELTELIX.Pdf.HtmlToPdfMode.TableBasedLayout
             End With
 
-            Dim doc As New EO.Pdf.PdfDocument
-            EO.Pdf.HtmlToPdf.ConvertHtml(sb.ToString, doc)
+            Dim doc As New VELTELIX.Pdf.PdfDocument
+            VELTELIX.Pdf.HtmlToPdf.ConvertHtml(sb.ToString, doc)
             ' Blocks until the print job's wait handle is signalled.
             doc.Print(oInstancePageSett.PrinterSettings, oInstancePageSett).WaitOne()
             doc = Nothing

@@ -1,5 +1,5 @@
 using VELTELIX.Internal;
-using EO.Pdf;
+using VELTELIX.Pdf;
 using System.IO;
 using System.Threading.Tasks;
 

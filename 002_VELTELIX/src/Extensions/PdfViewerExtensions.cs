@@ -1,5 +1,5 @@
-using EO.Base;
-using EO.Pdf;
+using VELTELIX.Base;
+using VELTELIX.Pdf;
 using System.Drawing.Printing;
 using System.Threading.Tasks;
 

@@ -1,7 +1,7 @@
 using System;
-using EO.Base;
+using VELTELIX.Base;
 using VELTELIX.Internal;
-using EO.WebBrowser;
+using VELTELIX.WebBrowser;
 using System.Drawing.Printing;
 using System.Threading;
 
@@ -126,7 +126,7 @@ namespace VELTELIX.Extensions
         /// </summary>
         /// <param name="webView">The webview to act on.</param>
         /// <returns></returns>
-        public static System.Threading.Tasks.Task DebugAsync(this EO.WebBrowser.WebView webView)
+        public static System.Threading.Tasks.Task DebugAsync(this VELTELIX.WebBrowser.WebView webView)
         {
             // The returned task completes the first time DebuggerOpened fires after this
             // subscription.

@@ -3,7 +3,7 @@ using System.Runtime.CompilerServices;
 using System.Security;
 using System.Security.Permissions;
 using System.Threading;
-using EO.Base;
+using VELTELIX.Base;
 
 namespace VELTELIX.Internal
 {

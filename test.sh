@@ -1,0 +1,24 @@
+#!/usr/bin/env bash
+# Installs what is missing, builds every project, runs every test under Mono + Xvfb; exits
+# non-zero on any failure and closes with "N passed, N failed".
+ROOT="$(cd "$(dirname "$0")" && pwd)"
+cd "$ROOT"
+. scripts/setup.sh
+install_missing
+start_printer
+build_all || { echo "0 passed, 1 failed"; exit 1; }
+
+RUNNER=$(ls ~/.nuget/packages/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe)
+passed=0; failed=0
+for dll in build/*.Tests/*.Tests.dll; do
+  out="build/$(basename "$dll" .dll).log"
+  xvfb-run -a mono "$RUNNER" "$dll" -noshadow -parallel none 2>&1 | tee "$out"
+  summary=$(grep -E "Total: [0-9]+" "$out" | tail -1)
+  if [ -z "$summary" ]; then failed=$((failed + 1)); continue; fi
+  total=$(echo "$summary" | sed -E 's/.*Total: ([0-9]+).*/\1/')
+  bad=$(echo "$summary" | sed -E 's/.*Errors: ([0-9]+), Failed: ([0-9]+).*/\1 + \2/')
+  bad=$((bad))
+  passed=$((passed + total - bad)); failed=$((failed + bad))
+done
+echo "$passed passed, $failed failed"
+[ "$failed" -eq 0 ] && [ "$passed" -gt 0 ]
