@@ -516,7 +516,7 @@ Exit_CheckAndUpdate:
                         cellNodes = row.SelectNodes("ss:Cell", nsmgr)
 
                         XLCol = ExtractColumnHeaders(cellNodes)
-                        For Each header In XLCol
+                        For Each header As String In XLCol
                             oRequiredColumns.Remove(header)
                         Next
                     End If

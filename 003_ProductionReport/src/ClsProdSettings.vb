@@ -404,7 +404,7 @@ Public Class ClsProdSettings
                         oGroup.Filter = $"[Estimator] In({String.Join(",", oGroup.Members.Select(Function(m) CStr(WSQ(m))))})"
                     End If
 
-                    oWriterGroups.List.Add(oGroup)
+                    oWriterGroups.fz.Add(oGroup)
                 End If
             Next
         Catch ex As Exception
@@ -436,7 +436,7 @@ Public Class ClsProdSettings
                         oGroup.Filter = $"[Body Technician] In({String.Join(",", oGroup.Members.Select(Function(m) CStr(WSQ(m))))})"
                     End If
 
-                    oTechGroups.List.Add(oGroup)
+                    oTechGroups.fz.Add(oGroup)
                 End If
             Next
         Catch ex As Exception
@@ -468,7 +468,7 @@ Public Class ClsProdSettings
                         oGroup.Filter = $"[Paint Technician] In({String.Join(",", oGroup.Members.Select(Function(m) CStr(WSQ(m))))})"
                     End If
 
-                    oPainterGroups.List.Add(oGroup)
+                    oPainterGroups.fz.Add(oGroup)
                 End If
             Next
         Catch ex As Exception

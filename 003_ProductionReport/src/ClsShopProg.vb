@@ -7,7 +7,7 @@ Imports System.Data.SqlClient
 ''' </summary>
 Public Class ClsShopProg
     Public ReadOnly ID As Integer
-    Public oStartDate, oSignUpDate, oExpireDate As Date?
+    Public oStartDate, oSignUpDate, oExpireDate As Object
     Private ReadOnly oActive As Boolean
     Private ReadOnly oAmount As Double
 

@@ -457,6 +457,17 @@ Module Common
         Return True
     End Function
 
+    ''' <summary>
+    ''' True when the text was typed with deliberate casing, so the Format functions keep it as it
+    ''' is: it holds both an upper- and a lower-case letter ("McDonald", "Smith"), or a letter and a
+    ''' digit ("F150"). All-upper or all-lower words are not, and get recased.
+    ''' </summary>
+    Public Function IsMixedCasingPlus(oString As Object) As Boolean
+        Dim oText As String = If(oString, "").ToString
+        Dim hasUpper = oText.Any(AddressOf Char.IsUpper), hasLower = oText.Any(AddressOf Char.IsLower)
+        Return (hasUpper AndAlso hasLower) OrElse ((hasUpper OrElse hasLower) AndAlso oText.Any(AddressOf Char.IsDigit))
+    End Function
+
     Public Function FormatNames(oString As String, Optional oMax As Byte = 50) As String
         If String.IsNullOrEmpty(oString) Then
             Return String.Empty

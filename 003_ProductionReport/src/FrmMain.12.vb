@@ -113,13 +113,13 @@ Partial Public Class FrmMain
         ' Create the bitmap to be copied and copy screen area.
 
         Dim hDesktop = GetDC(IntPtr.Zero)
-        Dim screenWidth = GetDeviceCaps(hDesktop, DeviceCap.HORZRES)
-        Dim screenHeight = GetDeviceCaps(hDesktop, DeviceCap.VERTRES)
+        Dim screenWidth = GetDeviceCaps(hDesktop, HORZRES)
+        Dim screenHeight = GetDeviceCaps(hDesktop, VERTRES)
         ' DESKTOPHORZRES and DESKTOPVERTRES give the physical resolution, which is larger than
         ' HORZRES and VERTRES under display scaling. Sizing the bitmap from them keeps the capture
         ' from being cropped to the scaled size.
-        Dim trueScreenWidth = GetDeviceCaps(hDesktop, DeviceCap.DESKTOPHORZRES)
-        Dim trueScreenHeight = GetDeviceCaps(hDesktop, DeviceCap.DESKTOPVERTRES)
+        Dim trueScreenWidth = GetDeviceCaps(hDesktop, DESKTOPHORZRES)
+        Dim trueScreenHeight = GetDeviceCaps(hDesktop, DESKTOPVERTRES)
         ReleaseDC(IntPtr.Zero, hDesktop)
         Dim bm As New Bitmap(trueScreenWidth, trueScreenHeight, System.Drawing.Imaging.PixelFormat.Format32bppArgb)
         Dim sz As New Size(trueScreenWidth, trueScreenHeight)

@@ -17,13 +17,13 @@ Partial Public Class FrmMain
             MsgBox("This will take you to a website for you to start you subscription.")
             Process.Start("https://subscription.example/?shopId=" & oClsShop.ID)
             ' The customer id is read right after the browser is launched.
-            ret = Data.GetSingleValue("SELECT StripeCustomerId FROM Shops WHERE ShopID = " & oClsShop.ID)
+            ret = Data.GetSingleValue("SELECT StripeCustomerId FROM Shops WHERE ID = " & oClsShop.ID)
             If IsNumeric(ret.Ret) Then
                 MessageBox.Show($"This confirms your signup for {My.Application.Info.ProductName}.{vbCrLf}Thank you for purchasing an obroRa Technologies program!", "Signup Confirmation", MessageBoxButtons.OK)
                 oClsShopProg.ExpireDate = Nothing
                 ' An existing signup date is kept, and only a missing one is set to today.
                 If Not IsDate(oClsShopProg.SignUpDate) Then oClsShopProg.SignUpDate = Today
-                oClsShop.StatusID = ClsShop.Status.Active
+                oClsShop.StatusID = FrmMain.ShopStatus.Active
             Else
                 If isRequired Then
                     MsgBox("This will cancel the startup of this program. Please restart program to confirm sign up.", Title:="Program Sign Up")
@@ -115,9 +115,9 @@ Partial Public Class FrmMain
             oTest.Add("Set grid fonts")
             With grdMain
                 ' Font throws for a size of zero or less, and that ends up in the fatal handler.
-                .ColumnHeadersDefaultCellStyle.Font = New Font(oClsProd.ScrnHdingFont, oClsProd.ScrnHdingSize, FontStyle.Bold)
+                .ColumnHeadersDefaultCellStyle.Font = New Font(oClsProd.ScrnHdingFont, CSng(oClsProd.ScrnHdingSize), FontStyle.Bold)
                 .RowTemplate.Height = oClsProd.ScrnRowSize
-                .RowsDefaultCellStyle.Font = New Font(oClsProd.ScrnCellsFont, oClsProd.ScrnCellsSize, FontStyle.Regular)
+                .RowsDefaultCellStyle.Font = New Font(oClsProd.ScrnCellsFont, CSng(oClsProd.ScrnCellsSize), FontStyle.Regular)
             End With
             Return True
         Catch ex As Exception
@@ -211,11 +211,11 @@ Partial Public Class FrmMain
                 Return True
             End If
 
-            BuildRODic()
+            ClsRO.BuildRODic()
             S.LastRODataCheck = Now
 
-            If RODic.Count > 0 Then
-                For Each Ro As Long In RODic.Keys
+            If ClsRO.RODic.Count > 0 Then
+                For Each Ro As Long In ClsRO.RODic.Keys
                     ' The RO number is compared as a number, unquoted, against the export's RO
                     ' Number column.
                     Dim foundRows As DataRow() = oDt.Select($"[{RONumColumn}] = {Ro}")
@@ -228,12 +228,12 @@ Partial Public Class FrmMain
                         ' days out. Example: missing on the 1st sets the 8th. A later run deletes
                         ' the row only once the 8th is before today. If the RO reappears before
                         ' then, the row stays.
-                        If RODic(Ro).DelDate Is Nothing Then
+                        If ClsRO.RODic(Ro).DelDate Is Nothing Then
                             ret = Data.DoCommand("UPDATE ROData SET " &
                                                  "DelDate = " & WQ(DateAdd(DateInterval.Day, 7, Today)) &
                                                  "WHERE ShopID = " & oClsShop.ID &
                                                  " AND RO = " & Ro)
-                        ElseIf RODic(Ro).DelDate < Today Then
+                        ElseIf ClsRO.RODic(Ro).DelDate < Today Then
                             ret = Data.DoCommand($"DELETE ROData WHERE ShopID = {oClsShop.ID} AND RO = {Ro}")
                         End If
                     Else
@@ -251,7 +251,7 @@ Partial Public Class FrmMain
 
     Private Function ProcessRODataRow(dr As DataRow, oDelList As List(Of Long)) As Boolean
         Try
-            Dim oData As ClsRO.ROData = RODic(dr("RO Number"))
+            Dim oData As ClsRO.ROData = ClsRO.RODic(dr("RO Number"))
             ' Use the alias if one is set. Otherwise keep the rightmost ROLength characters of the
             ' trimmed RO. Example: "000012345" with ROLength 5 gives "12345".
             dr("RO") = IIf(String.IsNullOrEmpty(oData.ROAlias), Strings.Right(CStr(dr("RO")).Trim, oClsShop.ROLength), oData.ROAlias)
@@ -440,8 +440,8 @@ Partial Public Class FrmMain
             oWriterList.Sort()
 
             If Not oWriterGroups Is Nothing Then
-                For x As Integer = 0 To oWriterGroups.WriterGroupList.Count - 1
-                    oWriterList.Add(oWriterGroups.WriterGroupList(x).Name)
+                For x As Integer = 0 To oWriterGroups.fz.Count - 1
+                    oWriterList.Add(oWriterGroups.fz(x).Name)
                 Next
             End If
             Return True

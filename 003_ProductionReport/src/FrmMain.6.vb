@@ -350,7 +350,7 @@ Partial Public Class FrmMain
     ''' </summary>
     Private Function ProcessFilterString(filter As String) As FilterInfo
         Dim filterText = filter.Trim()
-        Dim logicalOperator = LogicalOperator.AndOperator
+        Dim logicalOperator = FrmMain.LogicalOperator.AndOperator
 
         ' The trailing space is required, so a filter beginning with a word like "ORDER" is not
         ' taken as a conjunction. Leading spaces are trimmed first. For example, "or [Sales $] >

@@ -751,7 +751,7 @@ Partial Public Class FrmMain
                 End If
             Next
 
-            For Each paint In Crab.oClsProd.PainterAliasDic
+            For Each paint As KeyValuePair(Of String, String) In Crab.oClsProd.PainterAliasDic
                 'first one into list
                 If Not oTechList.ContainsKey(paint.Key) Then
                     oTechList.Add(paint.Key, paint.Value)
