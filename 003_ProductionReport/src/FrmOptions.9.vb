@@ -463,6 +463,14 @@ Partial Public Class FrmOptions
         oWlLoaded = True
     End Sub
     ''' <summary>
+    ''' Stores the checked phases of each workload list, joined with commas and no spaces, the form
+    ''' SyncPhases splits.
+    ''' </summary>
+    Private Sub SaveWLPhases()
+        oClsProd.WLBodyPhases = String.Join(",", lvwWLBody.CheckedItems.Cast(Of ListViewItem).Select(Function(i) i.Text))
+        oClsProd.WLReassemblyPhases = String.Join(",", lvwWLReassy.CheckedItems.Cast(Of ListViewItem).Select(Function(i) i.Text))
+    End Sub
+    ''' <summary>
     ''' Saves after each check change, then rebuilds both lists from oClsProd so they show what is
     ''' now stored.
     ''' </summary>
