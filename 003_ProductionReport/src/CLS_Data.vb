@@ -217,4 +217,21 @@ Public Class CLS_Data
         End Try
     End Function
 
+    ''' <summary>
+    ''' Runs a query whose values go in as parameters (name to value) and returns its first
+    ''' result table; a failure throws to the caller.
+    ''' </summary>
+    Public Function GetParamData(ByVal SQL As String, ByVal oParams As Dictionary(Of String, Object)) As DataTable
+        Dim oDT As New DataTable
+        Using Conn As New SqlClient.SqlConnection(CType(S.ConnString, String)), cmd As New SqlClient.SqlCommand(SQL, Conn)
+            For Each p In oParams
+                cmd.Parameters.AddWithValue(p.Key, p.Value)
+            Next
+            Using da As New SqlClient.SqlDataAdapter(cmd)
+                da.Fill(oDT)
+            End Using
+        End Using
+        Return oDT
+    End Function
+
 End Class

@@ -13,10 +13,10 @@ Public Class ClsShopProg
 
     Public Sub New()
         Dim oKey As New Dictionary(Of String, Object) From {{"@ShopID", oClsShop.ID}, {"@ProgID", oClSeShopProgram.ID}}
-        Dim oDT As DataTable = Query("SELECT * FROM ShopPrograms WHERE ShopID = @ShopID AND ProgID = @ProgID", oKey)
+        Dim oDT As DataTable = Data.GetParamData("SELECT * FROM ShopPrograms WHERE ShopID = @ShopID AND ProgID = @ProgID", oKey)
         If oDT.Rows.Count = 0 Then
             oKey.Add("@Amount", oClSeShopProgram.Amount)
-            oDT = Query("INSERT INTO ShopPrograms (ShopID, ProgID, Active, Amount, StartUps) VALUES (@ShopID, @ProgID, 1, @Amount, 0); " &
+            oDT = Data.GetParamData("INSERT INTO ShopPrograms (ShopID, ProgID, Active, Amount, StartUps) VALUES (@ShopID, @ProgID, 1, @Amount, 0); " &
                         "SELECT * FROM ShopPrograms WHERE ShopID = @ShopID AND ProgID = @ProgID", oKey)
         End If
         With oDT.Rows(0)
@@ -80,18 +80,5 @@ Public Class ClsShopProg
             Data.UpsertCommand(cmd)
         End Using
         Return oValue
-    End Function
-
-    Private Shared Function Query(oSQL As String, oParams As Dictionary(Of String, Object)) As DataTable
-        Dim oDT As New DataTable
-        Using Conn As New SqlConnection(CType(S.ConnString, String)), cmd As New SqlCommand(oSQL, Conn)
-            For Each p In oParams
-                cmd.Parameters.AddWithValue(p.Key, p.Value)
-            Next
-            Using da As New SqlDataAdapter(cmd)
-                da.Fill(oDT)
-            End Using
-        End Using
-        Return oDT
     End Function
 End Class

@@ -1,5 +1,3 @@
-Imports System.Data.SqlClient
-
 ''' <summary>
 ''' The export's location matches no shop: lists the shops of the export's company so the user can
 ''' pick the one it belongs to. OK sets Info.ShopID.
@@ -8,14 +6,8 @@ Public Class FrmSelectShop
     Private Sub FrmSelectShop_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Me.Icon = My.Resources.AppIcon
         lblLocation.Text = "The export is for """ & Info.Locations & """. Which shop is it?"
-        Dim oDT As New DataTable
-        Using Conn As New SqlConnection(CType(S.ConnString, String)),
-              cmd As New SqlCommand("SELECT ID, ShopName FROM Shops WHERE CompanyID = @CompanyID AND Active = 1 ORDER BY ShopName", Conn)
-            cmd.Parameters.AddWithValue("@CompanyID", Info.CompanyID)
-            Using da As New SqlDataAdapter(cmd)
-                da.Fill(oDT)
-            End Using
-        End Using
+        Dim oDT As DataTable = Data.GetParamData("SELECT ID, ShopName FROM Shops WHERE CompanyID = @CompanyID AND Active = 1 ORDER BY ShopName",
+                                                  New Dictionary(Of String, Object) From {{"@CompanyID", Info.CompanyID}})
         lbxShops.DisplayMember = "ShopName"
         lbxShops.ValueMember = "ID"
         lbxShops.DataSource = oDT
