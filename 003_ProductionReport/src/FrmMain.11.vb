@@ -532,6 +532,39 @@ Partial Public Class FrmMain
     ''' succeeds and the public link is recorded. An invalid name or a failed upload shows a message
     ''' and returns False.
     ''' </summary>
+    ''' <summary>
+    ''' The body of every page CreateWebPage made in this run, for the page of all lists.
+    ''' </summary>
+    Private oAllHTML As StringBuilder
+
+    ''' <summary>
+    ''' One list's web page: the report as PrintReport builds it for printing, or, when the list
+    ''' has no ROs, its title over a line saying so. The page's body is added to oAllHTML.
+    ''' </summary>
+    Private Function CreateWebPage(oData As ClsProdSettings.DisplayData) As String
+        Dim sb As StringBuilder = BuildReportHTML(oData)
+        If sb Is Nothing Then
+            sb = New StringBuilder(My.Resources.ReportStyle)
+            sb.AppendLine("<body style=""font-size:8pt;font-family: Calibri;"">")
+            sb.AppendLine("<h3>" & WebUtility.HtmlEncode(oData.Title) & "</h3><p>No RO's in this list.</p>")
+            sb.AppendLine("</body>")
+            sb.AppendLine("</html>")
+        End If
+        Dim oHTML As String = sb.ToString
+        Dim oStart As Integer = oHTML.IndexOf(">", oHTML.IndexOf("<body")) + 1
+        oAllHTML.AppendLine(oHTML.Substring(oStart, oHTML.LastIndexOf("</body>") - oStart))
+        oAllHTML.AppendLine("<br>")
+        Return oHTML
+    End Function
+
+    ''' <summary>
+    ''' The page of all lists: every page of this run, one after another, under the report style.
+    ''' </summary>
+    Private Function AllPage() As String
+        Return My.Resources.ReportStyle & vbCrLf & "<body style=""font-size:8pt;font-family: Calibri;"">" & vbCrLf &
+            oAllHTML.ToString & "</body>" & vbCrLf & "</html>"
+    End Function
+
     Private Function SaveHtml(oHTML As String, oDept As String, oName As String) As Boolean
 
         oDept = CleanString(oDept)

@@ -9,7 +9,7 @@ Module PrintReport
     ''' When oPrintGrid is set, the rows come from Crab.dv, so the filter and sort here are ignored.
     ''' Pages are A4.
     ''' </summary>
-    Public Sub PrintHTMLPage(oSentData As ClsProdSettings.DisplayData, Optional oPrintGrid As Boolean = False)
+    Public Function BuildReportHTML(oSentData As ClsProdSettings.DisplayData, Optional oPrintGrid As Boolean = False) As Text.StringBuilder
         Dim sb As New Text.StringBuilder
         Dim dv As DataView
         Dim rtot As Decimal = 0
@@ -91,8 +91,8 @@ Module PrintReport
             dv.Sort = oSentData.Sort
         End If
 
-        ' With no rows, nothing is previewed, copied or printed.
-        If dv.Count = 0 Then Exit Sub
+        ' With no rows there is no page: nothing is previewed, copied, printed or saved.
+        If dv.Count = 0 Then Return Nothing
 
         ' The Short counter covers row indexes up to 32,767.
         For rw As Short = 0 To dv.Count - 1
@@ -347,6 +347,16 @@ Module PrintReport
         sb.AppendLine("</table>")
         sb.AppendLine("</body>")
         sb.AppendLine("</html>")
+        Return sb
+    End Function
+
+    ''' <summary>
+    ''' Previews the report built by BuildReportHTML in a browser window, or prints it through
+    ''' VELTELIX.Pdf with the saved page settings.
+    ''' </summary>
+    Public Sub PrintHTMLPage(oSentData As ClsProdSettings.DisplayData, Optional oPrintGrid As Boolean = False)
+        Dim sb As Text.StringBuilder = BuildReportHTML(oSentData, oPrintGrid)
+        If sb Is Nothing Then Exit Sub
 
         ' The preview forces the copy count to 1 on the shared page settings, so it also applies
         ' to later prints. It puts the HTML on the clipboard, then blocks on a modal browser
