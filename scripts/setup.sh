@@ -26,7 +26,7 @@ start_printer() {
 }
 
 build_all() {
-  for project in tests/*/*.*proj; do
+  for project in tests/*/*.*proj 003_ProductionReport/src/ProductionReport.vbproj; do
     dotnet build "$project" -nologo -v q || return 1
   done
 }
