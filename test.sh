@@ -6,6 +6,9 @@ cd "$ROOT"
 . scripts/setup.sh
 install_missing
 start_printer
+# The tests get a SQL Server stand-in of their own, with databases made anew from the scripts.
+stop_sql_server
+start_sql_server "$ROOT/build/test-sqldata" --reset || exit 1
 build_all || { echo "0 passed, 1 failed"; exit 1; }
 
 RUNNER=$(ls ~/.nuget/packages/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe)
@@ -20,5 +23,6 @@ for dll in build/*.Tests/*.Tests.dll; do
   bad=$((bad))
   passed=$((passed + total - bad)); failed=$((failed + bad))
 done
+stop_sql_server
 echo "$passed passed, $failed failed"
 [ "$failed" -eq 0 ] && [ "$passed" -gt 0 ]

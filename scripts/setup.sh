@@ -25,12 +25,33 @@ start_printer() {
   lpadmin -d PDF
 }
 
+# The SQL Server stand-in on 127.0.0.1:1433, which the program reaches as sqlhost.example.
+# $1: its data folder; $2: --reset to recreate the databases from the scripts.
+start_sql_server() {
+  grep -q "sqlhost.example" /etc/hosts || echo "127.0.0.1 sqlhost.example" >> /etc/hosts
+  mkdir -p "$ROOT/build"
+  python3 "$ROOT/stubs/sqlserver/tds_server.py" --data "$1" $2 > "$ROOT/build/sqlserver.log" 2>&1 &
+  for i in $(seq 1 50); do
+    (echo > /dev/tcp/127.0.0.1/1433) 2>/dev/null && return 0
+    sleep 0.2
+  done
+  echo "The SQL Server stand-in did not start:"; cat "$ROOT/build/sqlserver.log"; return 1
+}
+
+stop_sql_server() {
+  pkill -f "stubs/sqlserver/tds_server.py" 2>/dev/null
+  for i in $(seq 1 25); do (echo > /dev/tcp/127.0.0.1/1433) 2>/dev/null || return 0; sleep 0.2; done
+}
+
 build_all() {
   for project in tests/*/*.*proj 003_ProductionReport/src/ProductionReport.vbproj; do
     dotnet build "$project" -nologo -v q || return 1
   done
 }
 
+# What the program reads with Environ (empty on Linux otherwise).
+export UserProfile="${UserProfile:-$ROOT/build/home}" Temp="${Temp:-$ROOT/build/tmp}" COMPUTERNAME="${COMPUTERNAME:-$(hostname)}"
+mkdir -p "$UserProfile" "$Temp"
 export MONO_IOMAP=all
 export PATH="$ROOT/stubs/bin:$PATH"
 export DESKTOP_OPEN_LOG="${DESKTOP_OPEN_LOG:-$ROOT/build/desktop-open.log}"

@@ -29,7 +29,7 @@ Partial Public Class FrmMain
 
         Dim phaseList As New List(Of String)
         phaseList.AddRange((From row In Crab.oDt
-                            Where row.Field(Of String)("R-O Writer") = writer
+                            Where row.Field(Of String)("Estimator") = writer
                             Select row.Field(Of String)("Current Phase")).Distinct().ToList)
 
         RemoveNothingFromList(phaseList)

@@ -431,8 +431,8 @@ Partial Public Class FrmMain
 
 
             Dim lngRONum As Int64 = Convert.ToInt64(grdMain.CurrentRow.Cells("RO Number").Value)
-            ' The RO No. column is read as Int64. No match leaves silently.
-            dr = oDt.AsEnumerable.FirstOrDefault(Function(p) p.Field(Of Int64)("RO No.") = lngRONum)
+            ' The RO Number column is read as Int64. No match leaves silently.
+            dr = oDt.AsEnumerable.FirstOrDefault(Function(p) p.Field(Of Int64)("RO Number") = lngRONum)
             If dr Is Nothing Then Exit Sub
 
             Dim strList As List(Of String) = New List(Of String)
