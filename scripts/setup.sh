@@ -2,7 +2,7 @@
 # printer. Debian packages are installed only when missing.
 PACKAGES="mono-runtime mono-devel libmono-system-windows-forms4.0-cil libmono-system-data4.0-cil
   libmono-system-web4.0-cil libmono-system-net-http4.0-cil libgdiplus xvfb xauth fonts-dejavu-core
-  cups cups-bsd cups-client printer-driver-cups-pdf"
+  cups cups-bsd cups-client printer-driver-cups-pdf python3-pyftpdlib"
 
 install_missing() {
   local missing=""
@@ -25,17 +25,35 @@ start_printer() {
   lpadmin -d PDF
 }
 
+port_open() { (echo > "/dev/tcp/127.0.0.1/$1") 2>/dev/null; }
+
+wait_port() {  # $1 port, $2 log to show when it never opens
+  for i in $(seq 1 50); do port_open "$1" && return 0; sleep 0.2; done
+  echo "Nothing listens on port $1:"; cat "$2"; return 1
+}
+
 # The SQL Server stand-in on 127.0.0.1:1433, which the program reaches as sqlhost.example.
 # $1: its data folder; $2: --reset to recreate the databases from the scripts.
 start_sql_server() {
   grep -q "sqlhost.example" /etc/hosts || echo "127.0.0.1 sqlhost.example" >> /etc/hosts
   mkdir -p "$ROOT/build"
   python3 "$ROOT/stubs/sqlserver/tds_server.py" --data "$1" $2 > "$ROOT/build/sqlserver.log" 2>&1 &
-  for i in $(seq 1 50); do
-    (echo > /dev/tcp/127.0.0.1/1433) 2>/dev/null && return 0
-    sleep 0.2
-  done
-  echo "The SQL Server stand-in did not start:"; cat "$ROOT/build/sqlserver.log"; return 1
+  wait_port 1433 "$ROOT/build/sqlserver.log"
+}
+
+# The SMTP sink on 127.0.0.1:2525, writing each message to $1.
+start_smtp() {
+  port_open 2525 && return 0
+  python3 "$ROOT/stubs/smtp/smtp_sink.py" --out "$1" > "$ROOT/build/smtp.log" 2>&1 &
+  wait_port 2525 "$ROOT/build/smtp.log"
+}
+
+# Debian's pyftpdlib on 127.0.0.1:2121 serving $1, with the HostOptions login.
+start_ftp() {
+  port_open 2121 && return 0
+  mkdir -p "$1"
+  /usr/bin/python3 -m pyftpdlib -i 127.0.0.1 -p 2121 -w -d "$1" -u crab -P crab-ftp > "$ROOT/build/ftp.log" 2>&1 &
+  wait_port 2121 "$ROOT/build/ftp.log"
 }
 
 stop_sql_server() {

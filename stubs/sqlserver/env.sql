@@ -13,7 +13,7 @@ INSERT INTO Programs (ID, Item, AssemblyName, Description, LastNoteNumber, Minim
 VALUES (3, 'Crab', 'ProductionReport', 'Production Report', '1.5.0.0', '1.0.0.0', '1.5.0.0', 'Print All setup, web save of the shop lists and the target date calculator.',
         'ProductionReport.exe', 'crab', 99, 1, NULL);
 
-INSERT INTO CompanyOptions (ID, IPList) VALUES (1, '');
+INSERT INTO CompanyOptions (ID, IPList) VALUES (1, 'SUPPORT-DESK/Support desk');
 
 INSERT INTO Companies (ID, CompanyName, Contact, Active, StatusID) VALUES (2, 'Try Collision Group', 'Pat Tester', 1, 3);
 INSERT INTO Shops (CompanyID, ShopName, CCCLocation, Address, City, State, Zip, Contact, ContactEmail, ContactPhone, Phone1, Phone1Type, Password, StatusID, ROLength, ROHoursPCT, TechPCT, RandomNumber, Active)

@@ -458,7 +458,8 @@ Partial Class MyApplication
 	Private Function IsInternetAvailable() As Boolean
 		Try
 			Using ping As New System.Net.NetworkInformation.Ping()
-				Dim reply = ping.Send("8.8.8.8", 3000) ' Google's public DNS server
+				' Google's public DNS server, unless the PingHost setting names the host to ping.
+				Dim reply = ping.Send(If(String.IsNullOrEmpty(Environ("PingHost")), "8.8.8.8", Environ("PingHost")), 3000)
 				If reply.Status = System.Net.NetworkInformation.IPStatus.Success Then
 					Return True
 				End If

@@ -1,0 +1,25 @@
+#!/usr/bin/env bash
+# Starts the stand-ins (SQL Server, SMTP, FTP, printer) when they are not running yet, then the
+# program, under Xvfb when there is no display. The database lives in build/sqldata, mail in
+# build/mail, the FTP folder in build/ftp.
+ROOT="$(cd "$(dirname "$0")" && pwd)"
+cd "$ROOT"
+. scripts/setup.sh
+install_missing
+start_printer
+mkdir -p build
+if [ ! -f build/ProductionReport/ProductionReport.exe ] || \
+   [ -n "$(find 003_ProductionReport stubs -newer build/ProductionReport/ProductionReport.exe -type f \( -name '*.vb' -o -name '*.cs' -o -name '*.resx' -o -name '*proj' \) | head -1)" ]; then
+  dotnet build 003_ProductionReport/src/ProductionReport.vbproj -nologo -v q || exit 1
+fi
+port_open 1433 || start_sql_server "$ROOT/build/sqldata" || exit 1
+start_smtp "$ROOT/build/mail" || exit 1
+start_ftp "$ROOT/build/ftp" || exit 1
+# The internet check pings this host instead of a public address.
+export PingHost="${PingHost:-127.0.0.1}"
+cd build/ProductionReport
+if [ -n "${DISPLAY:-}" ]; then
+  exec mono ProductionReport.exe "$@"
+else
+  exec xvfb-run -a -s "-screen 0 1600x1000x24" mono ProductionReport.exe "$@"
+fi
