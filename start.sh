@@ -15,6 +15,7 @@ fi
 port_open 1433 || start_sql_server "$ROOT/build/sqldata" || exit 1
 start_smtp "$ROOT/build/mail" || exit 1
 start_ftp "$ROOT/build/ftp" || exit 1
+start_webapi "$ROOT/build/webapi-requests.jsonl" || exit 1
 # The internet check pings this host instead of a public address.
 export PingHost="${PingHost:-127.0.0.1}"
 cd build/ProductionReport

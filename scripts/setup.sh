@@ -2,7 +2,7 @@
 # printer. Debian packages are installed only when missing.
 PACKAGES="mono-runtime mono-devel libmono-system-windows-forms4.0-cil libmono-system-data4.0-cil
   libmono-system-web4.0-cil libmono-system-net-http4.0-cil libgdiplus xvfb xauth fonts-dejavu-core
-  cups cups-bsd cups-client printer-driver-cups-pdf python3-pyftpdlib"
+  cups cups-bsd cups-client printer-driver-cups-pdf python3-pyftpdlib ca-certificates-mono openssl"
 
 install_missing() {
   local missing=""
@@ -59,6 +59,31 @@ start_ftp() {
 stop_sql_server() {
   pkill -f "stubs/sqlserver/tds_server.py" 2>/dev/null
   for i in $(seq 1 25); do (echo > /dev/tcp/127.0.0.1/1433) 2>/dev/null || return 0; sleep 0.2; done
+}
+
+# The web services' stand-in (Twilio, SendGrid, Google Places, ip-api.com, the support download)
+# on 127.0.0.1:443 and :80. Their host names point here, and its certificate comes from a local
+# CA that Mono's and the system's certificate stores trust. Requests are recorded in $1.
+WEB_HOSTS="api.twilio.com api.sendgrid.com maps.googleapis.com ip-api.com support.example"
+start_webapi() {
+  for h in $WEB_HOSTS; do grep -q " $h\$" /etc/hosts || echo "127.0.0.1 $h" >> /etc/hosts; done
+  local ca="$ROOT/build/ca"
+  if [ ! -f "$ca/server.pem" ]; then
+    mkdir -p "$ca"
+    openssl req -x509 -newkey rsa:2048 -nodes -days 3650 -subj "/CN=ProductionReport stand-in CA" \
+      -keyout "$ca/ca.key" -out "$ca/ca.pem" 2>/dev/null
+    openssl req -newkey rsa:2048 -nodes -subj "/CN=api.twilio.com" -keyout "$ca/server.key" -out "$ca/server.csr" 2>/dev/null
+    printf 'subjectAltName=%s\nextendedKeyUsage=serverAuth\n' "$(echo $WEB_HOSTS | sed 's/\([^ ]*\)/DNS:\1/g; s/ /,/g')" > "$ca/ext.cnf"
+    openssl x509 -req -in "$ca/server.csr" -CA "$ca/ca.pem" -CAkey "$ca/ca.key" -CAcreateserial -days 3650 \
+      -extfile "$ca/ext.cnf" -out "$ca/server.pem" 2>/dev/null
+  fi
+  if ! cmp -s "$ca/ca.pem" /usr/local/share/ca-certificates/productionreport-standin.crt; then
+    cp "$ca/ca.pem" /usr/local/share/ca-certificates/productionreport-standin.crt
+    update-ca-certificates >/dev/null 2>&1
+  fi
+  port_open 443 && return 0
+  python3 "$ROOT/stubs/webapi/webapi_server.py" --cert "$ca/server.pem" --key "$ca/server.key" --record "$1" > "$ROOT/build/webapi.log" 2>&1 &
+  wait_port 443 "$ROOT/build/webapi.log"
 }
 
 build_all() {
