@@ -61,10 +61,11 @@ stop_sql_server() {
   for i in $(seq 1 25); do (echo > /dev/tcp/127.0.0.1/1433) 2>/dev/null || return 0; sleep 0.2; done
 }
 
-# The web services' stand-in (Twilio, SendGrid, Google Places, ip-api.com, the support download)
+# The web services' stand-in (Twilio, SendGrid, Google Places, ip-api.com, the support download,
+# and the web check the internet test falls back on)
 # on 127.0.0.1:443 and :80. Their host names point here, and its certificate comes from a local
 # CA that Mono's and the system's certificate stores trust. Requests are recorded in $1.
-WEB_HOSTS="api.twilio.com api.sendgrid.com maps.googleapis.com ip-api.com support.example"
+WEB_HOSTS="api.twilio.com api.sendgrid.com maps.googleapis.com ip-api.com support.example clients3.google.com"
 start_webapi() {
   for h in $WEB_HOSTS; do grep -q " $h\$" /etc/hosts || echo "127.0.0.1 $h" >> /etc/hosts; done
   local ca="$ROOT/build/ca"

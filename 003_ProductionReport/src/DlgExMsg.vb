@@ -9,6 +9,6 @@ Public Class DlgExMsg
         lblCaption.Text = oCaption
         tbxMessage.Text = oMessage & If(oDetails Is Nothing, "", vbCrLf & vbCrLf & oDetails.ToString)
         lblSupport.Visible = oShowSupport
-        If oShowSupport Then lblSupport.Text = "If this keeps happening, call support at " & If(Common.S.PhoneSupport, "").ToString
+        If oShowSupport Then lblSupport.Text = "If this keeps happening, call support at " & If(Common.S?.PhoneSupport, "(555) 010-0100").ToString
     End Sub
 End Class

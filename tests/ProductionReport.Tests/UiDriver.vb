@@ -1,0 +1,57 @@
+''' <summary>
+''' Answers the program's dialogs the way a user would, while the code under test runs them
+''' modally on this thread: a timer looks at the open forms and hands each new one to the answer
+''' registered for its type. Message boxes are answered with MessageBoxAnswer (OK unless set); their
+''' captions are kept in Seen.
+''' </summary>
+Public Class UiDriver
+    Implements IDisposable
+
+    Private ReadOnly answers As New Dictionary(Of String, Action(Of Form))
+    Private ReadOnly handled As New HashSet(Of Form)
+    Private WithEvents Timer As New Timer With {.Interval = 150}
+    Public ReadOnly Seen As New List(Of String)
+    ''' <summary>The button a message box is answered with.</summary>
+    Public MessageBoxAnswer As DialogResult = DialogResult.OK
+
+    Public Sub New()
+        Timer.Start()
+    End Sub
+
+    ''' <summary>What to do when a form of type T opens.</summary>
+    Public Sub Answer(Of T As Form)(action As Action(Of T))
+        answers(GetType(T).Name) = Sub(f) action(DirectCast(f, T))
+    End Sub
+
+    Private Sub Timer_Tick(sender As Object, e As EventArgs) Handles Timer.Tick
+        For Each f As Form In Application.OpenForms.Cast(Of Form).ToList
+            If handled.Contains(f) OrElse Not f.Visible Then Continue For
+            Dim name As String = f.GetType.Name
+            If answers.ContainsKey(name) Then
+                handled.Add(f)
+                Seen.Add(name)
+                ' Posted, so that the dialogs the answer opens are answered too: this tick has
+                ' returned by the time they run their own message loops.
+                Dim answer = answers(name)
+                f.BeginInvoke(Sub() answer(f))
+            ElseIf name = "MessageBoxForm" Then
+                handled.Add(f)
+                Seen.Add("MessageBox: " & f.Text)
+                f.DialogResult = MessageBoxAnswer
+            End If
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' Clicks a button: its Click handlers run and its DialogResult goes to the form, as for a
+    ''' real click (PerformClick skips a button made visible a moment ago).
+    ''' </summary>
+    Public Shared Sub Click(button As Button)
+        GetType(Button).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(button, {EventArgs.Empty})
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Timer.Stop()
+        Timer.Dispose()
+    End Sub
+End Class
