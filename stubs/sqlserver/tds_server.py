@@ -29,6 +29,7 @@ HERE = os.path.dirname(os.path.abspath(__file__))
 DB_DIR = os.path.join(HERE, '..', '..', '003_ProductionReport', 'db')
 DATABASES = ['obroRaDB', 'obroRaDBTest']
 PROCEDURES = {}
+NAMED_TYPES = {}
 
 # Packet types
 SQL_BATCH, PRE_TDS7_LOGIN, RPC, TABULAR, ATTENTION, BULK, TM_REQ, LOGIN7, SSPI, PRELOGIN = 1, 2, 3, 4, 6, 7, 14, 16, 17, 18
@@ -196,9 +197,11 @@ def encode_value(kind, value):
     return plp(str(value).encode('utf-16-le'))
 
 
-def result_tokens(result):
+def result_tokens(result, named_types):
     columns = result.columns
-    kinds = [sql_type(decl, [row[i] for row in result.rows]) for i, (_, decl) in enumerate(columns)]
+    # A column with no declared type (an expression such as COALESCE(P.ShopID, U.ShopID) AS
+    # ShopID) takes the type its name has in the schema, as SQL Server's expression would.
+    kinds = [sql_type(decl or named_types.get(name.lower()), [row[i] for row in result.rows]) for i, (name, decl) in enumerate(columns)]
     out = bytearray([COLMETADATA]) + struct.pack('<H', len(columns))
     for (name, _), kind in zip(columns, kinds):
         out += struct.pack('<IH', 0, 0x0009) + type_info(kind) + b_varchar(name)  # nullable, updatable unknown
@@ -397,7 +400,7 @@ class Session:
                     continue
                 for result in self.db.execute(statement, params):
                     if result.kind == 'SELECT':
-                        out += result_tokens(result) + done(token, DONE_MORE | DONE_COUNT, 0xC1, result.count)
+                        out += result_tokens(result, self.named_types()) + done(token, DONE_MORE | DONE_COUNT, 0xC1, result.count)
                     else:
                         cmd = {'INSERT': 0xC3, 'DELETE': 0xC4, 'UPDATE': 0xC5}.get(statement.split(None, 1)[0].upper(), 0)
                         out += done(token, DONE_MORE | DONE_COUNT, cmd, result.count)
@@ -410,6 +413,19 @@ class Session:
         else:
             out += done(token, 0, 0, 0)
         return bytes(out), False
+
+    def named_types(self):
+        """Column name -> declared type over the current database's tables, for names that have
+        one type wherever they stand."""
+        key = self.db.current
+        if key not in NAMED_TYPES:
+            found = {}
+            tables = self.db.run_plain("SELECT name FROM main.sqlite_master WHERE type = 'table'")[0].rows
+            for (table,) in tables:
+                for row in self.db.run_plain("SELECT name, type FROM pragma_table_info('%s')" % table.replace("'", "''"))[0].rows:
+                    found.setdefault(row[0].lower(), set()).add(re.sub(r'\(.*', '', row[1]).upper())
+            NAMED_TYPES[key] = {name: kinds.pop() for name, kinds in found.items() if len(kinds) == 1}
+        return NAMED_TYPES[key]
 
     def run_procedure(self, name, args, in_proc=False):
         text = PROCEDURES.get(name.lower())
