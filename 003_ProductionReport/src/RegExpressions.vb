@@ -18,9 +18,12 @@ Public Module RegExpressions
         Return oDigits.Length = 10 OrElse (oDigits.Length = 11 AndAlso oDigits.StartsWith("1"))
     End Function
 
-    ''' <summary>Five digits; with oAllowPlus4 also the ZIP+4 form 12345-6789.</summary>
-    Public Function IsValidZip(ByVal oText As String, ByVal oAllowPlus4 As Boolean) As Boolean
+    ''' <summary>
+    ''' Five digits, or ZIP+4: with oWithDash as 12345-6789, else as the nine digits a masked box
+    ''' gives when it leaves its literals out.
+    ''' </summary>
+    Public Function IsValidZip(ByVal oText As String, ByVal oWithDash As Boolean) As Boolean
         If String.IsNullOrWhiteSpace(oText) Then Return False
-        Return Regex.IsMatch(oText.Trim, If(oAllowPlus4, "^\d{5}(-\d{4})?$", "^\d{5}$"))
+        Return Regex.IsMatch(oText.Trim, If(oWithDash, "^\d{5}(-\d{4})?$", "^\d{5}(\d{4})?$"))
     End Function
 End Module
