@@ -81,6 +81,8 @@ start_webapi() {
   if ! cmp -s "$ca/ca.pem" /usr/local/share/ca-certificates/productionreport-standin.crt; then
     cp "$ca/ca.pem" /usr/local/share/ca-certificates/productionreport-standin.crt
     update-ca-certificates >/dev/null 2>&1
+    # A stand-in started from another checkout serves a certificate of its own CA.
+    pkill -f stubs/webapi/webapi_server.py && sleep 0.5
   fi
   port_open 443 && return 0
   python3 "$ROOT/stubs/webapi/webapi_server.py" --cert "$ca/server.pem" --key "$ca/server.key" --record "$1" > "$ROOT/build/webapi.log" 2>&1 &
@@ -96,6 +98,8 @@ build_all() {
 # What the program reads with Environ (empty on Linux otherwise).
 export UserProfile="${UserProfile:-$ROOT/build/home}" Temp="${Temp:-$ROOT/build/tmp}" COMPUTERNAME="${COMPUTERNAME:-$(hostname)}"
 mkdir -p "$UserProfile" "$Temp"
+# US English, as the program's users run it (currency, dates in the SQL it writes).
+export LANG="${LANG:-en_US.UTF-8}"
 export MONO_IOMAP=all
 export PATH="$ROOT/stubs/bin:$PATH"
 export DESKTOP_OPEN_LOG="${DESKTOP_OPEN_LOG:-$ROOT/build/desktop-open.log}"

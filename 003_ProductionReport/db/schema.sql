@@ -421,7 +421,7 @@ CREATE TABLE ProdSettings (
 );
 
 CREATE TABLE SubletSettings (
-    ID SMALLINT IDENTITY(1,1) NOT NULL,
+    ID INT IDENTITY(1,1) NOT NULL,
     CompanyID TINYINT,
     ShopID SMALLINT,
     Titles NVARCHAR(MAX),

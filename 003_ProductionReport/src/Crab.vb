@@ -136,7 +136,7 @@ Module Crab
                             SendFatal("db error - CreateNewSettings" & WP(oTable) & " from system settings", Ret.ErrorInfo)
                             Return False
                         ElseIf IsNumeric(ret.Ret) Then
-                            Return True
+                            Continue Do
                         Else
                             Email.TextSupport(New ClsEmail With {.Body = "Failed to copy system row to company on table " & oTable})
                             Return False
