@@ -129,7 +129,7 @@ CREATE TABLE UserPrefCrab (
     SaveLast BIT DEFAULT 0,
     HideTotals BIT DEFAULT 0,
     Invite BIT DEFAULT 0,
-    Moniker BIT DEFAULT 0,
+    Moniker NVARCHAR(255) DEFAULT '',
     MonikerHeight SMALLINT,
     MonikerWidth SMALLINT,
     LastNotifyUpdate DATE,

@@ -19,7 +19,7 @@ Public Class ClsUserPref
     Private oHideTotals As Boolean
     Private oWkldShowGraph As Boolean 'set to true to show Workload chart
     Private oWkldShowTables As Boolean
-    Private oMoniker As Boolean 'show moniker?
+    Private oMoniker As String 'the camera's device moniker
     Private oWkldHide As Boolean
     Private oMonikerWidth As Short? 'moniker width
     Private oMonikerHeight As Short? 'moniker height
@@ -294,11 +294,11 @@ Public Class ClsUserPref
         End Set
     End Property
 
-    Public Property Moniker As Boolean
+    Public Property Moniker As String
         Get
             Return oMoniker
         End Get
-        Set(value As Boolean)
+        Set(value As String)
             oMoniker = SetdbValue("Moniker", value)
         End Set
     End Property

@@ -34,7 +34,7 @@ Public Class frmAddPhases
                 oNewPhases.Add(lblPhase.Text)
                 Dim sNewPhases As String = String.Join(",", oNewPhases.ToArray)
 
-                ret = Data.DoCommand($"UPDATE ProdSettings SET Phase{oDisplayData.DBName} = {WQ(sNewPhases)} WHERE {oClsProd.ID}")
+                ret = Data.DoCommand($"UPDATE ProdSettings SET Phase{oDisplayData.DBName} = {WQ(sNewPhases)} WHERE ID = {oClsProd.ID}")
                 oDisplayData.PhaseList = sNewPhases
                 oDisplayData = Nothing
             End If
