@@ -1,38 +1,13 @@
-Imports System.Reflection
-
 ''' <summary>
 ''' The start-up of My/MyApplication.vb (RunStartUpProcesses, as MyApplication_Startup runs it)
 ''' against the SQL Server stand-in, with the dialogs answered as a user would.
 ''' </summary>
 Public Class StartupTests
-    Private Shared Function RunStartUp() As DialogResult
-        Dim app As New Global.ProductionReport.My.MyApplication()
-        Dim run = GetType(Global.ProductionReport.My.MyApplication).GetMethod("RunStartUpProcesses", BindingFlags.NonPublic Or BindingFlags.Instance)
-        Return DirectCast(run.Invoke(app, Nothing), DialogResult)
-    End Function
-
-    ''' <summary>What a new process has: no workstation user, and the start-up lookups empty.</summary>
-    Private Shared Sub NewWorkstation(Optional pingHost As String = "127.0.0.1")
-        Environment.SetEnvironmentVariable("PingHost", pingHost)
-        Dim registry As New ClsRegistry
-        registry.UID = Nothing
-        Crab.oInstUserID = Nothing : Crab.oInstShopID = Nothing : Crab.oInstShops = Nothing : Crab.oInstCompanyID = Nothing
-        For Each field In GetType(Crab).GetFields(BindingFlags.Public Or BindingFlags.Static)
-            Dim value = field.GetValue(Nothing)
-            If TypeOf value Is IDictionary Then DirectCast(value, IDictionary).Clear()
-            If TypeOf value Is IList AndAlso Not TypeOf value Is Array Then DirectCast(value, IList).Clear()
-        Next
-        Crab.oDt = New DataTable
-    End Sub
-
     <Fact>
     Public Sub KnownUserStartsThroughToThePreShopLookups()
         NewWorkstation()
         Using ui As New UiDriver
-            ui.Answer(Of DlgID)(Sub(d)
-                                    d.tbxID.Text = "U1"
-                                    UiDriver.Click(d.BtnContinue)
-                                End Sub)
+            SignInAsSeededUser(ui)
             Assert.Equal(DialogResult.OK, RunStartUp())
             Assert.Contains("DlgID", ui.Seen)
         End Using

@@ -11,8 +11,13 @@ Public Class UiDriver
     Private ReadOnly handled As New HashSet(Of Form)
     Private WithEvents Timer As New Timer With {.Interval = 150}
     Public ReadOnly Seen As New List(Of String)
-    ''' <summary>The button a message box is answered with.</summary>
+    ''' <summary>The button a message box is answered with, unless AnswerMessageBox names its caption.</summary>
     Public MessageBoxAnswer As DialogResult = DialogResult.OK
+    Private ReadOnly captionAnswers As New Dictionary(Of String, DialogResult)
+
+    Public Sub AnswerMessageBox(caption As String, result As DialogResult)
+        captionAnswers(caption) = result
+    End Sub
 
     Public Sub New()
         Timer.Start()
@@ -34,10 +39,15 @@ Public Class UiDriver
                 ' returned by the time they run their own message loops.
                 Dim answer = answers(name)
                 f.BeginInvoke(Sub() answer(f))
+            ElseIf f.Modal AndAlso name <> "MessageBoxForm" Then
+                ' A dialog no answer expects is cancelled, so the test fails instead of waiting.
+                handled.Add(f)
+                Seen.Add("Unexpected: " & name & " " & f.Text)
+                f.DialogResult = DialogResult.Cancel
             ElseIf name = "MessageBoxForm" Then
                 handled.Add(f)
                 Seen.Add("MessageBox: " & f.Text)
-                f.DialogResult = MessageBoxAnswer
+                f.DialogResult = If(captionAnswers.ContainsKey(f.Text), captionAnswers(f.Text), MessageBoxAnswer)
             End If
         Next
     End Sub

@@ -1,0 +1,45 @@
+''' <summary>
+''' The estimating export in Documents, imported as the main window does when it is shown
+''' (ProcessNew, CheckNewOrUpdate.CheckAndUpdate), after the start-up of the seeded user.
+''' </summary>
+Public Class ImportTests
+    Private Shared Function WriteExport() As String
+        Dim documents = IO.Path.Combine(Environment.GetEnvironmentVariable("UserProfile"), "Documents")
+        Dim script = IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "..", "..", "tests", "data", "make_export.py")
+        Using p = Process.Start(New ProcessStartInfo("python3", $"""{script}"" ""{documents}""") With {.UseShellExecute = False, .RedirectStandardOutput = True})
+            Dim path = p.StandardOutput.ReadToEnd.Trim
+            p.WaitForExit()
+            Return path
+        End Using
+    End Function
+
+    <Fact>
+    Public Sub ExportInDocumentsFillsTheGridAndStartsTheTrial()
+        NewWorkstation()
+        Dim export = WriteExport()
+        Using ui As New UiDriver
+            SignInAsSeededUser(ui)
+            ui.AnswerMessageBox("Upsert to db", DialogResult.Yes)
+            ui.AnswerMessageBox("Phases Manager", DialogResult.No)
+            ui.Answer(Of obroRaMsg)(Sub(m) m.DialogResult = DialogResult.OK)
+            Assert.Equal(DialogResult.OK, RunStartUp())
+            Using main As New FrmMain
+                main.Show()
+                Dim until = Now.AddSeconds(60)
+                While main.grdMain.Rows.Count = 0 AndAlso Now < until
+                    Application.DoEvents()
+                    Threading.Thread.Sleep(50)
+                End While
+                Assert.Equal(5, main.grdMain.Rows.Count)
+                Assert.Equal({"10101", "10102", "10103", "10104", "10105"}, Crab.oDt.AsEnumerable.Select(Function(r) CStr(r("RO Number"))).OrderBy(Function(r) r).ToArray)
+            End Using
+            Assert.Contains("obroRaMsg", ui.Seen)
+        End Using
+        Assert.False(IO.File.Exists(export))
+        Dim data = Common.Data
+        Assert.Equal("1", data.GetSingleValue("SELECT COUNT(*) FROM DataFiles WHERE ShopID = 1").Ret)
+        Dim trial = data.GetSingleRow("SELECT StartDate, ExpireDate FROM ShopPrograms WHERE ShopID = 1 AND ProgID = 3").RetRow
+        Assert.Equal(Today, CDate(trial("StartDate")).Date)
+        Assert.Equal(Today.AddDays(30), CDate(trial("ExpireDate")))
+    End Sub
+End Class
