@@ -29,10 +29,11 @@ Public Module TestEnvironment
         registry.UID = Nothing
         Crab.oInstUserID = Nothing : Crab.oInstShopID = Nothing : Crab.oInstShops = Nothing : Crab.oInstCompanyID = Nothing
         For Each field In GetType(Crab).GetFields(BindingFlags.Public Or BindingFlags.Static)
+            ' The generic lists and dictionaries the start-up fills (not the DataView, an IList too).
             Dim value = field.GetValue(Nothing)
+            If value Is Nothing OrElse Not value.GetType.IsGenericType Then Continue For
             If TypeOf value Is IDictionary Then DirectCast(value, IDictionary).Clear()
-            Dim list = TryCast(value, IList)
-            If list IsNot Nothing AndAlso Not list.IsFixedSize AndAlso Not list.IsReadOnly Then list.Clear()
+            If TypeOf value Is IList Then DirectCast(value, IList).Clear()
         Next
         Crab.oDt = New DataTable
         Common.oClsShop = Nothing : Common.oClsCo = Nothing : Common.oClsShopProg = Nothing : Common.oShopsDT = Nothing
