@@ -1,6 +1,6 @@
 ''' <summary>
 ''' Shows one repair order and edits its notes in place. Note changes are written to both
-''' ClsRO.RODic and oDt.
+''' ClsRO.RODic and oDt, and saved to ROData.
 ''' </summary>
 Public Class FrmRO
     Private oFont As New Font("Calibri", 12)
@@ -291,11 +291,12 @@ Public Class FrmRO
 
     Private Sub BtnClear_Click(sender As Object, e As EventArgs) Handles BtnClear.Click
         TbxNote.Text = String.Empty
-        ' Clears the stored note in both RODic and the table row and stamps the shop's update
+        ' Clears the note in RODic, the table row and ROData, and stamps the shop's update
         ' time.
         If ClsRO.RODic.ContainsKey(oRO) AndAlso ClsRO.RODic(oRO) IsNot Nothing Then 'exists, remove the note
             ClsRO.RODic(oRO).Note = Nothing
             oDTRow.Item("Notes") = Nothing
+            ClsRO.UpsertROData(ClsRO.RODic(oRO))
             oClsShop.RODataUpdate = Now
         End If
     End Sub
@@ -427,7 +428,7 @@ Public Class FrmRO
         Else
             ' Adding the first note to an RO without an entry creates one.
             If ClsRO.RODic.ContainsKey(oRO) = False Then
-                ClsRO.RODic.Add(oRO, New ClsRO.ROData)
+                ClsRO.RODic.Add(oRO, New ClsRO.ROData With {.RO = oRO})
             End If
             ' Notes are kept pipe-joined in RODic and newline-joined in the table. A note that
             ' itself contains "|" comes back as two notes on the next load.
@@ -435,6 +436,8 @@ Public Class FrmRO
             ClsRO.RODic(oRO).Note = oNotes
             oDt.Rows(oDTIndex).Item("Notes") = oNotes.Replace("|", vbNewLine)
         End If
+        ' Saved to ROData as FrmNote saves its notes.
+        If ClsRO.RODic.ContainsKey(oRO) Then ClsRO.UpsertROData(ClsRO.RODic(oRO))
         ' The update time is stamped on every save, including when the last note is removed.
         oClsShop.RODataUpdate = Now
     End Sub

@@ -1,6 +1,7 @@
 ''' <summary>
 ''' The estimating export in Documents, imported as the main window does when it is shown
-''' (ProcessNew, CheckNewOrUpdate.CheckAndUpdate), after the start-up of the seeded user.
+''' (ProcessNew, CheckNewOrUpdate.CheckAndUpdate), after the start-up of the seeded user; then
+''' the RO work done on the imported rows.
 ''' </summary>
 Public Class ImportTests
     Private Shared Function WriteExport() As String
@@ -13,33 +14,53 @@ Public Class ImportTests
         End Using
     End Function
 
+    ''' <summary>Starts as the seeded user and shows the main window until it lists the export's ROs.</summary>
+    Private Shared Function StartAndImport(ui As UiDriver) As Integer
+        NewWorkstation()
+        WriteExport()
+        SignInAsSeededUser(ui)
+        ui.AnswerMessageBox("Upsert to db", DialogResult.Yes)
+        ui.AnswerMessageBox("Phases Manager", DialogResult.No)
+        ui.Answer(Of obroRaMsg)(Sub(m) m.DialogResult = DialogResult.OK)
+        Assert.Equal(DialogResult.OK, RunStartUp())
+        Using main As New FrmMain
+            main.Show()
+            Dim until = Now.AddSeconds(60)
+            While main.grdMain.Rows.Count = 0 AndAlso Now < until
+                Application.DoEvents()
+                Threading.Thread.Sleep(50)
+            End While
+            Return main.grdMain.Rows.Count
+        End Using
+    End Function
+
     <Fact>
     Public Sub ExportInDocumentsFillsTheGridAndStartsTheTrial()
-        NewWorkstation()
-        Dim export = WriteExport()
         Using ui As New UiDriver
-            SignInAsSeededUser(ui)
-            ui.AnswerMessageBox("Upsert to db", DialogResult.Yes)
-            ui.AnswerMessageBox("Phases Manager", DialogResult.No)
-            ui.Answer(Of obroRaMsg)(Sub(m) m.DialogResult = DialogResult.OK)
-            Assert.Equal(DialogResult.OK, RunStartUp())
-            Using main As New FrmMain
-                main.Show()
-                Dim until = Now.AddSeconds(60)
-                While main.grdMain.Rows.Count = 0 AndAlso Now < until
-                    Application.DoEvents()
-                    Threading.Thread.Sleep(50)
-                End While
-                Assert.Equal(5, main.grdMain.Rows.Count)
-                Assert.Equal({"10101", "10102", "10103", "10104", "10105"}, Crab.oDt.AsEnumerable.Select(Function(r) CStr(r("RO Number"))).OrderBy(Function(r) r).ToArray)
-            End Using
+            Assert.Equal(5, StartAndImport(ui))
             Assert.Contains("obroRaMsg", ui.Seen)
         End Using
-        Assert.False(IO.File.Exists(export))
+        Assert.Equal({"10101", "10102", "10103", "10104", "10105"}, Crab.oDt.AsEnumerable.Select(Function(r) CStr(r("RO Number"))).OrderBy(Function(r) r).ToArray)
+        Assert.Empty(IO.Directory.GetFiles(IO.Path.Combine(Environment.GetEnvironmentVariable("UserProfile"), "Documents"), "*Crab*_Report.xls"))
         Dim data = Common.Data
         Assert.Equal("1", data.GetSingleValue("SELECT COUNT(*) FROM DataFiles WHERE ShopID = 1").Ret)
         Dim trial = data.GetSingleRow("SELECT StartDate, ExpireDate FROM ShopPrograms WHERE ShopID = 1 AND ProgID = 3").RetRow
         Assert.Equal(Today, CDate(trial("StartDate")).Date)
         Assert.Equal(Today.AddDays(30), CDate(trial("ExpireDate")))
+    End Sub
+
+    <Fact>
+    Public Sub NoteAddedInTheROWindowIsSavedToROData()
+        Using ui As New UiDriver
+            StartAndImport(ui)
+            Using ro As New FrmRO(10102L, Nothing)
+                ro.Show()
+                UiDriver.Click(ro.btnAdd)
+                Dim note = DirectCast(GetType(FrmRO).GetField("oTbx", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(ro), TextBox)
+                note.Text &= "call owner about the bumper"
+                UiDriver.Click(ro.btnAdd)
+            End Using
+        End Using
+        Assert.EndsWith("Call owner about the bumper", Common.Data.GetSingleValue("SELECT Note FROM ROData WHERE ShopID = 1 AND RO = 10102").Ret)
     End Sub
 End Class
