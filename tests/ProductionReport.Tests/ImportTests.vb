@@ -14,8 +14,11 @@ Public Class ImportTests
         End Using
     End Function
 
-    ''' <summary>Starts as the seeded user and shows the main window until it lists the export's ROs.</summary>
-    Private Shared Function StartAndImport(ui As UiDriver) As Integer
+    ''' <summary>
+    ''' Starts as the seeded user and shows the main window until it lists the export's ROs; the
+    ''' caller closes it.
+    ''' </summary>
+    Private Shared Function StartAndImport(ui As UiDriver) As FrmMain
         NewWorkstation()
         WriteExport()
         SignInAsSeededUser(ui)
@@ -23,24 +26,30 @@ Public Class ImportTests
         ui.AnswerMessageBox("Phases Manager", DialogResult.No)
         ui.Answer(Of obroRaMsg)(Sub(m) m.DialogResult = DialogResult.OK)
         Assert.Equal(DialogResult.OK, RunStartUp())
-        Using main As New FrmMain
-            main.Show()
-            Dim until = Now.AddSeconds(60)
-            While main.grdMain.Rows.Count = 0 AndAlso Now < until
-                Application.DoEvents()
-                Threading.Thread.Sleep(50)
-            End While
-            Return main.grdMain.Rows.Count
-        End Using
+        Dim main As New FrmMain
+        main.Show()
+        WaitFor(Function() main.grdMain.Rows.Count > 0)
+        Return main
+    End Function
+
+    Private Shared Sub WaitFor(condition As Func(Of Boolean))
+        Dim until = Now.AddSeconds(60)
+        While Not condition() AndAlso Now < until
+            Application.DoEvents()
+            Threading.Thread.Sleep(50)
+        End While
+    End Sub
+
+    Private Shared Function GridROs(main As FrmMain) As String()
+        Return main.grdMain.Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells("RO Number").Value)).OrderBy(Function(r) r).ToArray
     End Function
 
     <Fact>
     Public Sub ExportInDocumentsFillsTheGridAndStartsTheTrial()
-        Using ui As New UiDriver
-            Assert.Equal(5, StartAndImport(ui))
+        Using ui As New UiDriver, main = StartAndImport(ui)
+            Assert.Equal({"10101", "10102", "10103", "10104", "10105"}, GridROs(main))
             Assert.Contains("obroRaMsg", ui.Seen)
         End Using
-        Assert.Equal({"10101", "10102", "10103", "10104", "10105"}, Crab.oDt.AsEnumerable.Select(Function(r) CStr(r("RO Number"))).OrderBy(Function(r) r).ToArray)
         Assert.Empty(IO.Directory.GetFiles(IO.Path.Combine(Environment.GetEnvironmentVariable("UserProfile"), "Documents"), "*Crab*_Report.xls"))
         Dim data = Common.Data
         Assert.Equal("1", data.GetSingleValue("SELECT COUNT(*) FROM DataFiles WHERE ShopID = 1").Ret)
@@ -51,8 +60,7 @@ Public Class ImportTests
 
     <Fact>
     Public Sub NoteAddedInTheROWindowIsSavedToROData()
-        Using ui As New UiDriver
-            StartAndImport(ui)
+        Using ui As New UiDriver, main = StartAndImport(ui)
             Using ro As New FrmRO(10102L, Nothing)
                 ro.Show()
                 UiDriver.Click(ro.btnAdd)
