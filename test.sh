@@ -10,8 +10,9 @@ start_printer
 stop_sql_server
 start_sql_server "$ROOT/build/test-sqldata" --reset || exit 1
 pkill -f stubs/webapi/webapi_server.py; sleep 0.5
-rm -f "$ROOT/build/test-webapi.jsonl"
-start_webapi "$ROOT/build/test-webapi.jsonl" || exit 1
+export WEBAPI_RECORD="$ROOT/build/test-webapi.jsonl"
+rm -f "$WEBAPI_RECORD"
+start_webapi "$WEBAPI_RECORD" || exit 1
 build_all || { echo "0 passed, 1 failed"; exit 1; }
 
 RUNNER=$(ls ~/.nuget/packages/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe)

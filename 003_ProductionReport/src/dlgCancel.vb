@@ -29,16 +29,15 @@ Public Class dlgCancel
     ''' Insert at 6 before 3 so the first insert doesn't shift the second, e.g. 5551234567 becomes
     ''' (555) 123-4567.
     ''' </summary>
-    Private Sub TbxPhone_Leave(sender As Object, e As EventArgs)
+    Private Sub TbxPhone_Leave(sender As Object, e As EventArgs) Handles MTBPhone.Leave
         If MTBPhone.Text.Length = 10 Then
             MTBPhone.Text = "(" & MTBPhone.Text.Insert(6, "-").Insert(3, ") ")
         End If
     End Sub
 
     Private Sub OK_Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OK_Button.Click
-        ' Sending runs only when DialogResult is already OK; otherwise the click just sets it
-        ' below.
-        If DialogResult = DialogResult.OK Then
+        ' Sending runs when OK is clicked; the dialog then closes with OK below.
+        If sender Is OK_Button Then
             If String.IsNullOrEmpty(tbxName.Text) And
                String.IsNullOrEmpty(MTBPhone.Text) And
                String.IsNullOrEmpty(tbxEmail.Text) Then

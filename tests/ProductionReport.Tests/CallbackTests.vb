@@ -1,0 +1,24 @@
+''' <summary>
+''' The callback request (dlgCancel) texts support through Twilio, here the web-API stand-in,
+''' whose record of requests test.sh names in WEBAPI_RECORD.
+''' </summary>
+Public Class CallbackTests
+    <Fact>
+    Public Sub CallbackRequestIsTextedToSupport()
+        NewWorkstation()
+        Using ui As New UiDriver
+            SignInAsSeededUser(ui)
+            Assert.Equal(DialogResult.OK, RunStartUp())
+            Using dlg As New dlgCancel("Request assistance from support")
+                dlg.Show()
+                dlg.tbxName.Text = "Pat Tester"
+                dlg.MTBPhone.Text = "2175550111"
+                UiDriver.Click(dlg.OK_Button)
+                Assert.Equal(DialogResult.OK, dlg.DialogResult)
+            End Using
+        End Using
+        Dim sent = IO.File.ReadAllLines(Environment.GetEnvironmentVariable("WEBAPI_RECORD")).Last
+        Assert.Contains("api.twilio.com", sent)
+        Assert.Contains("Need callback assistance from: Pat Tester Phone: (217) 555-0111", sent)
+    End Sub
+End Class
