@@ -68,10 +68,12 @@ stop_sql_server() {
 WEB_HOSTS="api.twilio.com api.sendgrid.com maps.googleapis.com ip-api.com support.example clients3.google.com"
 start_webapi() {
   for h in $WEB_HOSTS; do grep -q " $h\$" /etc/hosts || echo "127.0.0.1 $h" >> /etc/hosts; done
-  local ca="$ROOT/build/ca"
+  # One CA for the machine, whichever checkout runs: Mono's store keeps a CA by its subject, so
+  # each CA made gets a subject of its own.
+  local ca="/var/lib/productionreport-standin/ca"
   if [ ! -f "$ca/server.pem" ]; then
     mkdir -p "$ca"
-    openssl req -x509 -newkey rsa:2048 -nodes -days 3650 -subj "/CN=ProductionReport stand-in CA" \
+    openssl req -x509 -newkey rsa:2048 -nodes -days 3650 -subj "/CN=ProductionReport stand-in CA $(date +%s)-$RANDOM" \
       -keyout "$ca/ca.key" -out "$ca/ca.pem" 2>/dev/null
     openssl req -newkey rsa:2048 -nodes -subj "/CN=api.twilio.com" -keyout "$ca/server.key" -out "$ca/server.csr" 2>/dev/null
     printf 'subjectAltName=%s\nextendedKeyUsage=serverAuth\n' "$(echo $WEB_HOSTS | sed 's/\([^ ]*\)/DNS:\1/g; s/ /,/g')" > "$ca/ext.cnf"

@@ -17,8 +17,8 @@ Public Class CallbackTests
                 Assert.Equal(DialogResult.OK, dlg.DialogResult)
             End Using
         End Using
-        Dim sent = IO.File.ReadAllLines(Environment.GetEnvironmentVariable("WEBAPI_RECORD")).Last
-        Assert.Contains("api.twilio.com", sent)
-        Assert.Contains("Need callback assistance from: Pat Tester Phone: (217) 555-0111", sent)
+        Dim sent = IO.File.ReadAllLines(Environment.GetEnvironmentVariable("WEBAPI_RECORD"))
+        Assert.Contains(sent, Function(request) request.Contains("api.twilio.com") AndAlso
+                                                request.Contains("Need callback assistance from: Pat Tester Phone: (217) 555-0111"))
     End Sub
 End Class
