@@ -9,7 +9,7 @@ start_printer
 # The tests get a SQL Server stand-in of their own, with databases made anew from the scripts.
 stop_sql_server
 start_sql_server "$ROOT/build/test-sqldata" --reset || exit 1
-pkill -f stubs/webapi/webapi_server.py; sleep 0.5
+stop_webapi
 export WEBAPI_RECORD="$ROOT/build/test-webapi.jsonl"
 rm -f "$WEBAPI_RECORD"
 start_webapi "$WEBAPI_RECORD" || exit 1

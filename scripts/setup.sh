@@ -84,11 +84,16 @@ start_webapi() {
     cp "$ca/ca.pem" /usr/local/share/ca-certificates/productionreport-standin.crt
     update-ca-certificates >/dev/null 2>&1
     # A stand-in started from another checkout serves a certificate of its own CA.
-    pkill -f stubs/webapi/webapi_server.py && sleep 0.5
+    stop_webapi
   fi
   port_open 443 && return 0
   python3 "$ROOT/stubs/webapi/webapi_server.py" --cert "$ca/server.pem" --key "$ca/server.key" --record "$1" > "$ROOT/build/webapi.log" 2>&1 &
   wait_port 443 "$ROOT/build/webapi.log"
+}
+
+stop_webapi() {
+  pkill -f "stubs/webapi/webapi_server.py" 2>/dev/null
+  for i in $(seq 1 25); do port_open 443 || return 0; sleep 0.2; done
 }
 
 build_all() {
