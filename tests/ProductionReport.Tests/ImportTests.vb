@@ -18,15 +18,27 @@ Public Class ImportTests
     ''' Starts as the seeded user and shows the main window until it lists the export's ROs; the
     ''' caller closes it.
     ''' </summary>
-    Private Shared Function StartAndImport(ui As UiDriver) As FrmMain
+    Private Shared Function StartAndImport(ui As UiDriver, Optional phaseReports As Dictionary(Of String, Byte) = Nothing) As FrmMain
         NewWorkstation()
         WriteExport()
         SignInAsSeededUser(ui)
         ui.AnswerMessageBox("Upsert to db", DialogResult.Yes)
-        ui.AnswerMessageBox("Phases Manager", DialogResult.No)
+        ' The new phases go into the reports given (phase alias -> DisplayDic key), as a user
+        ' ticks them in frmAddPhases.
+        ui.AnswerMessageBox("Phases Manager", If(phaseReports Is Nothing, DialogResult.No, DialogResult.Yes))
+        ui.Answer(Of frmAddPhases)(
+            Sub(f)
+                While f.DialogResult <> DialogResult.OK
+                    For Each box In f.TlpCheckboxes.Controls.OfType(Of CheckBox)
+                        box.Checked = phaseReports.ContainsKey(f.lblPhase.Text) AndAlso CStr(box.Tag) = CStr(phaseReports(f.lblPhase.Text))
+                    Next
+                    UiDriver.Click(f.btnNext)
+                End While
+            End Sub)
         ui.Answer(Of obroRaMsg)(Sub(m) m.DialogResult = DialogResult.OK)
         Assert.Equal(DialogResult.OK, RunStartUp())
-        Dim main As New FrmMain
+        ' The program's own main form: the code reaches it through its default instance.
+        Dim main = Global.ProductionReport.My.MyProject.Forms.FrmMain
         main.Show()
         WaitFor(Function() main.grdMain.Rows.Count > 0)
         Return main
@@ -56,6 +68,43 @@ Public Class ImportTests
         Dim trial = data.GetSingleRow("SELECT StartDate, ExpireDate FROM ShopPrograms WHERE ShopID = 1 AND ProgID = 3").RetRow
         Assert.Equal(Today, CDate(trial("StartDate")).Date)
         Assert.Equal(Today.AddDays(30), CDate(trial("ExpireDate")))
+    End Sub
+
+    <Fact>
+    Public Sub ReportButtonsShowThePhasesGivenToTheirReports()
+        ' The shop's first import: its settings are made anew and its phases are new to them.
+        UseSession()
+        Common.Data.DoCommand("DELETE FROM ProdSettings WHERE ShopID = 1")
+        Using ui As New UiDriver, main = StartAndImport(ui, New Dictionary(Of String, Byte) From {{"PreProduction", 2}, {"Paint", 7}, {"Body", 3}, {"Reassembly", 3}})
+            ' Rows take the aliases of the phases added on the first import when they are read again.
+            UiDriver.MouseUp(main.btnRefresh)
+            UiDriver.Click(main.btnPreProd)
+            Assert.Equal({"10104"}, GridROs(main))
+            UiDriver.Click(main.btnRefinish)
+            Assert.Equal({"10102"}, GridROs(main))
+            UiDriver.Click(main.btnAll)
+            Assert.Equal(5, GridROs(main).Length)
+        End Using
+        Assert.Equal(",PreProduction", Common.Data.GetSingleValue("SELECT PhasePreProd FROM ProdSettings WHERE ShopID = 1").Ret)
+    End Sub
+
+    <Fact>
+    Public Sub FilterMenusShowTheRowsOfTheirItem()
+        Using ui As New UiDriver, main = StartAndImport(ui)
+            Dim pick = Sub(menu As ToolStripMenuItem, text As String)
+                           menu.DropDownItems.OfType(Of ToolStripMenuItem).Single(Function(i) i.Text = text).PerformClick()
+                       End Sub
+            pick(main.tspWriters, "Ann Writer")
+            Assert.Equal({"10101", "10102", "10105"}, GridROs(main))
+            pick(main.tspTechs, "Bob Body")
+            Assert.Equal({"10101", "10103"}, GridROs(main))
+            pick(main.tspPainters, "Ray Refinish")
+            Assert.Equal({"10103", "10105"}, GridROs(main))
+            pick(main.tspPhases, "Detail")
+            Assert.Equal({"10105"}, GridROs(main))
+            pick(main.tspIns, "Geico")
+            Assert.Equal({"10102"}, GridROs(main))
+        End Using
     End Sub
 
     <Fact>

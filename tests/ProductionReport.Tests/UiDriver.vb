@@ -60,6 +60,11 @@ Public Class UiDriver
         GetType(Button).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(button, {EventArgs.Empty})
     End Sub
 
+    ''' <summary>Releases a mouse button over a control, as its MouseUp handlers see it.</summary>
+    Public Shared Sub MouseUp(control As Control, Optional buttons As MouseButtons = MouseButtons.Left)
+        GetType(Control).GetMethod("OnMouseUp", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(control, {New MouseEventArgs(buttons, 1, 0, 0, 0)})
+    End Sub
+
     Public Sub Dispose() Implements IDisposable.Dispose
         Timer.Stop()
         Timer.Dispose()
