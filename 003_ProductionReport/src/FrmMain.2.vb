@@ -65,6 +65,7 @@ Partial Public Class FrmMain
 
             oErrorLoc = "Hide totals"
             chkHideTotals.Checked = Crab.oClsUserPref.HideTotals
+            lblAmt.Visible = Not chkHideTotals.Checked
             Button1.Visible = S.IsAdmin
 
         Catch ex As Exception

@@ -57,6 +57,8 @@ Partial Public Class FrmMain
                         ' Column names and widths are each saved as one comma-joined string for
                         ' this report type.
                         ret = Data.DoCommand($"UPDATE ProdSettings SET Columns{ .DBName} = {WQ(String.Join(",", .ColList.ToArray))}, ColumnWidths{ .DBName} = {WQ(String.Join(",", .WidList.ToArray))} WHERE ID = {oClsProd.ID}")
+                        oClsProd.DisplayDic(.RepID).ColList = New List(Of String)(.ColList)
+                        oClsProd.DisplayDic(.RepID).WidList = New List(Of Decimal)(.WidList)
                         ' Renumber the visible columns to display positions 0 to n-1. The next
                         ' right-click uses DisplayIndex as a position in ColList, WidList and the
                         ' visible-column array, and relies on this numbering.
@@ -408,7 +410,8 @@ Partial Public Class FrmMain
     End Sub
 
     Private Sub ChkHideTotals_MouseUp(sender As Object, e As MouseEventArgs) Handles chkHideTotals.MouseUp
-
+        Crab.oClsUserPref.HideTotals = chkHideTotals.Checked
+        lblAmt.Visible = Not chkHideTotals.Checked
     End Sub
 
     Private Sub BtnUpdate_Click(sender As Object, e As EventArgs) Handles BtnUpdate.Click

@@ -59,7 +59,7 @@ Public Class ImportTests
     <Fact>
     Public Sub ExportInDocumentsFillsTheGridAndStartsTheTrial()
         Using ui As New UiDriver, main = StartAndImport(ui)
-            Assert.Equal({"10101", "10102", "10103", "10104", "10105"}, GridROs(main))
+            Assert.Equal({"10101", "10102", "10103", "10104", "10105", "10201"}, GridROs(main))
             Assert.Contains("obroRaMsg", ui.Seen)
         End Using
         Assert.Empty(IO.Directory.GetFiles(IO.Path.Combine(Environment.GetEnvironmentVariable("UserProfile"), "Documents"), "*Crab*_Report.xls"))
@@ -83,7 +83,7 @@ Public Class ImportTests
             UiDriver.Click(main.btnRefinish)
             Assert.Equal({"10102"}, GridROs(main))
             UiDriver.Click(main.btnAll)
-            Assert.Equal(5, GridROs(main).Length)
+            Assert.Equal(6, GridROs(main).Length)
         End Using
         Assert.Equal(",PreProduction", Common.Data.GetSingleValue("SELECT PhasePreProd FROM ProdSettings WHERE ShopID = 1").Ret)
     End Sub
@@ -105,6 +105,95 @@ Public Class ImportTests
             pick(main.tspIns, "Geico")
             Assert.Equal({"10102"}, GridROs(main))
         End Using
+    End Sub
+
+    Private Shared Function RowOf(main As FrmMain, ro As String) As Integer
+        Return main.grdMain.Rows.Cast(Of DataGridViewRow).Single(Function(r) CStr(r.Cells("RO Number").Value) = ro).Index
+    End Function
+
+    <Fact>
+    Public Sub ROWorkFromTheGridIsSavedAndShownAgainAfterARestart()
+        Dim due = Today.AddDays(2).AddHours(15)
+        Using ui As New UiDriver, main = StartAndImport(ui)
+            ui.Answer(Of FrmNote)(Sub(f)
+                                      f.tbxNote.Text = "parts ordered"
+                                      UiDriver.Click(f.btnClose)
+                                  End Sub)
+            UiDriver.CellMouseUp(main.grdMain, "Notes", RowOf(main, "10101"), MouseButtons.Right)
+            ui.Answer(Of FrmAddRO)(Sub(f)
+                                       f.tbxAdd.Text = "S"
+                                       UiDriver.Click(f.btnAdd)
+                                       UiDriver.Click(f.btnSave)
+                                   End Sub)
+            UiDriver.CellMouseUp(main.grdMain, "RO", RowOf(main, "10101"), MouseButtons.Right)
+            ui.Answer(Of FrmSubletMgr)(Sub(f)
+                                           UiDriver.MouseDown(f.Button1)
+                                           f.lvwAvail.Items(0).Selected = True
+                                           UiDriver.Click(f.btnAdd)
+                                           UiDriver.Click(f.btnSave)
+                                       End Sub)
+            UiDriver.CellMouseUp(main.grdMain, "Sublet", RowOf(main, "10101"), MouseButtons.Right)
+            ' Time is not a column of the All ROs report until a user adds it.
+            main.grdMain.Columns("Time").Visible = True
+            ui.Answer(Of FrmTimes)(Sub(f)
+                                       f.dtpDate.Value = due.Date
+                                       f.dtpTime.Value = due
+                                       UiDriver.Click(f.btnOK)
+                                   End Sub)
+            UiDriver.CellMouseUp(main.grdMain, "Time", RowOf(main, "10101"))
+            ' Ctrl+click on a tech cell (the key state can't be set here): the cell, then Overwrite.
+            ui.Answer(Of FrmSelectTech)(Sub(f) f.lbxTechs.SelectedItem = "Cal Frame")
+            Dim tech = main.grdMain.Rows(RowOf(main, "10104")).Cells("Body Technician")
+            main.grdMain.CurrentCell = tech
+            GetType(FrmMain).GetMethod("Overwrite", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(main, {tech.OwningRow, "Body Technician", "TempBody"})
+        End Using
+        Dim row = Common.Data.GetSingleRow("SELECT * FROM ROData WHERE ShopID = 1 AND RO = 10101").RetRow
+        Assert.EndsWith("Parts ordered", CStr(row("Note")))
+        Assert.Equal("A", row("Code"))
+        Assert.Equal(due, CDate(row("Time")))
+        Assert.Equal("Cal Frame", Common.Data.GetSingleValue("SELECT TempBody FROM ROData WHERE ShopID = 1 AND RO = 10104").Ret)
+
+        Using ui As New UiDriver, main = StartAndImport(ui)
+            Dim shown = main.grdMain.Rows(RowOf(main, "10101"))
+            Assert.EndsWith("/S", CStr(shown.Cells("RO").Value))
+            Assert.EndsWith("Parts ordered", CStr(shown.Cells("Notes").Value))
+            Assert.Equal(CStr(row("SubString")), CStr(shown.Cells("Sublet").Value))
+            Assert.Equal(due, CDate(shown.Cells("Time").Value))
+            Assert.Equal("Cal Frame", main.grdMain.Rows(RowOf(main, "10104")).Cells("Body Technician").Value)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub SearchOpensTheChosenROWhoseCameraImageIsSaved()
+        Using ui As New UiDriver, main = StartAndImport(ui)
+            Dim opened As String = Nothing
+            ui.Answer(Of frmMultiROs)(Sub(f) f.lvwROs.Items.Cast(Of ListViewItem).Single(Function(i) i.Text = "10201").Selected = True)
+            ui.Answer(Of FrmRO)(Sub(f)
+                                    opened = f.lblRO.Text
+                                    UiDriver.Click(f.BtnImage)
+                                    UiDriver.Click(f.BtnClose)
+                                End Sub)
+            ' The camera is chosen, then the picture is taken and saved once a frame has come.
+            ui.Answer(Of FrmCaptureImage)(Sub(f)
+                                          End Sub)
+            ui.Answer(Of AForge.Video.DirectShow.VideoCaptureDeviceForm)(
+                Sub(f)
+                    f.DialogResult = DialogResult.OK
+                    Dim capture = Application.OpenForms.OfType(Of FrmCaptureImage).Single
+                    Dim framed As New Timer With {.Interval = 100}
+                    AddHandler framed.Tick, Sub()
+                                                If capture.PictureBox1.Image Is Nothing Then Return
+                                                framed.Dispose()
+                                                UiDriver.Click(capture.BtnCapture)
+                                                UiDriver.Click(capture.btnSaveImage)
+                                            End Sub
+                    framed.Start()
+                End Sub)
+            main.tbxSearch.Text = "01"
+            UiDriver.MouseUp(main.btnSearch)
+            Assert.Contains("10201", opened)
+        End Using
+        Assert.Equal("1", Common.Data.GetSingleValue("SELECT COUNT(*) FROM ROData WHERE ShopID = 1 AND RO = 10201 AND Image IS NOT NULL").Ret)
     End Sub
 
     <Fact>

@@ -62,7 +62,22 @@ Public Class UiDriver
 
     ''' <summary>Releases a mouse button over a control, as its MouseUp handlers see it.</summary>
     Public Shared Sub MouseUp(control As Control, Optional buttons As MouseButtons = MouseButtons.Left)
-        GetType(Control).GetMethod("OnMouseUp", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(control, {New MouseEventArgs(buttons, 1, 0, 0, 0)})
+        Raise(control, "OnMouseUp", New MouseEventArgs(buttons, 1, 0, 0, 0))
+    End Sub
+
+    ''' <summary>Presses a mouse button over a control, as its MouseDown handlers see it.</summary>
+    Public Shared Sub MouseDown(control As Control, Optional buttons As MouseButtons = MouseButtons.Left)
+        Raise(control, "OnMouseDown", New MouseEventArgs(buttons, 1, 0, 0, 0))
+    End Sub
+
+    ''' <summary>Releases a mouse button over a cell of a grid (row -1: its column header).</summary>
+    Public Shared Sub CellMouseUp(grid As DataGridView, column As String, row As Integer, Optional buttons As MouseButtons = MouseButtons.Left)
+        Dim args As New DataGridViewCellMouseEventArgs(grid.Columns(column).Index, row, 0, 0, New MouseEventArgs(buttons, 1, 0, 0, 0))
+        Raise(grid, If(row < 0, "OnColumnHeaderMouseClick", "OnCellMouseUp"), args)
+    End Sub
+
+    Private Shared Sub Raise(control As Control, method As String, args As EventArgs)
+        control.GetType.GetMethod(method, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance, Nothing, {args.GetType}, Nothing).Invoke(control, {args})
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
