@@ -4,10 +4,11 @@
 ''' the RO work done on the imported rows.
 ''' </summary>
 Public Class ImportTests
-    Private Shared Function WriteExport() As String
+    Private Shared Function WriteExport(ParamArray options As String()) As String
         Dim documents = IO.Path.Combine(Environment.GetEnvironmentVariable("UserProfile"), "Documents")
         Dim script = IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "..", "..", "tests", "data", "make_export.py")
-        Using p = Process.Start(New ProcessStartInfo("python3", $"""{script}"" ""{documents}""") With {.UseShellExecute = False, .RedirectStandardOutput = True})
+        Dim arguments = String.Join(" ", options.Select(Function(o) $"""{o}"""))
+        Using p = Process.Start(New ProcessStartInfo("python3", $"""{script}"" ""{documents}"" {arguments}") With {.UseShellExecute = False, .RedirectStandardOutput = True})
             Dim path = p.StandardOutput.ReadToEnd.Trim
             p.WaitForExit()
             Return path
@@ -15,12 +16,12 @@ Public Class ImportTests
     End Function
 
     ''' <summary>
-    ''' Starts as the seeded user and shows the main window until it lists the export's ROs; the
-    ''' caller closes it.
+    ''' Starts as the seeded user and shows the main window until it lists the export's ROs (or
+    ''' closes); the caller closes it. The export is written with the options given.
     ''' </summary>
-    Private Shared Function StartAndImport(ui As UiDriver, Optional phaseReports As Dictionary(Of String, Byte) = Nothing) As FrmMain
+    Private Shared Function StartAndImport(ui As UiDriver, Optional phaseReports As Dictionary(Of String, Byte) = Nothing, Optional exportOptions As String() = Nothing, Optional messageAnswer As DialogResult = DialogResult.OK, Optional imported As Func(Of Boolean) = Nothing) As FrmMain
         NewWorkstation()
-        WriteExport()
+        WriteExport(If(exportOptions, {}))
         SignInAsSeededUser(ui)
         ui.AnswerMessageBox("Upsert to db", DialogResult.Yes)
         ' The new phases go into the reports given (phase alias -> DisplayDic key), as a user
@@ -35,12 +36,12 @@ Public Class ImportTests
                     UiDriver.Click(f.btnNext)
                 End While
             End Sub)
-        ui.Answer(Of obroRaMsg)(Sub(m) m.DialogResult = DialogResult.OK)
+        ui.Answer(Of obroRaMsg)(Sub(m) m.DialogResult = messageAnswer)
         Assert.Equal(DialogResult.OK, RunStartUp())
         ' The program's own main form: the code reaches it through its default instance.
         Dim main = Global.ProductionReport.My.MyProject.Forms.FrmMain
         main.Show()
-        WaitFor(Function() main.grdMain.Rows.Count > 0)
+        WaitFor(If(imported, Function() main.grdMain.Rows.Count > 0 OrElse Not main.Visible))
         Return main
     End Function
 
@@ -194,6 +195,68 @@ Public Class ImportTests
             Assert.Contains("10201", opened)
         End Using
         Assert.Equal("1", Common.Data.GetSingleValue("SELECT COUNT(*) FROM ROData WHERE ShopID = 1 AND RO = 10201 AND Image IS NOT NULL").Ret)
+    End Sub
+
+    <Fact>
+    Public Sub GridColumnRemovedWidthsSavedAndTotalsHidden()
+        Using ui As New UiDriver, main = StartAndImport(ui)
+            UiDriver.Click(main.btnAll)
+            ui.AnswerMessageBox("Remove Column", DialogResult.Yes)
+            ui.Answer(Of FrmAddRemCol)(Sub(f) UiDriver.Click(f.btnRemove))
+            ' Owner: Mono's grid keeps the display order of the first columns only (see README).
+            UiDriver.CellMouseUp(main.grdMain, "Owner", -1, MouseButtons.Right)
+            Assert.False(main.grdMain.Columns("Owner").Visible)
+            UiDriver.Raise(main.llbSaveCol, "OnLinkClicked", New LinkLabelLinkClickedEventArgs(main.llbSaveCol.Links(0)))
+            main.chkHideTotals.Checked = True
+            UiDriver.MouseUp(main.chkHideTotals)
+            Assert.False(main.lblAmt.Visible)
+        End Using
+        Dim settings = Common.Data.GetSingleRow("SELECT ColumnsAllRO, ColumnWidthsAllRO FROM ProdSettings WHERE ShopID = 1").RetRow
+        Dim columns = CStr(settings("ColumnsAllRO")).Split(","c)
+        Assert.DoesNotContain("Owner", columns)
+        Assert.Equal(columns.Length, CStr(settings("ColumnWidthsAllRO")).Split(","c).Length)
+        Assert.True(CBool(Common.Data.GetSingleValue("SELECT HideTotals FROM UserPrefCrab WHERE UserID = 1").Ret))
+    End Sub
+
+    <Fact>
+    Public Sub NewestExportWinsAndReplacesTheStoredFile()
+        Using ui As New UiDriver, main = StartAndImport(ui)
+        End Using
+        Dim older = WriteExport("--name", "Older")
+        IO.File.SetLastWriteTime(older, Now.AddHours(-2))
+        Using ui As New UiDriver, main = StartAndImport(ui)
+            Assert.Equal(6, GridROs(main).Length)
+        End Using
+        Assert.False(IO.File.Exists(older))
+        Assert.Equal("1", Common.Data.GetSingleValue("SELECT COUNT(*) FROM DataFiles WHERE ShopID = 1").Ret)
+        Assert.True(CDate(Common.Data.GetSingleValue("SELECT FileDate FROM DataFiles WHERE ShopID = 1").Ret) > Now.AddHours(-1))
+    End Sub
+
+    <Fact>
+    Public Sub UnknownLocationOffersANewShopAndImportsNothingWhenDeclined()
+        Using ui As New UiDriver
+            ui.AnswerMessageBox("Create New Shop", DialogResult.No)
+            Using main = StartAndImport(ui, exportOptions:={"--location", "Elm Auto Body - Oak Avenue", "--name", "Oak_Avenue"},
+                                        imported:=Function() ui.Seen.Contains("MessageBox: Shop creation declined"))
+            End Using
+        End Using
+        Assert.Equal("0", Common.Data.GetSingleValue("SELECT COUNT(*) FROM Shops WHERE ShopName = 'Oak Avenue'").Ret)
+        Assert.Equal("0", Common.Data.GetSingleValue("SELECT COUNT(*) FROM DataFiles WHERE DataStr LIKE '%Oak Avenue%'").Ret)
+    End Sub
+
+    <Fact>
+    Public Sub ExpiredTrialClosesTheMainWindow()
+        UseSession()
+        Common.Data.DoCommand($"UPDATE ShopPrograms SET StartDate = {Common.WQ(Today.AddDays(-40))}, ExpireDate = {Common.WQ(Today.AddDays(-1))} WHERE ShopID = 1 AND ProgID = 3")
+        Try
+            ' No to the signup page.
+            Using ui As New UiDriver, main = StartAndImport(ui, messageAnswer:=DialogResult.No)
+                Assert.False(main.Visible)
+                Assert.Contains("obroRaMsg", ui.Seen)
+            End Using
+        Finally
+            Common.Data.DoCommand($"UPDATE ShopPrograms SET ExpireDate = {Common.WQ(Today.AddDays(30))} WHERE ShopID = 1 AND ProgID = 3")
+        End Try
     End Sub
 
     <Fact>

@@ -76,7 +76,8 @@ Public Class UiDriver
         Raise(grid, If(row < 0, "OnColumnHeaderMouseClick", "OnCellMouseUp"), args)
     End Sub
 
-    Private Shared Sub Raise(control As Control, method As String, args As EventArgs)
+    ''' <summary>Runs a control's protected On&lt;Event&gt; method, as the control does for a user.</summary>
+    Public Shared Sub Raise(control As Control, method As String, args As EventArgs)
         control.GetType.GetMethod(method, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance, Nothing, {args.GetType}, Nothing).Invoke(control, {args})
     End Sub
 
