@@ -357,7 +357,7 @@ Partial Public Class FrmMain
                                 ' Margins takes left, right, top, bottom in hundredths of an inch.
                                 ' Each box is converted with CByte, so it must hold a number from
                                 ' 0 to 255; other text throws here, after the dialog has closed.
-                                .Margins = New Printing.Margins(CByte(dlg.tbxTop.Text), CByte(dlg.tbxLeft.Text), CByte(dlg.tbxRight.Text), CByte(dlg.tbxBottom.Text))
+                                .Margins = New Printing.Margins(CByte(dlg.tbxLeft.Text), CByte(dlg.tbxRight.Text), CByte(dlg.tbxTop.Text), CByte(dlg.tbxBottom.Text))
                                 .PrinterSettings.PrinterName = dlg.cbxPrinters.Text
                                 ' The copy count comes from the dialog's oQty, not from any
                                 ' auto-print count.

@@ -240,13 +240,19 @@ namespace VELTELIX.Pdf
                     int next = 0;
                     print.PrintPage += (sender, e) =>
                     {
-                        float y = e.MarginBounds.Top;
+                        // Points, so each line lands where the page laid it out (its output
+                        // area, in inches, and the line pitch).
+                        e.Graphics.PageUnit = GraphicsUnit.Point;
                         if (next < Pages.Count)
-                            foreach (string line in Pages[next].Lines)
+                        {
+                            PdfPage page = Pages[next];
+                            float y = page.Area.Y * 72;
+                            foreach (string line in page.Lines)
                             {
-                                e.Graphics.DrawString(line, font, Brushes.Black, e.MarginBounds.Left, y);
-                                y += font.GetHeight(e.Graphics);
+                                e.Graphics.DrawString(line, font, Brushes.Black, page.Area.X * 72, y);
+                                y += PdfText.LineHeight;
                             }
+                        }
                         next++;
                         e.HasMorePages = next < Pages.Count;
                     };

@@ -19,7 +19,7 @@ Public Class ImportTests
     ''' Starts as the seeded user and shows the main window until it lists the export's ROs (or
     ''' closes); the caller closes it. The export is written with the options given.
     ''' </summary>
-    Private Shared Function StartAndImport(ui As UiDriver, Optional phaseReports As Dictionary(Of String, Byte) = Nothing, Optional exportOptions As String() = Nothing, Optional messageAnswer As DialogResult = DialogResult.OK, Optional imported As Func(Of Boolean) = Nothing) As FrmMain
+    Friend Shared Function StartAndImport(ui As UiDriver, Optional phaseReports As Dictionary(Of String, Byte) = Nothing, Optional exportOptions As String() = Nothing, Optional messageAnswer As DialogResult = DialogResult.OK, Optional imported As Func(Of Boolean) = Nothing) As FrmMain
         NewWorkstation()
         WriteExport(If(exportOptions, {}))
         SignInAsSeededUser(ui)
@@ -45,7 +45,7 @@ Public Class ImportTests
         Return main
     End Function
 
-    Private Shared Sub WaitFor(condition As Func(Of Boolean))
+    Friend Shared Sub WaitFor(condition As Func(Of Boolean))
         Dim until = Now.AddSeconds(60)
         While Not condition() AndAlso Now < until
             Application.DoEvents()
@@ -53,7 +53,7 @@ Public Class ImportTests
         End While
     End Sub
 
-    Private Shared Function GridROs(main As FrmMain) As String()
+    Friend Shared Function GridROs(main As FrmMain) As String()
         Return main.grdMain.Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells("RO Number").Value)).OrderBy(Function(r) r).ToArray
     End Function
 

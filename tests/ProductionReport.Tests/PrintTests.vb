@@ -1,0 +1,54 @@
+''' <summary>
+''' Reports printed from the main window on the CUPS PDF printer that test.sh sets up (each job
+''' lands as a PDF in ~/PDF), and previewed in FrmBrowser.
+''' </summary>
+Public Class PrintTests
+    Private Shared ReadOnly PdfFolder As String = IO.Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.UserProfile), "PDF")
+
+    ''' <summary>The text of the PDFs the printer writes after since, once the first has come.</summary>
+    Friend Shared Function PrintedText(since As Date, Optional count As Integer = 1) As String
+        Dim files As String() = {}
+        ImportTests.WaitFor(Function()
+                                files = If(IO.Directory.Exists(PdfFolder), IO.Directory.GetFiles(PdfFolder, "*.pdf").Where(Function(f) IO.File.GetLastWriteTime(f) >= since).ToArray, {})
+                                Return files.Length >= count
+                            End Function)
+        Threading.Thread.Sleep(500)
+        Return String.Join(vbLf, files.Select(Function(f)
+                                                  Using p = Process.Start(New ProcessStartInfo("pdftotext", $"-layout ""{f}"" -") With {.UseShellExecute = False, .RedirectStandardOutput = True})
+                                                      Return p.StandardOutput.ReadToEnd
+                                                  End Using
+                                              End Function))
+    End Function
+
+    <Fact>
+    Public Sub PrintedReportLandsOnThePrinterWithTheDialogsSettings()
+        Using ui As New UiDriver, main = ImportTests.StartAndImport(ui)
+            UiDriver.Click(main.btnAll)
+            ' Utilities > Printer settings: the PDF printer becomes the program's printer.
+            ui.Answer(Of frmPrintSetup)(Sub(f)
+                                            f.cbxPrinters.Text = "PDF"
+                                            UiDriver.Click(f.btnSave)
+                                        End Sub)
+            main.tsmPrinterSettings.PerformClick()
+            ' Print: landscape, margins left 10, right 20, top 30, bottom 40, two copies.
+            ui.Answer(Of frmPrintSetup)(Sub(f)
+                                            f.rbnLandscape.Checked = True
+                                            f.tbxLeft.Text = "10" : f.tbxRight.Text = "20" : f.tbxTop.Text = "30" : f.tbxBottom.Text = "40"
+                                            UiDriver.Click(f.Button2)
+                                        End Sub)
+            Dim since = Now.AddSeconds(-1)
+            UiDriver.MouseUp(main.btnPrint)
+            Dim text = PrintedText(since)
+            For Each ro In ImportTests.GridROs(main)
+                Assert.Contains(ro, text)
+            Next
+            Assert.Contains("Smith", text)
+        End Using
+        With VELTELIX.Pdf.HtmlToPdf.Options
+            Assert.True(.PageSize.Width > .PageSize.Height)
+            ' Margins left 0.1, right 0.2, top 0.3, bottom 0.4 inch around the output area.
+            Dim area = .OutputArea
+            Assert.Equal({0.1, 0.3, 0.2, 0.4}, {area.Left, area.Top, .PageSize.Width - area.Right, .PageSize.Height - area.Bottom}.Select(Function(v) Math.Round(v, 2)))
+        End With
+    End Sub
+End Class
