@@ -51,4 +51,54 @@ Public Class PrintTests
             Assert.Equal({0.1, 0.3, 0.2, 0.4}, {area.Left, area.Top, .PageSize.Width - area.Right, .PageSize.Height - area.Bottom}.Select(Function(v) Math.Round(v, 2)))
         End With
     End Sub
+
+    <Fact>
+    Public Sub PrintAllPrintsEachListOfTheAutoPrintSetup()
+        Using ui As New UiDriver, main = ImportTests.StartAndImport(ui)
+            ui.Answer(Of frmPrintSetup)(Sub(f)
+                                            f.cbxPrinters.Text = "PDF"
+                                            UiDriver.Click(f.btnSave)
+                                        End Sub)
+            main.tsmPrinterSettings.PerformClick()
+            ui.Answer(Of FrmAutoPrint)(Sub(f) UiDriver.Click(f.btnContinue))
+            Dim since = Now.AddSeconds(-1)
+            UiDriver.Click(main.btnAutoPrint)
+            Dim text = PrintedText(since, 3)
+            For Each title In {"Pre-Production List", "Production List", "Detail List"}
+                Assert.Contains(title, text)
+            Next
+        End Using
+    End Sub
+
+    ''' <summary>The text of the page a browser view shows.</summary>
+    Friend Shared Function PageText(view As VELTELIX.WebBrowser.WebView) As String
+        Return CStr(GetType(VELTELIX.WebBrowser.WebView).GetProperty("Text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(view))
+    End Function
+
+    <Fact>
+    Public Sub PreviewShowsTheReportAndPrintsItFromTheBrowser()
+        Using ui As New UiDriver, main = ImportTests.StartAndImport(ui)
+            ui.Answer(Of frmPrintSetup)(Sub(f)
+                                            f.cbxPrinters.Text = "PDF"
+                                            UiDriver.Click(f.btnSave)
+                                        End Sub)
+            main.tsmPrinterSettings.PerformClick()
+            UiDriver.Click(main.btnPreProd)
+            Dim shown As String = Nothing
+            ui.Answer(Of FrmBrowser)(Sub(f)
+                                         ImportTests.WaitFor(Function() PageText(f.WebView1).Contains("10104"))
+                                         shown = PageText(f.WebView1)
+                                         UiDriver.Click(f.btnPrint)
+                                         UiDriver.Click(f.BtnClose)
+                                     End Sub)
+            Dim since = Now.AddSeconds(-1)
+            UiDriver.MouseUp(main.btnPrint, MouseButtons.Right)
+            Assert.Contains("Pre-Production", shown)
+            Dim text = PrintedText(since)
+            For Each ro In ImportTests.GridROs(main)
+                Assert.Contains(ro, shown)
+                Assert.Contains(ro, text)
+            Next
+        End Using
+    End Sub
 End Class
