@@ -101,4 +101,34 @@ Public Class PrintTests
             Next
         End Using
     End Sub
+
+    <Fact>
+    Public Sub WorkloadPageShowsEachTechsWorkWithTheChosenLayout()
+        Using ui As New UiDriver, main = ImportTests.StartAndImport(ui)
+            ' The workload phases, as the Settings page saves them.
+            Crab.oClsProd.WLBodyPhases = "Body"
+            Crab.oClsProd.WLReassemblyPhases = "Reassembly"
+            ui.Answer(Of FrmWkload)(Sub(f)
+                                        f.rbnTables.Checked = True
+                                        UiDriver.MouseUp(f.rbnTables)
+                                        UiDriver.Click(f.btnOK)
+                                    End Sub)
+            Dim shown As String = Nothing
+            ui.Answer(Of FrmBrowser)(Sub(f)
+                                         ImportTests.WaitFor(Function() PageText(f.WebView1).Contains("Bob Body"))
+                                         shown = PageText(f.WebView1)
+                                         UiDriver.Click(f.BtnClose)
+                                     End Sub)
+            UiDriver.MouseUp(main.btnWorkLoad, MouseButtons.Right)
+            ImportTests.WaitFor(Function() shown IsNot Nothing)
+            For Each part In {"Bob Body", "10101", "10103", "Cal Frame", "10201"}
+                Assert.Contains(part, shown)
+            Next
+            ' 10102 is in paint, a phase of neither list.
+            Assert.DoesNotContain("10102", shown)
+        End Using
+        Dim layout = Common.Data.GetSingleRow("SELECT WkldShowGraph, WkldShowTables FROM UserPrefCrab WHERE UserID = 1").RetRow
+        Assert.False(CBool(layout("WkldShowGraph")))
+        Assert.True(CBool(layout("WkldShowTables")))
+    End Sub
 End Class
