@@ -13,6 +13,10 @@ stop_webapi
 export WEBAPI_RECORD="$ROOT/build/test-webapi.jsonl"
 rm -f "$WEBAPI_RECORD"
 start_webapi "$WEBAPI_RECORD" || exit 1
+# The FTP stand-in, on a fresh folder.
+pkill -f "pyftpdlib -i 127.0.0.1 -p 2121" 2>/dev/null; sleep 0.5
+rm -rf "$ROOT/build/test-ftp"
+start_ftp "$ROOT/build/test-ftp" || exit 1
 build_all || { echo "0 passed, 1 failed"; exit 1; }
 
 RUNNER=$(ls ~/.nuget/packages/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe)

@@ -131,4 +131,20 @@ Public Class PrintTests
         Assert.False(CBool(layout("WkldShowGraph")))
         Assert.True(CBool(layout("WkldShowTables")))
     End Sub
+
+    <Fact>
+    Public Sub WebSaveUploadsTheShopListsToTheFtpServer()
+        Dim uploads = IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "..", "test-ftp", "shoplists", "1")
+        Using ui As New UiDriver, main = ImportTests.StartAndImport(ui)
+            UiDriver.Click(main.btnHTML)
+        End Using
+        Dim page = Function(dept As String, name As String) IO.File.ReadAllText(IO.Path.Combine(uploads, dept, name & ".htm"))
+        For Each ro In {"10101", "10102", "10103", "10104", "10105", "10201"}
+            Assert.Contains(ro, page("shop", "allros"))
+        Next
+        Assert.Contains("10102", page("writer", "annwriter"))
+        Assert.DoesNotContain("10103", page("writer", "annwriter"))
+        Assert.Contains("10103", page("tech", "bobbody"))
+        Assert.Contains("Writer List for Ann Writer", page("shop", "allreports"))
+    End Sub
 End Class
