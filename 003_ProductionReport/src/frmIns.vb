@@ -248,4 +248,14 @@ Public Class frmIns
             Next
         End If
     End Sub
+    Private Sub BtnPrint_Click(sender As Object, e As EventArgs) Handles btnPrint.Click
+        ' The buttons are hidden so they don't appear in the printed image of the form.
+        btnClose.Visible = False
+        btnPrint.Visible = False
+
+        PrintForm1.Print()
+        btnClose.Visible = True
+        btnPrint.Visible = True
+    End Sub
+
 End Class

@@ -59,6 +59,9 @@ Public Class ImportTests
 
     <Fact>
     Public Sub ExportInDocumentsFillsTheGridAndStartsTheTrial()
+        ' The shop has not run the program before.
+        UseSession()
+        Common.Data.DoCommand("DELETE FROM ShopPrograms WHERE ShopID = 1 AND ProgID = 3")
         Using ui As New UiDriver, main = StartAndImport(ui)
             Assert.Equal({"10101", "10102", "10103", "10104", "10105", "10201"}, GridROs(main))
             Assert.Contains("obroRaMsg", ui.Seen)
@@ -108,7 +111,7 @@ Public Class ImportTests
         End Using
     End Sub
 
-    Private Shared Function RowOf(main As FrmMain, ro As String) As Integer
+    Friend Shared Function RowOf(main As FrmMain, ro As String) As Integer
         Return main.grdMain.Rows.Cast(Of DataGridViewRow).Single(Function(r) CStr(r.Cells("RO Number").Value) = ro).Index
     End Function
 

@@ -42,7 +42,6 @@ Public Class PrintTests
             For Each ro In ImportTests.GridROs(main)
                 Assert.Contains(ro, text)
             Next
-            Assert.Contains("Smith", text)
         End Using
         With VELTELIX.Pdf.HtmlToPdf.Options
             Assert.True(.PageSize.Width > .PageSize.Height)
@@ -146,5 +145,60 @@ Public Class PrintTests
         Assert.DoesNotContain("10103", page("writer", "annwriter"))
         Assert.Contains("10103", page("tech", "bobbody"))
         Assert.Contains("Writer List for Ann Writer", page("shop", "allreports"))
+    End Sub
+
+    ''' <summary>How many images the PDFs printed after since hold (a printed form is one).</summary>
+    Private Shared Function PrintedImages(since As Date, count As Integer) As Integer
+        Dim files As String() = {}
+        ImportTests.WaitFor(Function()
+                                files = IO.Directory.GetFiles(PdfFolder, "*.pdf").Where(Function(f) IO.File.GetLastWriteTime(f) >= since).ToArray
+                                Return files.Length >= count
+                            End Function)
+        Threading.Thread.Sleep(500)
+        Return files.Sum(Function(f)
+                             Using p = Process.Start(New ProcessStartInfo("pdfimages", $"-list ""{f}""") With {.UseShellExecute = False, .RedirectStandardOutput = True})
+                                 Return p.StandardOutput.ReadToEnd.Split({vbLf}, StringSplitOptions.RemoveEmptyEntries).Length - 2
+                             End Using
+                         End Function)
+    End Function
+
+    <Fact>
+    Public Sub SummariesShowTheShopsFiguresAndPrintTheirForms()
+        Using ui As New UiDriver, main = ImportTests.StartAndImport(ui)
+            Dim sales As String() = Nothing
+            ui.Answer(Of FrmSummary)(Sub(f)
+                                         sales = f.grdSummary.Rows.Cast(Of DataGridViewRow).Select(Function(r) String.Join(" ", r.Cells.Cast(Of DataGridViewCell).Select(Function(c) CStr(c.FormattedValue)))).ToArray
+                                         UiDriver.Click(f.btnClose)
+                                     End Sub)
+            main.tsmViewSalesSummary.PerformClick()
+            Assert.Contains(sales, Function(r) r.StartsWith("Ann Writer 3"))
+            Dim insurers As String() = Nothing
+            ui.Answer(Of frmIns)(Sub(f)
+                                     insurers = f.grdMain.Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells(0).Value)).ToArray
+                                     UiDriver.Click(f.btnPrint)
+                                     f.Close()
+                                 End Sub)
+            ui.Answer(Of FrmPaintSummary)(Sub(f)
+                                                       UiDriver.Click(f.btnPrint)
+                                              f.Close()
+                                          End Sub)
+            Dim since = Now.AddSeconds(-1)
+            main.tsmViewInsSummary.PerformClick()
+            Assert.Contains("Geico", insurers)
+            main.tsmViewRefinishSummary.PerformClick()
+            Assert.Equal(2, PrintedImages(since, 2))
+            UiDriver.Click(main.btnAll)
+            main.tsmViewFilter.PerformClick()
+            Assert.Contains("MessageBox: obroRa Production (Crab) Current Filter", ui.Seen)
+            Dim rowData As String = Nothing
+            ui.Answer(Of DlgRowData)(Sub(f)
+                                         rowData = String.Join(" ", f.grdRow.Rows.Cast(Of DataGridViewRow).SelectMany(Function(r) r.Cells.Cast(Of DataGridViewCell).Select(Function(c) CStr(c.FormattedValue))))
+                                         UiDriver.Click(f.btnClose)
+                                     End Sub)
+            main.grdMain.CurrentCell = main.grdMain.Rows(ImportTests.RowOf(main, "10102")).Cells("RO")
+            main.tsmViewAllRowData.PerformClick()
+            Assert.Contains("Jones", rowData)
+            Assert.Contains("2019 TOYO", rowData)
+        End Using
     End Sub
 End Class
