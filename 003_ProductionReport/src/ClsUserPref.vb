@@ -88,9 +88,12 @@ Public Class ClsUserPref
         If Not IsDBNull(dr("MonikerHeight")) Then oMonikerHeight = dr("MonikerHeight")
         If Not IsDBNull(dr("MonikerWidth")) Then oMonikerWidth = dr("MonikerWidth")
         oProgNote = dr("ProgNote").ToString()
-        ' This is assigned to the field, not the property, so ShopsList and MultiShop are not
-        ' rebuilt from it and no UPDATE is sent.
+        ' This is assigned to the field, not the property, so no UPDATE is sent; ShopsList and
+        ' MultiShop are built from it as the property does.
         If Not IsDBNull(dr("Shops")) Then oShops = dr("Shops").ToString()
+        ShopsList.Clear()
+        If Not String.IsNullOrEmpty(oShops) Then ShopsList.AddRange(oShops.Split(",").Select(Function(s) Short.Parse(s.Trim)))
+        MultiShop = ShopsList.Count > 1
         oReadXLOnly = GetBool(dr("ReadXLOnly"), False)
         oUseDateTime = GetBool(dr("UseDateTime"), False)
         oUseTimesComp = GetBool(dr("UseTimesComp"), False)

@@ -96,7 +96,7 @@ Partial Public Class FrmOptions
             MsgBox("Sublet setting for this shop does not exist.")
         Else
             oCopySublet = New ClsSublet(ret.RetRow)
-            For ix As Short = 0 To oClsSublet.CodeTitlesDic.Count - 1
+            For ix As Short = 0 To oCopySublet.CodeTitlesDic.Count - 1
                 ' Button row ix shows the source's ix-th title. Its Tag holds that title's code,
                 ' which BtnSubs_Click uses as the column name.
                 tlpCopySublet.GetControlFromPosition(0, ix).Text = CStr(oCopySublet.CodeTitlesDic.Values(ix))

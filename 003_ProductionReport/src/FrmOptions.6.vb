@@ -490,7 +490,7 @@ Partial Public Class FrmOptions
                             .PhaseSort.Clear()
                             ret = Data.DoCommand("UPDATE ProdSettings SET Phasesort" & .DBName & " = NULL WHERE ShopID = " & oClsShop.ID)
                         Else
-                            ret = Data.DoCommand("UPDATE ProdSettings SET PhaseSort" & .DBName & " = " & WQ(.PhaseSort) & " WHERE ShopID = " & oClsShop.ID)
+                            ret = Data.DoCommand("UPDATE ProdSettings SET PhaseSort" & .DBName & " = " & WQ(String.Join(",", .PhaseSort.Keys)) & " WHERE ShopID = " & oClsShop.ID)
                         End If
                     End If
                 End If

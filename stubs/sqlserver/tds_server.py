@@ -261,11 +261,6 @@ def read_type_info(buf, pos):
         pos += 4
         if kind != 0x22:
             pos += 5
-        count = buf[pos]
-        pos += 1
-        for _ in range(count):
-            n = struct.unpack_from('<H', buf, pos)[0]
-            pos += 2 + 2 * n
     else:
         raise engine.SqlError('Parameter type 0x%02X is not supported by this server.' % kind)
     return info, pos
@@ -304,13 +299,11 @@ def read_value(info, buf, pos):
             return bytes(raw), pos
         return raw.decode('utf-16-le') if kind in (0xE7, 0xEF) else raw.decode('latin-1'), pos
     if kind in (0x63, 0x23, 0x22):
-        n = buf[pos]
-        pos += 1
-        if n == 0:
-            return None, pos
-        pos += n + 8  # text pointer and timestamp
+        # In an RPC call these come as a 4-byte length (0xFFFFFFFF for NULL) and the data.
         size = struct.unpack_from('<I', buf, pos)[0]
         pos += 4
+        if size == 0xFFFFFFFF:
+            return None, pos
         raw = buf[pos:pos + size]
         pos += size
         return (raw.decode('utf-16-le') if kind == 0x63 else raw.decode('latin-1') if kind == 0x23 else bytes(raw)), pos

@@ -19,6 +19,13 @@ Public Class UiDriver
         captionAnswers(caption) = result
     End Sub
 
+    Private ReadOnly inputAnswers As New Dictionary(Of String, Queue(Of String))
+
+    ''' <summary>Types the texts, one per InputBox with this title, in turn, and clicks OK.</summary>
+    Public Sub AnswerInputBox(title As String, ParamArray texts As String())
+        inputAnswers(title) = New Queue(Of String)(texts)
+    End Sub
+
     Public Sub New()
         Timer.Start()
     End Sub
@@ -38,7 +45,21 @@ Public Class UiDriver
                 ' Posted, so that the dialogs the answer opens are answered too: this tick has
                 ' returned by the time they run their own message loops.
                 Dim answer = answers(name)
-                f.BeginInvoke(Sub() answer(f))
+                f.BeginInvoke(Sub()
+                                  Try
+                                      answer(f)
+                                  Catch ex As Exception
+                                      ' The dialog is closed, so the test fails instead of waiting.
+                                      Seen.Add("Failed: " & name & " " & ex.ToString)
+                                      f.Close()
+                                  End Try
+                              End Sub)
+            ElseIf name = "Form" AndAlso inputAnswers.ContainsKey(f.Text) AndAlso inputAnswers(f.Text).Count > 0 Then
+                ' Mono's InputBox: a plain form with one text box.
+                handled.Add(f)
+                Seen.Add("InputBox: " & f.Text)
+                f.Controls.OfType(Of TextBox).Single.Text = inputAnswers(f.Text).Dequeue
+                f.DialogResult = DialogResult.OK
             ElseIf f.Modal AndAlso name <> "MessageBoxForm" Then
                 ' A dialog no answer expects is cancelled, so the test fails instead of waiting.
                 handled.Add(f)
