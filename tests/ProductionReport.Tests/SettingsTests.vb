@@ -135,4 +135,21 @@ Public Class SettingsTests
             Common.Data.DoCommand("UPDATE UserPrefCrab SET Shops = NULL WHERE UserID = 1")
         End Try
     End Sub
+
+    <Fact>
+    Public Sub EveryPageOfTheUserAndShopSectionsOpens()
+        Using ui As New UiDriver, main = ImportTests.StartAndImport(ui)
+            Dim opened As New List(Of String)
+            OnSettingsPage(ui, main, "18", Sub(f)
+                                               For Each node In AllNodes(f.tvwOptions.Nodes).Where(Function(n) n.Parent IsNot Nothing AndAlso {"User Settings", "Shop Settings"}.Contains(n.Parent.Text)).ToList
+                                                   f.tvwOptions.SelectedNode = node
+                                                   Application.DoEvents()
+                                                   opened.Add(node.Text)
+                                               Next
+                                           End Sub)
+            Assert.Equal(16, opened.Count)
+            ' No page's loader raised an error or a message.
+            Assert.Equal("FrmLogin", ui.Seen.Last)
+        End Using
+    End Sub
 End Class
