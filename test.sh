@@ -17,6 +17,10 @@ start_webapi "$WEBAPI_RECORD" || exit 1
 pkill -f "pyftpdlib -i 127.0.0.1 -p 2121" 2>/dev/null; sleep 0.5
 rm -rf "$ROOT/build/test-ftp"
 start_ftp "$ROOT/build/test-ftp" || exit 1
+# The SMTP sink, on a fresh folder.
+pkill -f "stubs/smtp/smtp_sink.py" 2>/dev/null; sleep 0.5
+rm -rf "$ROOT/build/test-mail"
+start_smtp "$ROOT/build/test-mail" || exit 1
 build_all || { echo "0 passed, 1 failed"; exit 1; }
 
 RUNNER=$(ls ~/.nuget/packages/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe)

@@ -52,7 +52,7 @@ start_smtp() {
 start_ftp() {
   port_open 2121 && return 0
   # The server's folders the program uploads into.
-  mkdir -p "$1/shoplists" "$1/textimages"
+  mkdir -p "$1/shoplists" "$1/textimages" "$1/textfile"
   /usr/bin/python3 -m pyftpdlib -i 127.0.0.1 -p 2121 -w -d "$1" -u crab -P crab-ftp > "$ROOT/build/ftp.log" 2>&1 &
   wait_port 2121 "$ROOT/build/ftp.log"
 }

@@ -92,6 +92,11 @@ Module Errors
     ''' Returns True when the row was written or the user is admin (shown, not logged). Returns
     ''' False when the insert fails or anything throws.
     ''' </summary>
+    ''' <summary>The form the target calculator and FrmShop call: the error's message goes after the error, and support is texted.</summary>
+    Public Function AddErrorLogString(ByVal oLocation As String, ByVal oErr As String, ByVal oMessage As String, ByVal oStack As String) As Boolean
+        Return AddErrorLogString(oLocation, oErr & vbCrLf & oMessage, True, oStack)
+    End Function
+
     Public Function AddErrorLogString(ByVal oLocation As String, ByVal oErr As String, ByVal oSendText As Boolean, Optional ByVal oStack As String = "") As Boolean
         ' Shown to every user, admin or not, before logging goes ahead.
         If oErr = "Out of memory." Then

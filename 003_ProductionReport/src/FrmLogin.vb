@@ -106,6 +106,7 @@ Public Class FrmLogin
                         .ShowUI = False,
                         .SendBCCCopy = False
                     }
+                    oClsEmail.ToList.Add(oClsShop.ContactEmail)
 
                     'send email
                     SendSystemEmail(oClsEmail)

@@ -369,7 +369,7 @@ Partial Public Class FrmTarget
         Catch Ex As Exception
             ' If an exception is thrown before tbxNote or tbxMessage is assigned, that box keeps
             ' its previous text.
-            AddErrorLogString("TDC/Buildnote", Ex.Message, CBool(oStrb.ToString), "")
+            AddErrorLogString("TDC/Buildnote", Ex.Message, oStrb.ToString, "")
         Finally
         End Try
     End Sub

@@ -1,0 +1,90 @@
+''' <summary>
+''' Messages to support and others, from the main window, reaching the stand-ins test.sh starts:
+''' texts at the web-API stand-in (its record in WEBAPI_RECORD), mail at the SMTP sink
+''' (build/test-mail), uploads at the FTP stand-in (build/test-ftp).
+''' </summary>
+Public Class MessagesTests
+    Private Shared ReadOnly MailFolder As String = IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "..", "test-mail")
+
+    Private Shared Function TextsSent() As String()
+        Return IO.File.ReadAllLines(Environment.GetEnvironmentVariable("WEBAPI_RECORD")).Where(Function(r) r.Contains("api.twilio.com")).ToArray
+    End Function
+
+    ''' <summary>The messages the SMTP sink received after since, once the first has come.</summary>
+    Private Shared Function MailSent(since As Date) As String()
+        Dim mail As String() = {}
+        ImportTests.WaitFor(Function()
+                                mail = If(IO.Directory.Exists(MailFolder), IO.Directory.GetFiles(MailFolder, "*.eml").Where(Function(f) IO.File.GetLastWriteTime(f) >= since).Select(Function(f) IO.File.ReadAllText(f)).ToArray, {})
+                                Return mail.Length > 0
+                            End Function)
+        Return mail
+    End Function
+
+    <Fact>
+    Public Sub TextMessageToSupportIsSentThroughTwilio()
+        Using ui As New UiDriver, main = ImportTests.StartAndImport(ui)
+            ui.AnswerInputBox("Text to Support", "The printer is jammed")
+            main.tsmSendTextMessageToSupport.PerformClick()
+        End Using
+        Assert.Contains(TextsSent(), Function(r) r.Contains("The printer is jammed"))
+    End Sub
+
+    <Fact>
+    Public Sub EmailToSupportReachesTheMailServer()
+        Dim since = Now.AddSeconds(-1)
+        Using ui As New UiDriver, main = ImportTests.StartAndImport(ui)
+            ui.Answer(Of FrmEmail)(Sub(f)
+                                       f.tbxBody.Text = "The grid shows no totals"
+                                       UiDriver.Click(f.btnOK)
+                                   End Sub)
+            main.tsmSendEmailToSupport.PerformClick()
+        End Using
+        Dim mail = MailSent(since).Single
+        Assert.Contains("support@helpdesk.example", mail)
+        Assert.Contains("The grid shows no totals", mail)
+    End Sub
+
+    <Fact>
+    Public Sub ForgottenShopPasswordIsMailedToTheShopContact()
+        Dim since = Now.AddSeconds(-1)
+        Using ui As New UiDriver, main = ImportTests.StartAndImport(ui)
+            ui.Answer(Of FrmLogin)(Sub(f)
+                                       UiDriver.Raise(f.llbSendPassword, "OnLinkClicked", New LinkLabelLinkClickedEventArgs(f.llbSendPassword.Links(0)))
+                                       UiDriver.Click(f.Cancel)
+                                   End Sub)
+            ui.Answer(Of FrmOptions)(Sub(f)
+                                         f.tvwOptions.Nodes.Cast(Of TreeNode).Single(Function(n) n.Text = "Shop Settings").Expand()
+                                         f.Close()
+                                     End Sub)
+            main.tsmSetUp.PerformClick()
+        End Using
+        Dim mail = MailSent(since).Single
+        Assert.Contains("To: pat.tester@example.com", mail)
+        Assert.Contains("shop", mail.Substring(mail.IndexOf("Your password on file is:")))
+    End Sub
+
+    <Fact>
+    Public Sub ErrorReportsWriteTheirRowsAndTextSupport()
+        Using ui As New UiDriver, main = ImportTests.StartAndImport(ui)
+            Assert.True(Errors.AddErrorLogString("FrmShop/Verify/check for completion", "Error verifying shop info", "Object reference not set", ""))
+            Dim failed = Common.Data.GetSingleValue("SELECT Nothing FROM NoSuchTable")
+            Errors.SendSQLError("Load the nothing list", failed, True, False)
+        End Using
+        Assert.Equal("1", Common.Data.GetSingleValue("SELECT COUNT(*) FROM ErrorLog WHERE Location = 'FrmShop/Verify/check for completion' AND [Error] LIKE '%Object reference not set%'").Ret.ToString)
+        Assert.Equal("1", Common.Data.GetSingleValue("SELECT COUNT(*) FROM SQLErrorLog WHERE Location = 'Load the nothing list' AND Query = 'SELECT Nothing FROM NoSuchTable'").Ret.ToString)
+        Assert.Contains(TextsSent(), Function(r) r.Contains("FrmShop/Verify/check for completion"))
+        Assert.Contains(TextsSent(), Function(r) r.Contains("Load the nothing list"))
+    End Sub
+
+    <Fact>
+    Public Sub FailedUploadStopsTheText()
+        Using ui As New UiDriver, main = ImportTests.StartAndImport(ui)
+            Dim before = TextsSent().Length
+            Dim text As New ClsEmail With {.Body = "With a file that is not there"}
+            text.AttList.Add(IO.Path.Combine(Environment.GetEnvironmentVariable("Temp"), "missing.png"))
+            ui.MessageBoxAnswer = DialogResult.OK
+            Assert.False(Email.TextSupport(text))
+            Assert.Equal(before, TextsSent().Length)
+        End Using
+    End Sub
+End Class
