@@ -2,7 +2,8 @@
 # printer. Debian packages are installed only when missing.
 PACKAGES="mono-runtime mono-devel libmono-system-windows-forms4.0-cil libmono-system-data4.0-cil
   libmono-system-web4.0-cil libmono-system-net-http4.0-cil libgdiplus xvfb xauth fonts-dejavu-core
-  cups cups-bsd cups-client printer-driver-cups-pdf poppler-utils python3-pyftpdlib ca-certificates-mono openssl"
+  cups cups-bsd cups-client printer-driver-cups-pdf poppler-utils python3-pyftpdlib ca-certificates-mono openssl
+  gcc libc6-dev libx11-dev"
 
 install_missing() {
   local missing=""

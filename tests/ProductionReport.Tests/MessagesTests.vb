@@ -87,4 +87,17 @@ Public Class MessagesTests
             Assert.Equal(before, TextsSent().Length)
         End Using
     End Sub
+
+    <Fact>
+    Public Sub ScreenShotIsUploadedAndItsLinkTexted()
+        Dim uploads = IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "..", "test-ftp", "textimages")
+        Using ui As New UiDriver, main = ImportTests.StartAndImport(ui)
+            main.SendScreenShotToSupportToolStripMenuItem.PerformClick()
+        End Using
+        Dim shot = IO.Directory.GetFiles(uploads, "*.png").Single
+        Using picture As New Bitmap(shot)
+            Assert.Equal(Screen.PrimaryScreen.Bounds.Size, picture.Size)
+        End Using
+        Assert.Contains(TextsSent(), Function(r) r.Contains("textimages/" & IO.Path.GetFileName(shot)))
+    End Sub
 End Class
