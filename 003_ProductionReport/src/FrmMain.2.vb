@@ -150,8 +150,8 @@ Partial Public Class FrmMain
             If Not String.IsNullOrWhiteSpace(Crab.oInstShops) Then
                 ' Each entry must parse as a Short. A non-numeric entry or one outside
                 ' -32768..32767 throws, the catch reports it, and the function returns False.
-                ' Entries are appended, so a duplicate such as "5,5" still counts as two.
-                Crab.oClsUserPref.ShopsList.AddRange(If(Crab.oInstShops?.Split(","c)?.Select(Function(s As String) Short.Parse(s.Trim())), New Short() {}))
+                ' Only shops not already on the user's saved list are added.
+                Crab.oClsUserPref.ShopsList.AddRange(If(Crab.oInstShops?.Split(","c)?.Select(Function(s As String) Short.Parse(s.Trim())), New Short() {}).Except(Crab.oClsUserPref.ShopsList).ToList)
             End If
             Crab.oClsUserPref.MultiShop = Crab.oClsUserPref.ShopsList.Count > 1
             ' With no shop list the query looks up ID 90000 instead, while ShopsList stays empty.

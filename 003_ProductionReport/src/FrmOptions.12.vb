@@ -531,6 +531,8 @@ Partial Public Class FrmOptions
     End Sub
 
     Private Sub ChkActiveCopy_CheckedChanged(sender As Object, e As EventArgs) Handles chkActiveCopy.CheckedChanged
+        ' The designer sets Checked while the form is built, before the company list exists.
+        If Not Visible Then Exit Sub
         LoadCopyFromCompanies()
     End Sub
 #End Region

@@ -100,4 +100,23 @@ Public Class MessagesTests
         End Using
         Assert.Contains(TextsSent(), Function(r) r.Contains("textimages/" & IO.Path.GetFileName(shot)))
     End Sub
+
+    <Fact>
+    Public Sub NewUsersVCardIsUploadedAndTextedOnce()
+        UseSession()
+        Common.Data.DoCommand("UPDATE UserPrefCrab SET Shops = '1' WHERE UserID = 1")
+        Common.Data.DoCommand("UPDATE Users SET VcardSent = 0 WHERE ID = 1")
+        Try
+            Using ui As New UiDriver, main = ImportTests.StartAndImport(ui)
+            End Using
+        Finally
+            Common.Data.DoCommand("UPDATE UserPrefCrab SET Shops = NULL WHERE UserID = 1")
+        End Try
+        Dim uploads = IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "..", "test-ftp", "textimages")
+        Dim card = IO.File.ReadAllText(IO.Directory.GetFiles(uploads, "*.vcf").OrderBy(Function(f) IO.File.GetLastWriteTime(f)).Last)
+        Assert.Contains("FN:Pat Tester", card)
+        Assert.Contains("EMAIL;WORK:pat.tester@example.com", card)
+        Assert.Contains(TextsSent(), Function(r) r.Contains("New user VCard"))
+        Assert.True(CBool(Common.Data.GetSingleValue("SELECT VcardSent FROM Users WHERE ID = 1").Ret))
+    End Sub
 End Class
