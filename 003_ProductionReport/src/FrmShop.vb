@@ -258,7 +258,7 @@ Public Class FrmShop
             oStrings.Add("[BillingPhone] = " & If(String.IsNullOrEmpty(mtbBillingPhone.Text), "NULL", WQ(mtbBillingPhone.Text)))
             If Not String.IsNullOrWhiteSpace(oClsShop.CCCLocation) Then oStrings.Add("[CCCLocation] = " & WQ(oClsShop.CCCLocation))
 
-            If oClsShop Is Nothing Then
+            If Not IsNumeric(oClsShop.ID) Then
                 If IsNumeric(oClsUser.CompanyID) Then oStrings.Add("[CompanyID] = " & oClsUser.CompanyID)
                 oStrings.Add("[RandomNumber] = " & CreateRandom)
                 oStrings.Add("[StartDate] = " & WQ(Today))
@@ -279,6 +279,7 @@ Public Class FrmShop
                     If ret.ErrorFound = True Then
                         MsgBox("Error creating new shop: " & ret.ErrorInfo & vbCrLf & vbCrLf & "Contact supported at (555) 555-0100 for help.", vbOKOnly, "Create New Shop Error")
                     Else
+                        oClsShop = New ClsShop(oInstShopID)
                         MsgBox("New shop created successfully!", vbOKOnly, "Create New Shop")
                         Me.DialogResult = DialogResult.OK
                         Me.Close()

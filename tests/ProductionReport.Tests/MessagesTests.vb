@@ -119,4 +119,31 @@ Public Class MessagesTests
         Assert.Contains(TextsSent(), Function(r) r.Contains("New user VCard"))
         Assert.True(CBool(Common.Data.GetSingleValue("SELECT VcardSent FROM Users WHERE ID = 1").Ret))
     End Sub
+
+    <Fact>
+    Public Sub UnknownShopIsLookedUpInPlacesAndCreated()
+        Dim found As String = Nothing
+        Using ui As New UiDriver
+            ui.AnswerMessageBox("Create New Shop", DialogResult.Yes)
+            ui.AnswerMessageBox("Create Contact", DialogResult.No)
+            ' The user makes themself the shop's contact and gives their title.
+            ui.Answer(Of FrmShop)(Sub(f)
+                                      found = f.tbxAddress.Text
+                                      UiDriver.Click(f.btnUser)
+                                      f.tbxTitle.Text = "Owner"
+                                      UiDriver.Click(f.btnContinue)
+                                      If f.Visible Then f.Close()
+                                  End Sub)
+            ' Until the shop is created ("New shop created successfully!").
+            Using main = ImportTests.StartAndImport(ui, exportOptions:={"--location", "Lakeside Auto Body", "--name", "Lakeside"},
+                                                    imported:=Function() ui.Seen.Where(Function(x) x = "MessageBox: Create New Shop").Count = 2)
+            End Using
+        End Using
+        Assert.Equal("2200 Lake Shore Drive", found)
+        Dim shop = Common.Data.GetSingleRow("SELECT * FROM Shops WHERE CCCLocation = 'Locations: Lakeside Auto Body'").RetRow
+        Assert.Equal("Springfield", shop("City"))
+        Assert.True(CBool(shop("Active")))
+        Assert.True(IsDate(shop("StartDate")))
+        Assert.Contains(IO.File.ReadAllLines(Environment.GetEnvironmentVariable("WEBAPI_RECORD")), Function(r) r.Contains("maps.googleapis.com") AndAlso r.Contains("Lakeside"))
+    End Sub
 End Class
