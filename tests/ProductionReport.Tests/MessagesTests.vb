@@ -146,4 +146,14 @@ Public Class MessagesTests
         Assert.True(IsDate(shop("StartDate")))
         Assert.Contains(IO.File.ReadAllLines(Environment.GetEnvironmentVariable("WEBAPI_RECORD")), Function(r) r.Contains("maps.googleapis.com") AndAlso r.Contains("Lakeside"))
     End Sub
+
+    <Fact>
+    Public Sub SpeedTestOpensTheBrowserOnTheSpeedTestPage()
+        Dim opened = Environment.GetEnvironmentVariable("DESKTOP_OPEN_LOG")
+        Using ui As New UiDriver, main = ImportTests.StartAndImport(ui)
+            main.tsmInternetSpeedTest.PerformClick()
+        End Using
+        ImportTests.WaitFor(Function() IO.File.Exists(opened) AndAlso IO.File.ReadAllText(opened).Contains("iexplore.exe https://www.speedtest.net/"))
+        Assert.Contains("iexplore.exe https://www.speedtest.net/", IO.File.ReadAllText(opened))
+    End Sub
 End Class
