@@ -36,5 +36,8 @@ for dll in build/*.Tests/*.Tests.dll; do
   passed=$((passed + total - bad)); failed=$((failed + bad))
 done
 stop_sql_server
+# The test FTP and SMTP stand-ins go too, so start.sh starts its own on its folders.
+pkill -f "pyftpdlib -i 127.0.0.1 -p 2121" 2>/dev/null
+pkill -f "stubs/smtp/smtp_sink.py" 2>/dev/null
 echo "$passed passed, $failed failed"
 [ "$failed" -eq 0 ] && [ "$passed" -gt 0 ]
