@@ -156,4 +156,21 @@ Public Class MessagesTests
         ImportTests.WaitFor(Function() IO.File.Exists(opened) AndAlso IO.File.ReadAllText(opened).Contains("iexplore.exe https://www.speedtest.net/"))
         Assert.Contains("iexplore.exe https://www.speedtest.net/", IO.File.ReadAllText(opened))
     End Sub
+
+    <Fact>
+    Public Sub WebPageLinkIsTextedToTheNumberGiven()
+        Using ui As New UiDriver, main = ImportTests.StartAndImport(ui)
+            UiDriver.Click(main.btnHTML)
+            ui.Answer(Of FrmWebLinks)(Sub(f)
+                                          UiDriver.Click(f.TlpLinks.Controls.OfType(Of Button).First(Function(b) CStr(b.Tag).EndsWith("/writer/annwriter.htm")))
+                                          f.Close()
+                                      End Sub)
+            ui.Answer(Of DlgTextTo)(Sub(d)
+                                        d.mtbTextNo.Text = "2175550123"
+                                        UiDriver.Click(d.btnOK)
+                                    End Sub)
+            main.SendWebPageLinkViaTextToolStripMenuItem1.PerformClick()
+        End Using
+        Assert.Contains(TextsSent(), Function(r) r.Contains("""To"": ""+12175550123""") AndAlso r.Contains("/shoplists/1/writer/annwriter.htm"))
+    End Sub
 End Class
