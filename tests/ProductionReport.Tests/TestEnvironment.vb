@@ -35,6 +35,7 @@ Public Module TestEnvironment
             If TypeOf value Is IDictionary Then DirectCast(value, IDictionary).Clear()
             If TypeOf value Is IList Then DirectCast(value, IList).Clear()
         Next
+        Common.IPListDic.Clear()
         Crab.oDt = New DataTable
         Common.oClsShop = Nothing : Common.oClsCo = Nothing : Common.oClsShopProg = Nothing : Common.oShopsDT = Nothing
         Crab.oClsProd = Nothing : Crab.oClsSublet = Nothing : Crab.oClsUser = Nothing : Crab.oClsUserPref = Nothing
