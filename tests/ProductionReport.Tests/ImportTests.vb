@@ -40,6 +40,9 @@ Public Class ImportTests
         Assert.Equal(DialogResult.OK, RunStartUp())
         ' The program's own main form: the code reaches it through its default instance.
         Dim main = Global.ProductionReport.My.MyProject.Forms.FrmMain
+        ' Mono's editable combo box can loop for ever in its text box while the window is disposed
+        ' (TextBoxBase.CaretMoved); the tests never type a location, so the list style is used.
+        main.cbxLocations.DropDownStyle = ComboBoxStyle.DropDownList
         main.Show()
         WaitFor(If(imported, Function() main.grdMain.Rows.Count > 0 OrElse Not main.Visible))
         Return main
