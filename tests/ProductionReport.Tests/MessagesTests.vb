@@ -12,12 +12,7 @@ Public Class MessagesTests
 
     ''' <summary>The messages the SMTP sink received after since, once the first has come.</summary>
     Private Shared Function MailSent(since As Date) As String()
-        Dim mail As String() = {}
-        ImportTests.WaitFor(Function()
-                                mail = If(IO.Directory.Exists(MailFolder), IO.Directory.GetFiles(MailFolder, "*.eml").Where(Function(f) IO.File.GetLastWriteTime(f) >= since).Select(Function(f) IO.File.ReadAllText(f)).ToArray, {})
-                                Return mail.Length > 0
-                            End Function)
-        Return mail
+        Return PrintTests.FilesWrittenSince(MailFolder, "*.eml", since).Select(Function(f) IO.File.ReadAllText(f)).ToArray
     End Function
 
     <Fact>

@@ -5,31 +5,49 @@
 Public Class PrintTests
     Private Shared ReadOnly PdfFolder As String = IO.Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.UserProfile), "PDF")
 
-    ''' <summary>The text of the PDFs the printer writes after since, once the first has come.</summary>
-    Friend Shared Function PrintedText(since As Date, Optional count As Integer = 1) As String
+    ''' <summary>The files of folder matching pattern written after since, once count of them have come.</summary>
+    Friend Shared Function FilesWrittenSince(folder As String, pattern As String, since As Date, Optional count As Integer = 1) As String()
         Dim files As String() = {}
         ImportTests.WaitFor(Function()
-                                files = If(IO.Directory.Exists(PdfFolder), IO.Directory.GetFiles(PdfFolder, "*.pdf").Where(Function(f) IO.File.GetLastWriteTime(f) >= since).ToArray, {})
+                                files = If(IO.Directory.Exists(folder), IO.Directory.GetFiles(folder, pattern).Where(Function(f) IO.File.GetLastWriteTime(f) >= since).ToArray, {})
                                 Return files.Length >= count
                             End Function)
-        Threading.Thread.Sleep(500)
-        Return String.Join(vbLf, files.Select(Function(f)
-                                                  Using p = Process.Start(New ProcessStartInfo("pdftotext", $"-layout ""{f}"" -") With {.UseShellExecute = False, .RedirectStandardOutput = True})
-                                                      Return p.StandardOutput.ReadToEnd
-                                                  End Using
-                                              End Function))
+        Return files
     End Function
+
+    ''' <summary>What a program prints on its standard output.</summary>
+    Private Shared Function Output(program As String, arguments As String) As String
+        Using p = Process.Start(New ProcessStartInfo(program, arguments) With {.UseShellExecute = False, .RedirectStandardOutput = True})
+            Return p.StandardOutput.ReadToEnd
+        End Using
+    End Function
+
+    ''' <summary>The PDFs the printer writes after since, once count of them have come and been finished.</summary>
+    Private Shared Function PrintedSince(since As Date, count As Integer) As String()
+        Dim files = FilesWrittenSince(PdfFolder, "*.pdf", since, count)
+        Threading.Thread.Sleep(500)
+        Return files
+    End Function
+
+    ''' <summary>The text of the PDFs the printer writes after since, once the first has come.</summary>
+    Friend Shared Function PrintedText(since As Date, Optional count As Integer = 1) As String
+        Return String.Join(vbLf, PrintedSince(since, count).Select(Function(f) Output("pdftotext", $"-layout ""{f}"" -")))
+    End Function
+
+    ''' <summary>Utilities > Printer settings: the PDF printer becomes the program's printer.</summary>
+    Private Shared Sub ChoosePdfPrinter(ui As UiDriver, main As FrmMain)
+        ui.Answer(Of frmPrintSetup)(Sub(f)
+                                        f.cbxPrinters.Text = "PDF"
+                                        UiDriver.Click(f.btnSave)
+                                    End Sub)
+        main.tsmPrinterSettings.PerformClick()
+    End Sub
 
     <Fact>
     Public Sub PrintedReportLandsOnThePrinterWithTheDialogsSettings()
         Using ui As New UiDriver, main = ImportTests.StartAndImport(ui)
             UiDriver.Click(main.btnAll)
-            ' Utilities > Printer settings: the PDF printer becomes the program's printer.
-            ui.Answer(Of frmPrintSetup)(Sub(f)
-                                            f.cbxPrinters.Text = "PDF"
-                                            UiDriver.Click(f.btnSave)
-                                        End Sub)
-            main.tsmPrinterSettings.PerformClick()
+            ChoosePdfPrinter(ui, main)
             ' Print: landscape, margins left 10, right 20, top 30, bottom 40, two copies.
             ui.Answer(Of frmPrintSetup)(Sub(f)
                                             f.rbnLandscape.Checked = True
@@ -54,11 +72,7 @@ Public Class PrintTests
     <Fact>
     Public Sub PrintAllPrintsEachListOfTheAutoPrintSetup()
         Using ui As New UiDriver, main = ImportTests.StartAndImport(ui)
-            ui.Answer(Of frmPrintSetup)(Sub(f)
-                                            f.cbxPrinters.Text = "PDF"
-                                            UiDriver.Click(f.btnSave)
-                                        End Sub)
-            main.tsmPrinterSettings.PerformClick()
+            ChoosePdfPrinter(ui, main)
             ui.Answer(Of FrmAutoPrint)(Sub(f) UiDriver.Click(f.btnContinue))
             Dim since = Now.AddSeconds(-1)
             UiDriver.Click(main.btnAutoPrint)
@@ -77,11 +91,7 @@ Public Class PrintTests
     <Fact>
     Public Sub PreviewShowsTheReportAndPrintsItFromTheBrowser()
         Using ui As New UiDriver, main = ImportTests.StartAndImport(ui)
-            ui.Answer(Of frmPrintSetup)(Sub(f)
-                                            f.cbxPrinters.Text = "PDF"
-                                            UiDriver.Click(f.btnSave)
-                                        End Sub)
-            main.tsmPrinterSettings.PerformClick()
+            ChoosePdfPrinter(ui, main)
             UiDriver.Click(main.btnPreProd)
             Dim shown As String = Nothing
             ui.Answer(Of FrmBrowser)(Sub(f)
@@ -149,17 +159,7 @@ Public Class PrintTests
 
     ''' <summary>How many images the PDFs printed after since hold (a printed form is one).</summary>
     Private Shared Function PrintedImages(since As Date, count As Integer) As Integer
-        Dim files As String() = {}
-        ImportTests.WaitFor(Function()
-                                files = IO.Directory.GetFiles(PdfFolder, "*.pdf").Where(Function(f) IO.File.GetLastWriteTime(f) >= since).ToArray
-                                Return files.Length >= count
-                            End Function)
-        Threading.Thread.Sleep(500)
-        Return files.Sum(Function(f)
-                             Using p = Process.Start(New ProcessStartInfo("pdfimages", $"-list ""{f}""") With {.UseShellExecute = False, .RedirectStandardOutput = True})
-                                 Return p.StandardOutput.ReadToEnd.Split({vbLf}, StringSplitOptions.RemoveEmptyEntries).Length - 2
-                             End Using
-                         End Function)
+        Return PrintedSince(since, count).Sum(Function(f) Output("pdfimages", $"-list ""{f}""").Split({vbLf}, StringSplitOptions.RemoveEmptyEntries).Length - 2)
     End Function
 
     <Fact>
