@@ -128,7 +128,7 @@ INSERT INTO ProdSettings (PhaseList, PhaseListAlias, ColumnListAlias, SubletCoun
 
 INSERT INTO SubletSettings (Titles, A, K, N, B, D, G, C, L, F, P, R, S, Z, T, U, W, O) VALUES ('Alignment,Keys,Nav / Radio,Bedliner,Detail,Glass,Calibration,Locks,Frame,PDR,Rental,Stripes,A/C,Tow,Upholstery,Wheels,Other', 'Alignment,4 wheel alignment', 'Key cut,Key program', 'Radio,Navigation', 'Bedliner,Tonneau cover', 'Detail,Wash', 'Windshield,Door glass,Back glass', 'ADAS calibration,Camera calibration', 'Lock repair', 'Frame pull,Measure', 'Paintless dent repair', 'Rental car', 'Pinstripe,Decals', 'A/C recharge,A/C repair', 'Tow in,Tow out', 'Seat repair,Headliner', 'Wheel repair,Tire', 'Other');
 
-INSERT INTO InsCos (Company, Active, Sequence, ProgID, ShowTargetProfile, ShowInForms, HPDCust, NewCust, LKQCust, ReconCust, Sublet1Cust, Sublet2Cust, DaysCust, RoundCust, FirstCust, WeekendsCust, HolidaysCust) VALUES ('Default', 1, 1, 4, 1, 1, 4, 1, 2, 2, 1, 1, 0, 1, 0, 0, 0);
+INSERT INTO InsCos (Company, Active, Sequence, ProgID, ShowTargetProfile, ShowInForms, CustRoundUp, CustWeekends, CustHolidays, TodayCust, CustNewParts, CustLKQParts, CustReconParts, CustSublet1, CustSublet2, CustHours) VALUES ('Default', 1, 1, 4, 1, 1, 1, 0, 0, 0, 1, 2, 2, 1, 1, 4);
 
 INSERT INTO Casing (Typed, Cased) VALUES ('BMW', 'BMW');
 INSERT INTO Casing (Typed, Cased) VALUES ('GMC', 'GMC');

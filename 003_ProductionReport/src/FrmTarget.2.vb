@@ -111,39 +111,18 @@ Partial Public Class FrmTarget
                         End If
                     End With
                     btnSave.Visible = True
+                    ' Values are placed by position as ID, Level, Hours, Days, Amount, so this depends
+                    ' on the grid's column order.
+                    grdEst.Rows.Add({"", "Totals", tempHrsTotal, tempDaysTotal, tempAmtTotal})
+                    grdEst.Rows(grdEst.Rows.Count - 1).DefaultCellStyle.Font =
+                        New Font("Microsoft Sans Serif", 8.5, FontStyle.Bold)
+                    grdEst.ClearSelection()
                 Else
-                    ' The query sorts by Level, so row 0 is the original estimate and row i
-                    ' becomes "Supplement i".
-                    For i As Short = 0 To oTargDT.Rows.Count - 1
-                        grdEst.Rows.Add(1)
-                        With grdEst.Rows(grdEst.Rows.Count - 1)
-                            .Cells("ID").Value = oTargDT.Rows(i).Item("ID")
-                            If i = 0 Then
-                                .Cells("Level").Value = "Original Estimate"
-                            Else
-                                .Cells("Level").Value = "Supplement " & i
-                            End If
-                            If IsNumeric(oTargDT.Rows(i).Item("Hours")) Then
-                                tempHrsTotal += oTargDT.Rows(i).Item("Hours")
-                                .Cells("Hours").Value = oTargDT.Rows(i).Item("Hours")
-                                tempDaysTotal += CSng(oTargDT.Rows(i).Item("Hours")) / CSng(nudHPD.Value)
-                                .Cells("Days").Value = CSng(oTargDT.Rows(i).Item("Hours")) / CSng(nudHPD.Value)
-                                tempAmtTotal += oTargDT.Rows(i).Item("Amount")
-                                .Cells("Amount").Value = oTargDT.Rows(i).Item("Amount")
-                                ' This is overwritten on each numeric row, so the last numeric row
-                                ' sets the label.
-                                lblDays.Text = oTargDT.Rows(i).Item("DaysCust")
-                            End If
-                        End With
-                    Next
+                    ' LoadTarget shows the saved levels with the settings saved on the first one.
+                    oInsDT = oTargDT
+                    oTgtDt = oTargDT
+                    LoadTarget()
                 End If
-
-                ' Values are placed by position as ID, Level, Hours, Days, Amount, so this depends
-                ' on the grid's column order.
-                grdEst.Rows.Add({"", "Totals", tempHrsTotal, tempDaysTotal, tempAmtTotal})
-                grdEst.Rows(grdEst.Rows.Count - 1).DefaultCellStyle.Font =
-                    New Font("Microsoft Sans Serif", 8.5, FontStyle.Bold)
-                grdEst.ClearSelection()
 
                 btnSave.Visible = False
             Else

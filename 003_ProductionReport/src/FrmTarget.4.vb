@@ -173,11 +173,24 @@ Partial Public Class FrmTarget
 
 
     Private Sub Print_Click(sender As Object, e As EventArgs) Handles btnPrint.Click
-
+        BuildHTML()
     End Sub
 
+    Private Sub BtnNote_Click(sender As Object, e As EventArgs) Handles btnNote.Click
+        BuildNote()
+    End Sub
 
+    ''' <summary>
+    ''' Shows the note of the open tab as a page in the browser window, which views, e-mails or
+    ''' prints it.
+    ''' </summary>
     Private Sub BuildHTML()
+        Dim oText As String = If(tabNotes.SelectedIndex = 0, tbxNote.Text, tbxMessage.Text)
+        Dim b As New ClsBrowse With {.Filename = "Target " & dr.Item("RO"), .Desc = lblTitle.Text.Replace(vbCrLf, "")}
+        b.HTML = "<html><body><h3>" & Web.HttpUtility.HtmlEncode(b.Desc) & "</h3><p>" & Web.HttpUtility.HtmlEncode(oText).Replace(vbCrLf, "<br>") & "</p></body></html>"
+        Using frm As New FrmBrowser(b, b.Desc)
+            frm.ShowDialog()
+        End Using
     End Sub
     Private Sub BuildPDF()
     End Sub
@@ -250,7 +263,19 @@ Partial Public Class FrmTarget
     End Function
 
 
+    ''' <summary>
+    ''' Copies the note of the open tab; Save also writes the target (its first level is inserted
+    ''' when the RO has none yet) and closes.
+    ''' </summary>
     Private Sub BtnCopy_Click(sender As Object, e As EventArgs) Handles btnSave.Click, btnCopy.Click
+        If Not VerifyTarget() Then Exit Sub
+        If sender Is btnSave Then
+            If oTargetID = 0 Then oTgtDt = InsertNewTarget()
+            If oTgtDt Is Nothing OrElse Not UpdateTarget() Then MsgBox("Error saving target") : Exit Sub
+        End If
+        Dim oText As String = If(tabNotes.SelectedIndex = 0, tbxNote.Text, tbxMessage.Text)
+        If oText <> "" Then My.Computer.Clipboard.SetText(oText)
+        If sender Is btnSave Then Close()
     End Sub
     Private Sub RadioButtons_MouseUp(sender As Object, e As MouseEventArgs) Handles rbnWaive.MouseUp, rbn50.MouseUp, rbn100.MouseUp, rbn200.MouseUp, rbn1500.MouseUp, rbn250.MouseUp, rbn1000.MouseUp, rbn300.MouseUp, rbn750.MouseUp, rbn500.MouseUp
         Dim disRbn As RadioButton = sender

@@ -109,7 +109,7 @@ Partial Public Class FrmTarget
                 chkInclHolidays.Checked = GetBool(.Item("HolidaysCust"), False)
             End With
 
-            grdEst.Rows.Add("Totals", oPriorEstHrs, FormatNumber(oPriorEstDays, 2), FormatCurrency(oPriorEstAmt, 2))
+            grdEst.Rows.Add("", "Totals", oPriorEstHrs, FormatNumber(oPriorEstDays, 2), FormatCurrency(oPriorEstAmt, 2))
             grdEst.Rows(grdEst.RowCount - 1).DefaultCellStyle.Font = font
             grdEst.ClearSelection()
 

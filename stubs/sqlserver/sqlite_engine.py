@@ -332,6 +332,8 @@ def create_table_sql(statement):
     # The identity column is filled in by the trigger after the row is in, so it may start NULL.
     body = re.sub(r'\s+IDENTITY(?:\s*\(\s*\d+\s*,\s*\d+\s*\))?(\s+NOT\s+NULL)?', '', body, flags=re.I)
     body = re.sub(r'\(\s*MAX\s*\)', '(2147483647)', body, flags=re.I)
+    # Text compares without case, as under SQL Server's default collation.
+    body = re.sub(r'\b(N?VARCHAR|N?CHAR|N?TEXT)(\s*\(\s*\d+\s*\))?', r'\g<0> COLLATE NOCASE', body, flags=re.I)
     out = ['CREATE TABLE %s (%s)' % (table, body)]
     if identity:
         col = identity.group(1)

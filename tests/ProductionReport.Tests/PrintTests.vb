@@ -35,7 +35,7 @@ Public Class PrintTests
     End Function
 
     ''' <summary>Utilities > Printer settings: the PDF printer becomes the program's printer.</summary>
-    Private Shared Sub ChoosePdfPrinter(ui As UiDriver, main As FrmMain)
+    Friend Shared Sub ChoosePdfPrinter(ui As UiDriver, main As FrmMain)
         ui.Answer(Of frmPrintSetup)(Sub(f)
                                         f.cbxPrinters.Text = "PDF"
                                         UiDriver.Click(f.btnSave)
