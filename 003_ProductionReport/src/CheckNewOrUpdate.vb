@@ -117,7 +117,8 @@ Exit_CheckAndUpdate:
 
         oFileSpec.ShopID = Info.ShopID
 
-        If If(oClsShop Is Nothing, True, oClsShop.ID <> Info.ShopID) Then
+        ' A shop just created from the export has no ID yet in oClsShop, which counts as another shop.
+        If oClsShop Is Nothing OrElse Not oClsShop.ID.Equals(Info.ShopID) Then
             oClsShop = New ClsShop(Info.ShopID)
             oClsProd = New ClsProdSettings
             If String.IsNullOrEmpty(oClsShop.CCCLocation) Then oClsShop.CCCLocation = Info.Locations
@@ -1219,10 +1220,10 @@ Exit_CheckAndUpdate:
 
                 Using oshop = New FrmShop
                     If oshop.ShowDialog = DialogResult.OK Then
-                        'oclsShop is true shop and how oFileSpec.ShopID is set
+                        'oclsShop is true shop and how Info.ShopID (then oFileSpec.ShopID) is set
                         Dim oRet = Data.GetSingleValue("SELECT ID FROM Shops WHERE CCCLocation = " & WQ(Info.Locations))
                         If Not oRet.IsNothing Then
-                            oFileSpec.ShopID = oRet.Ret
+                            Info.ShopID = oRet.Ret
                             Return True
                         Else
                             MsgBox("Could not retrieve new shop ID", Title:="Shop creation failed")

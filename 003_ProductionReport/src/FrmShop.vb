@@ -279,7 +279,6 @@ Public Class FrmShop
                     If ret.ErrorFound = True Then
                         MsgBox("Error creating new shop: " & ret.ErrorInfo & vbCrLf & vbCrLf & "Contact supported at (555) 555-0100 for help.", vbOKOnly, "Create New Shop Error")
                     Else
-                        oClsShop = New ClsShop(oInstShopID)
                         MsgBox("New shop created successfully!", vbOKOnly, "Create New Shop")
                         Me.DialogResult = DialogResult.OK
                         Me.Close()

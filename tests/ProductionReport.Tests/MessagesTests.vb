@@ -129,9 +129,9 @@ Public Class MessagesTests
                                       UiDriver.Click(f.btnContinue)
                                       If f.Visible Then f.Close()
                                   End Sub)
-            ' Until the shop is created ("New shop created successfully!").
-            Using main = ImportTests.StartAndImport(ui, exportOptions:={"--location", "Lakeside Auto Body", "--name", "Lakeside"},
-                                                    imported:=Function() ui.Seen.Where(Function(x) x = "MessageBox: Create New Shop").Count = 2)
+            ' The export is imported into the new shop.
+            Using main = ImportTests.StartAndImport(ui, exportOptions:={"--location", "Lakeside Auto Body", "--name", "Lakeside"})
+                Assert.Equal(6, main.grdMain.Rows.Count)
             End Using
         End Using
         Assert.Equal("2200 Lake Shore Drive", found)
@@ -139,6 +139,7 @@ Public Class MessagesTests
         Assert.Equal("Springfield", shop("City"))
         Assert.True(CBool(shop("Active")))
         Assert.True(IsDate(shop("StartDate")))
+        Assert.Equal("1", Common.Data.GetSingleValue("SELECT COUNT(*) FROM DataFiles WHERE ShopID = " & shop("ID")).Ret.ToString)
         Assert.Contains(IO.File.ReadAllLines(Environment.GetEnvironmentVariable("WEBAPI_RECORD")), Function(r) r.Contains("maps.googleapis.com") AndAlso r.Contains("Lakeside"))
     End Sub
 
