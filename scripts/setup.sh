@@ -89,7 +89,7 @@ start_webapi() {
     stop_webapi
   fi
   port_open 443 && return 0
-  python3 "$ROOT/stubs/webapi/webapi_server.py" --cert "$ca/server.pem" --key "$ca/server.key" --record "$1" > "$ROOT/build/webapi.log" 2>&1 &
+  python3 "$ROOT/stubs/webapi/webapi_server.py" --cert "$ca/server.pem" --key "$ca/server.key" --record "$1" --files "$ROOT/build/TeamViewerQS" > "$ROOT/build/webapi.log" 2>&1 &
   wait_port 443 "$ROOT/build/webapi.log"
 }
 
@@ -99,7 +99,7 @@ stop_webapi() {
 }
 
 build_all() {
-  for project in tests/*/*.*proj 003_ProductionReport/src/ProductionReport.vbproj; do
+  for project in tests/*/*.*proj 003_ProductionReport/src/ProductionReport.vbproj stubs/teamviewer/TeamViewerQS.csproj; do
     dotnet build "$project" -nologo -v q || return 1
   done
 }

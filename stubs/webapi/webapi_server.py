@@ -6,9 +6,10 @@ certificate of a local CA that start.sh and test.sh make and trust, plain HTTP o
 
 Every request is recorded, one JSON object a line, in the record file, so a run can read what
 each service was sent. Answers are made from what was sent and from places.json / ip.json (the
-stand-in's small data files); the TeamViewer download is the file files/TeamViewerQS.exe.
+stand-in's small data files); the TeamViewer download is the file of that name in --files (the
+build of stubs/teamviewer).
 
-    python3 webapi_server.py --cert CERT --key KEY [--record FILE]
+    python3 webapi_server.py --cert CERT --key KEY [--record FILE] [--files DIR]
 """
 import argparse
 import datetime
@@ -30,6 +31,7 @@ def load(name):
 
 class Handler(BaseHTTPRequestHandler):
     record_file = None
+    files_dir = os.path.join(HERE, 'files')
     lock = threading.Lock()
 
     def log_message(self, fmt, *args):
@@ -114,7 +116,7 @@ class Handler(BaseHTTPRequestHandler):
         self.reply(200, dict(where, status='success', query=self.client_address[0]))
 
     def download(self, method, path, query, body):
-        target = os.path.normpath(os.path.join(HERE, 'files', os.path.basename(path)))
+        target = os.path.normpath(os.path.join(self.files_dir, os.path.basename(path)))
         if not os.path.isfile(target):
             return self.reply(404, b'not found', 'text/plain')
         with open(target, 'rb') as f:
@@ -130,10 +132,12 @@ def main():
     parser.add_argument('--cert', required=True)
     parser.add_argument('--key', required=True)
     parser.add_argument('--record', default=os.path.join(HERE, 'requests.jsonl'))
+    parser.add_argument('--files', default=Handler.files_dir)
     parser.add_argument('--https-port', type=int, default=443)
     parser.add_argument('--http-port', type=int, default=80)
     args = parser.parse_args()
     Handler.record_file = args.record
+    Handler.files_dir = args.files
     secure = ThreadingHTTPServer(('127.0.0.1', args.https_port), Handler)
     context = ssl.SSLContext(ssl.PROTOCOL_TLS_SERVER)
     context.load_cert_chain(args.cert, args.key)

@@ -144,6 +144,19 @@ Public Class MessagesTests
     End Sub
 
     <Fact>
+    Public Sub RemoteSupportDownloadsAndRunsTheSupportProgram()
+        Dim opened = Environment.GetEnvironmentVariable("DESKTOP_OPEN_LOG")
+        Using ui As New UiDriver, main = ImportTests.StartAndImport(ui)
+            ' A right-click downloads it again.
+            UiDriver.Raise(main.llbRemote, "OnMouseClick", New MouseEventArgs(MouseButtons.Right, 1, 0, 0, 0))
+            Assert.Contains("MessageBox: obroRa Tech Support", ui.Seen)
+        End Using
+        ImportTests.WaitFor(Function() IO.File.Exists(opened) AndAlso IO.File.ReadAllText(opened).Contains("TeamViewerQS started"))
+        Assert.Contains("TeamViewerQS started", IO.File.ReadAllText(opened))
+        Assert.Contains(IO.File.ReadAllLines(Environment.GetEnvironmentVariable("WEBAPI_RECORD")), Function(r) r.Contains("/teamviewer/TeamViewerQS.exe"))
+    End Sub
+
+    <Fact>
     Public Sub SpeedTestOpensTheBrowserOnTheSpeedTestPage()
         Dim opened = Environment.GetEnvironmentVariable("DESKTOP_OPEN_LOG")
         Using ui As New UiDriver, main = ImportTests.StartAndImport(ui)
