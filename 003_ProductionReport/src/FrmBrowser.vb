@@ -154,6 +154,7 @@ Public Class FrmBrowser
                 oEmail.ShowUI = True
                 ' The random suffix keeps repeated sends of the same report from reusing one file
                 ' name.
+                CreateVerifyDir(Path.Combine(strSavePDF, oSent.Folder))
                 strSavePDF = Path.Combine(strSavePDF, oSent.Folder, oSent.Filename & "_" & CStr(GetSmallRandom()) & ".pdf")
 
             ElseIf sender Is btnSavePDF Then

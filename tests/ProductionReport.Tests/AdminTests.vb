@@ -8,8 +8,8 @@ Public Class AdminTests
         ' The user has used the program before (UserPrefCrab has their row).
         Using ui As New UiDriver, main = ImportTests.StartAndImport(ui)
         End Using
-        Dim oak = CInt(Common.Data.GetSingleValue("INSERT INTO Shops (CompanyID, ShopName, CCCLocation, Password, StatusID, ROLength, ROHoursPCT, TechPCT, RandomNumber, Active) " &
-                                                  "SELECT CompanyID, 'Oak Avenue', 'Locations: Try Collision Group - Oak Avenue', Password, StatusID, ROLength, ROHoursPCT, TechPCT, RandomNumber, Active FROM Shops WHERE ID = 1 SELECT NEWID = SCOPE_IDENTITY()").Ret)
+        Dim birch = CInt(Common.Data.GetSingleValue("INSERT INTO Shops (CompanyID, ShopName, CCCLocation, Password, StatusID, ROLength, ROHoursPCT, TechPCT, RandomNumber, Active) " &
+                                                  "SELECT CompanyID, 'Birch Lane', 'Locations: Try Collision Group - Birch Lane', Password, StatusID, ROLength, ROHoursPCT, TechPCT, RandomNumber, Active FROM Shops WHERE ID = 1 SELECT NEWID = SCOPE_IDENTITY()").Ret)
         Common.Data.DoCommand($"UPDATE CompanyOptions SET IPList = 'SUPPORT-DESK/Support desk,{Common.S.MacAddress}/Test desk'")
         Dim name As String = Nothing, savedShops As String = Nothing, tables As String() = Nothing, listed As Integer, queried As String = Nothing
         Try
@@ -19,7 +19,7 @@ Public Class AdminTests
                                          f.cbxTables.SelectedIndex = Array.IndexOf(tables, "Shops")
                                          UiDriver.Click(f.btnListTop)
                                          listed = f.grdMain.RowCount
-                                         f.tbxSQL.Text = "SELECT ShopName FROM Shops WHERE ID = " & oak
+                                         f.tbxSQL.Text = "SELECT ShopName FROM Shops WHERE ID = " & birch
                                          UiDriver.Click(f.btnRun)
                                          queried = CStr(f.grdMain.Rows(0).Cells(0).Value)
                                          UiDriver.Click(f.btnClose)
@@ -29,7 +29,7 @@ Public Class AdminTests
                                         UiDriver.Click(f.btnSearch)
                                         name = f.tbxFirstname.Text
                                         f.cbxCompanies.SelectedIndex = f.cbxCompanies.FindStringExact("Try Collision Group")
-                                        f.cbxShops.SelectedIndex = f.cbxShops.FindStringExact("Oak Avenue")
+                                        f.cbxShops.SelectedIndex = f.cbxShops.FindStringExact("Birch Lane")
                                         UiDriver.Click(f.BtnAddShop)
                                         UiDriver.Click(f.BtnSaveShops)
                                         savedShops = CStr(Common.Data.GetSingleValue("SELECT Shops FROM UserPrefCrab WHERE UserID = 1").Ret)
@@ -37,17 +37,17 @@ Public Class AdminTests
                                         UiDriver.Click(f.btnOK)
                                     End Sub)
                 Using main = ImportTests.StartAndImport(ui)
-                    ' Oak Avenue's data file is the same export; the administrator's exports stay in
+                    ' Birch Lane's data file is the same export; the administrator's exports stay in
                     ' Documents, so this one is moved away first.
-                    Common.Data.DoCommand($"INSERT INTO DataFiles (ShopID, FileDate, FileType, DataStr) SELECT {oak}, FileDate, FileType, DataStr FROM DataFiles WHERE ShopID = 1")
+                    Common.Data.DoCommand($"INSERT INTO DataFiles (ShopID, FileDate, FileType, DataStr) SELECT {birch}, FileDate, FileType, DataStr FROM DataFiles WHERE ShopID = 1")
                     For Each export In IO.Directory.GetFiles(IO.Path.Combine(Environment.GetEnvironmentVariable("UserProfile"), "Documents"), "*Crab*_Report.xls")
                         IO.File.Delete(export)
                     Next
-                    main.tbxSearch.Text = CStr(oak)
+                    main.tbxSearch.Text = CStr(birch)
                     UiDriver.MouseUp(main.btnSearch, MouseButtons.Right)
-                    Assert.Equal(CShort(oak), Common.oClsShop.ID)
+                    Assert.Equal(CShort(birch), Common.oClsShop.ID)
                     Assert.Equal(6, main.grdMain.Rows.Count)
-                    ' Oak Avenue is taken off the user's list again.
+                    ' Birch Lane is taken off the user's list again.
                     Assert.Equal("Remove from user's list", main.llbAddToList.Text)
                     UiDriver.Raise(main.llbAddToList, "OnLinkClicked", New LinkLabelLinkClickedEventArgs(main.llbAddToList.Links(0)))
                 End Using
@@ -61,8 +61,8 @@ Public Class AdminTests
         Assert.Equal("Pat", name)
         Assert.Contains("Shops", tables)
         Assert.Equal(CInt(Common.Data.GetSingleValue("SELECT COUNT(*) FROM Shops").Ret), listed)
-        Assert.Equal("Oak Avenue", queried)
-        Assert.Equal($"1,{oak}", savedShops)
+        Assert.Equal("Birch Lane", queried)
+        Assert.Equal($"1,{birch}", savedShops)
         Assert.Equal("1", CStr(Common.Data.GetSingleValue("SELECT Shops FROM UserPrefCrab WHERE UserID = 1").Ret))
     End Sub
 

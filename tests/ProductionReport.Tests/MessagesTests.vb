@@ -11,8 +11,8 @@ Public Class MessagesTests
     End Function
 
     ''' <summary>The messages the SMTP sink received after since, once the first has come.</summary>
-    Private Shared Function MailSent(since As Date) As String()
-        Return PrintTests.FilesWrittenSince(MailFolder, "*.eml", since).Select(Function(f) IO.File.ReadAllText(f)).ToArray
+    Private Shared Function MailSent(since As Date, Optional count As Integer = 1) As String()
+        Return PrintTests.FilesWrittenSince(MailFolder, "*.eml", since, count).Select(Function(f) IO.File.ReadAllText(f)).ToArray
     End Function
 
     <Fact>
@@ -34,7 +34,7 @@ Public Class MessagesTests
                                    End Sub)
             main.tsmSendEmailToSupport.PerformClick()
         End Using
-        Dim mail = MailSent(since).Single
+        Dim mail = MailSent(since).Single(Function(m) m.Contains("The grid shows no totals"))
         Assert.Contains("support@helpdesk.example", mail)
         Assert.Contains("The grid shows no totals", mail)
     End Sub
@@ -53,7 +53,7 @@ Public Class MessagesTests
                                      End Sub)
             main.tsmSetUp.PerformClick()
         End Using
-        Dim mail = MailSent(since).Single
+        Dim mail = MailSent(since).Single(Function(m) m.Contains("Your password on file is:"))
         Assert.Contains("To: pat.tester@example.com", mail)
         Assert.Contains("shop", mail.Substring(mail.IndexOf("Your password on file is:")))
     End Sub
@@ -141,6 +141,32 @@ Public Class MessagesTests
         Assert.True(IsDate(shop("StartDate")))
         Assert.Equal("1", Common.Data.GetSingleValue("SELECT COUNT(*) FROM DataFiles WHERE ShopID = " & shop("ID")).Ret.ToString)
         Assert.Contains(IO.File.ReadAllLines(Environment.GetEnvironmentVariable("WEBAPI_RECORD")), Function(r) r.Contains("maps.googleapis.com") AndAlso r.Contains("Lakeside"))
+    End Sub
+
+    <Fact>
+    Public Sub PreviewIsEmailedAsPdfAndAsWebPage()
+        Dim since = Now.AddSeconds(-1)
+        Using ui As New UiDriver, main = ImportTests.StartAndImport(ui)
+            ui.Answer(Of dlgEmail)(Sub(d)
+                                       d.tbxAddress.Text = "adjuster@insurer.example"
+                                       UiDriver.Click(d.btnOK)
+                                   End Sub)
+            ui.Answer(Of FrmEmail)(Sub(f)
+                                       UiDriver.Click(f.btnTo)
+                                       UiDriver.Click(f.btnOK)
+                                   End Sub)
+            ui.Answer(Of FrmBrowser)(Sub(f)
+                                         UiDriver.Click(f.btnEmailPDF)
+                                         UiDriver.MouseUp(f.BtnEmailHtm)
+                                         UiDriver.Click(f.BtnClose)
+                                     End Sub)
+            UiDriver.Click(main.btnPreProd)
+            UiDriver.MouseUp(main.btnPrint, MouseButtons.Right)
+        End Using
+        Dim mails = MailSent(since, 2)
+        Assert.All(mails, Sub(m) Assert.Contains("adjuster@insurer.example", m))
+        Assert.Contains(mails, Function(m) m.Contains(".pdf"))
+        Assert.Contains(mails, Function(m) m.Contains("loadfile.htm"))
     End Sub
 
     <Fact>
