@@ -103,6 +103,7 @@ Partial Public Class FrmMain
                     dlg.ShowDialog()
                 End Using
                 Me.Close()
+                Exit Sub
             ElseIf S.UpgradeAvailable Then
                 Using dlg As New FrmUpgrade
                     dlg.ShowDialog()
@@ -193,7 +194,7 @@ Partial Public Class FrmMain
                     If oClsShop IsNot Nothing Then Crab.oClsUserPref.ShopID = oClsShop.ID
                 End If
             Else
-                Crab.oClsUserPref.ShopID = oClsShop.ID
+                If oClsShop IsNot Nothing Then Crab.oClsUserPref.ShopID = oClsShop.ID
             End If
         End If
     End Sub

@@ -1,0 +1,123 @@
+''' <summary>
+''' Help and the small tools of the main window, and the notices the start-up's version check
+''' leads to (what's new, upgrade reminder, mandatory upgrade).
+''' </summary>
+Public Class ToolsTests
+    <Fact>
+    Public Sub HelpOpensItsPagesAndQRCodes()
+        Dim pages As New List(Of String), code As Image = Nothing
+        Using ui As New UiDriver, main = ImportTests.StartAndImport(ui)
+            ui.Answer(Of FrmBrowser)(Sub(f)
+                                         ' The page asked for (the help site itself is not served here).
+                                         Dim asked = DirectCast(GetType(FrmBrowser).GetField("oSent", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(f), ClsBrowse)
+                                         pages.Add(asked.FilePath)
+                                         f.Close()
+                                     End Sub)
+            ui.Answer(Of DlgQR)(Sub(d)
+                                    code = d.picQR.Image
+                                    d.Close()
+                                End Sub)
+            ui.Answer(Of FrmHelp)(Sub(f)
+                                      UiDriver.Click(f.btnHelp)
+                                      UiDriver.Click(f.BtnQRHelp)
+                                      ImportTests.WaitFor(Function() pages.Count > 0)
+                                      f.Close()
+                                  End Sub)
+            UiDriver.Click(main.btnHelp)
+        End Using
+        Assert.Equal({"https://eshoptech.example/crab/crabhelp.htm"}, pages)
+        Assert.NotNull(code)
+    End Sub
+
+    <Fact>
+    Public Sub AboutAndDriveTestShowTheirInformation()
+        Dim version As String = Nothing, root As String = Nothing
+        Using ui As New UiDriver, main = ImportTests.StartAndImport(ui)
+            ui.Answer(Of FrmAbout)(Sub(f)
+                                       version = f.lblVersion.Text
+                                       f.Close()
+                                   End Sub)
+            UiDriver.Click(main.btnAbout)
+            ui.Answer(Of FrmDriveTest)(Sub(f)
+                                           f.cbxDrives.SelectedItem = "/"
+                                           UiDriver.Click(f.btnGetInfo)
+                                           root = f.tlpInfo.GetControlFromPosition(1, 0).Text
+                                           f.Close()
+                                       End Sub)
+            main.tsmDriveTest.PerformClick()
+        End Using
+        Assert.Equal("Version 1.5.0.0", version)
+        Assert.Equal("/", root)
+    End Sub
+
+    <Fact>
+    Public Sub ClassPropertiesNeedTheAdministratorPassword()
+        Dim shown As Object = Nothing
+        Using ui As New UiDriver, main = ImportTests.StartAndImport(ui)
+            ui.Answer(Of DlgPwd)(Sub(d)
+                                     d.tbxPassword.Text = "guess"
+                                     UiDriver.Click(d.OK_Button)
+                                     UiDriver.Click(d.Cancel_Button)
+                                 End Sub)
+            ui.Answer(Of FrmProp)(Sub(f)
+                                      UiDriver.Click(f.BtnUserProp)
+                                      shown = f.PropertyGrid1.SelectedObject
+                                      f.Close()
+                                  End Sub)
+            main.ClassPropertiesToolStripMenuItem.PerformClick()
+            Assert.Contains("MessageBox: Password Verification", ui.Seen)
+            Assert.DoesNotContain("FrmProp", ui.Seen)
+            ' An administrator goes straight in.
+            Common.S.IsAdmin = True
+            Try
+                main.ClassPropertiesToolStripMenuItem.PerformClick()
+            Finally
+                Common.S.IsAdmin = False
+            End Try
+        End Using
+        Assert.Same(Crab.oClsUser, shown)
+    End Sub
+
+    <Fact>
+    Public Sub WhatsNewShowsUntilMarkedRead()
+        UseSession()
+        Common.Data.DoCommand("UPDATE UserPrefCrab SET NoteNumber = '1.4.0.0' WHERE UserID = 1")
+        Using ui As New UiDriver
+            ui.Answer(Of FrmChanges)(Sub(f)
+                                         f.chkNoShowNote.Checked = True
+                                         UiDriver.Click(f.btnClose)
+                                     End Sub)
+            Using main = ImportTests.StartAndImport(ui)
+                Assert.Contains("FrmChanges", ui.Seen)
+            End Using
+        End Using
+        Assert.Equal("1.5.0.0", Common.Data.GetSingleValue("SELECT NoteNumber FROM UserPrefCrab WHERE UserID = 1").Ret.ToString)
+    End Sub
+
+    <Fact>
+    Public Sub NewerVersionIsOfferedAndAMinimumVersionStopsTheProgram()
+        UseSession()
+        Common.Data.DoCommand("UPDATE UserPrefCrab SET LastNotifyUpdate = NULL WHERE UserID = 1")
+        Common.Data.DoCommand("UPDATE Programs SET CurrentVersion = '1.6.0.0' WHERE ID = 3")
+        Try
+            Using ui As New UiDriver
+                ui.Answer(Of FrmUpgrade)(Sub(f) UiDriver.Click(f.btnOneWeek))
+                Using main = ImportTests.StartAndImport(ui)
+                    Assert.Contains("FrmUpgrade", ui.Seen)
+                End Using
+            End Using
+            Assert.Equal(Today.AddDays(6), CDate(Common.Data.GetSingleValue("SELECT LastNotifyUpdate FROM UserPrefCrab WHERE UserID = 1").Ret))
+            Common.Data.DoCommand("UPDATE Programs SET MinimumVersion = '1.6.0.0' WHERE ID = 3")
+            Using ui As New UiDriver
+                ui.Answer(Of FrmMustUpgrade)(Sub(f) UiDriver.Click(f.btnOK))
+                Using main = ImportTests.StartAndImport(ui, imported:=Function() ui.Seen.Contains("FrmMustUpgrade"))
+                    ImportTests.WaitFor(Function() Not main.Visible)
+                    Assert.False(main.Visible)
+                    Assert.DoesNotContain("MessageBox: Upsert to db", ui.Seen)
+                End Using
+            End Using
+        Finally
+            Common.Data.DoCommand("UPDATE Programs SET CurrentVersion = '1.5.0.0', MinimumVersion = '1.0.0.0' WHERE ID = 3")
+        End Try
+    End Sub
+End Class
