@@ -139,6 +139,8 @@ Public Class MessagesTests
         Assert.Equal("Springfield", shop("City"))
         Assert.True(CBool(shop("Active")))
         Assert.True(IsDate(shop("StartDate")))
+        ' Created as a prospect (4) and verified in FrmShop again when it is first loaded.
+        Assert.Equal(3, CInt(shop("StatusID")))
         Assert.Equal("1", Common.Data.GetSingleValue("SELECT COUNT(*) FROM DataFiles WHERE ShopID = " & shop("ID")).Ret.ToString)
         Assert.Contains(IO.File.ReadAllLines(Environment.GetEnvironmentVariable("WEBAPI_RECORD")), Function(r) r.Contains("maps.googleapis.com") AndAlso r.Contains("Lakeside"))
     End Sub

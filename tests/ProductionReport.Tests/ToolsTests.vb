@@ -18,14 +18,16 @@ Public Class ToolsTests
                                     d.Close()
                                 End Sub)
             ui.Answer(Of FrmHelp)(Sub(f)
+                                      ' The page's window is closed before the QR dialog's, which would keep it open.
                                       UiDriver.Click(f.btnHelp)
+                                      ImportTests.WaitFor(Function() Not Application.OpenForms.OfType(Of FrmBrowser).Any)
                                       UiDriver.Click(f.BtnQRHelp)
-                                      ImportTests.WaitFor(Function() pages.Count > 0)
                                       f.Close()
                                   End Sub)
             UiDriver.Click(main.btnHelp)
         End Using
         Assert.Equal({"https://eshoptech.example/crab/crabhelp.htm"}, pages)
+        Assert.Empty(Application.OpenForms.OfType(Of FrmBrowser))
         Assert.NotNull(code)
     End Sub
 
