@@ -12,6 +12,8 @@ if [ ! -f build/ProductionReport/ProductionReport.exe ] || \
    [ -n "$(find 003_ProductionReport stubs -newer build/ProductionReport/ProductionReport.exe -type f \( -name '*.vb' -o -name '*.cs' -o -name '*.resx' -o -name '*proj' \) | head -1)" ]; then
   dotnet build 003_ProductionReport/src/ProductionReport.vbproj -nologo -v q || exit 1
 fi
+# The remote-support program the web-API stand-in serves.
+[ -f build/TeamViewerQS/TeamViewerQS.exe ] || dotnet build stubs/teamviewer/TeamViewerQS.csproj -nologo -v q || exit 1
 port_open 1433 || start_sql_server "$ROOT/build/sqldata" || exit 1
 start_smtp "$ROOT/build/mail" || exit 1
 start_ftp "$ROOT/build/ftp" || exit 1
