@@ -36,6 +36,7 @@ Public Module TestEnvironment
             If TypeOf value Is IList Then DirectCast(value, IList).Clear()
         Next
         Common.IPListDic.Clear()
+        GetType(CheckNewOrUpdate).GetField("oShopID", BindingFlags.NonPublic Or BindingFlags.Static).SetValue(Nothing, 0S)
         Crab.oDt = New DataTable
         Common.oClsShop = Nothing : Common.oClsCo = Nothing : Common.oClsShopProg = Nothing : Common.oShopsDT = Nothing
         Crab.oClsProd = Nothing : Crab.oClsSublet = Nothing : Crab.oClsUser = Nothing : Crab.oClsUserPref = Nothing

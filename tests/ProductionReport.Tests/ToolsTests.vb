@@ -122,4 +122,32 @@ Public Class ToolsTests
             Common.Data.DoCommand("UPDATE Programs SET CurrentVersion = '1.5.0.0', MinimumVersion = '1.0.0.0' WHERE ID = 3")
         End Try
     End Sub
+
+    <Fact>
+    Public Sub UserWithoutAShopIsShownHowToExportOne()
+        ' The user belongs to no shop yet, and no export has been made.
+        UseSession()
+        Common.Data.DoCommand("UPDATE Users SET ShopID = NULL WHERE ID = 1")
+        Common.Data.DoCommand("UPDATE UserPrefCrab SET ShopID = NULL, Shops = NULL WHERE UserID = 1")
+        For Each export In IO.Directory.GetFiles(IO.Path.Combine(Environment.GetEnvironmentVariable("UserProfile"), "Documents"), "*_Report.xls")
+            IO.File.Delete(export)
+        Next
+        Try
+            Using ui As New UiDriver
+                ui.Answer(Of FrmNoShop)(Sub(f) f.Close())
+                NewWorkstation()
+                SignInAsSeededUser(ui)
+                Assert.Equal(DialogResult.OK, RunStartUp())
+                Using main = Global.ProductionReport.My.MyProject.Forms.FrmMain
+                    main.cbxLocations.DropDownStyle = ComboBoxStyle.DropDownList
+                    main.Show()
+                    ImportTests.WaitFor(Function() ui.Seen.Contains("FrmNoShop"))
+                    Assert.Contains("FrmNoShop", ui.Seen)
+                End Using
+            End Using
+        Finally
+            Common.Data.DoCommand("UPDATE Users SET ShopID = 1 WHERE ID = 1")
+            Common.Data.DoCommand("UPDATE UserPrefCrab SET ShopID = 1, Shops = '1' WHERE UserID = 1")
+        End Try
+    End Sub
 End Class
