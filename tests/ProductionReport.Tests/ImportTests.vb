@@ -251,6 +251,30 @@ Public Class ImportTests
     End Sub
 
     <Fact>
+    Public Sub CompanyExportIsImportedIntoTheShopChosenFromTheCompanysList()
+        UseSession()
+        Common.Data.DoCommand("INSERT INTO Companies (ID, CompanyName, Active, StatusID) VALUES (52, 'Caliber Collision', 1, 3)")
+        Dim elm = CShort(Common.Data.GetSingleValue("INSERT INTO Shops (CompanyID, ShopName, Password, StatusID, ROLength, ROHoursPCT, TechPCT, RandomNumber, Active) " &
+                                                    "SELECT 52, 'Elm Street Body', Password, StatusID, ROLength, ROHoursPCT, TechPCT, RandomNumber, Active FROM Shops WHERE ID = 1 SELECT NEWID = SCOPE_IDENTITY()").Ret)
+        Dim listed As String() = Nothing
+        Try
+            Using ui As New UiDriver
+                ui.Answer(Of FrmSelectShop)(Sub(f)
+                                                listed = f.lbxShops.Items.Cast(Of DataRowView).Select(Function(r) CStr(r("ShopName"))).ToArray
+                                                UiDriver.Click(f.btnOK)
+                                            End Sub)
+                Using main = StartAndImport(ui, exportOptions:={"--location", "CALIBER COLLISION - Oak Grove", "--name", "Oak_Grove"})
+                    Assert.Equal(elm, Common.oClsShop.ID)
+                    Assert.Equal(6, main.grdMain.Rows.Count)
+                End Using
+            End Using
+        Finally
+            Common.oClsShop = Nothing
+        End Try
+        Assert.Equal({"Elm Street Body"}, listed)
+    End Sub
+
+    <Fact>
     Public Sub ExpiredTrialClosesTheMainWindow()
         UseSession()
         Common.Data.DoCommand($"UPDATE ShopPrograms SET StartDate = {Common.WQ(Today.AddDays(-40))}, ExpireDate = {Common.WQ(Today.AddDays(-1))} WHERE ShopID = 1 AND ProgID = 3")
