@@ -107,8 +107,10 @@ build_all() {
 # What the program reads with Environ (empty on Linux otherwise).
 export UserProfile="${UserProfile:-$ROOT/build/home}" Temp="${Temp:-$ROOT/build/tmp}" COMPUTERNAME="${COMPUTERNAME:-$(hostname)}"
 mkdir -p "$UserProfile" "$Temp"
-# US English, as the program's users run it (currency, dates in the SQL it writes).
-export LANG="${LANG:-en_US.UTF-8}"
+# US English, as the program's users run it (currency, dates in the SQL it writes), whatever the
+# caller's locale: Mono takes its culture from LC_ALL, else LANG.
+unset LC_ALL
+export LANG=en_US.UTF-8
 export MONO_IOMAP=all
 export PATH="$ROOT/stubs/bin:$PATH"
 export DESKTOP_OPEN_LOG="${DESKTOP_OPEN_LOG:-$ROOT/build/desktop-open.log}"

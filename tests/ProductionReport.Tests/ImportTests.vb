@@ -68,6 +68,8 @@ Public Class ImportTests
         Using ui As New UiDriver, main = StartAndImport(ui)
             Assert.Equal({"10101", "10102", "10103", "10104", "10105", "10201"}, GridROs(main))
             Assert.Contains("obroRaMsg", ui.Seen)
+            ' The amounts are shown in dollars, as the program's US English users see them.
+            Assert.Contains("Total: $", main.lblAmt.Text)
         End Using
         Assert.Empty(IO.Directory.GetFiles(IO.Path.Combine(Environment.GetEnvironmentVariable("UserProfile"), "Documents"), "*Crab*_Report.xls"))
         Dim data = Common.Data

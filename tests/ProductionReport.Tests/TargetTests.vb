@@ -12,10 +12,19 @@ Public Class TargetTests
 
     ''' <summary>
     ''' Visible already while it loads, a form runs act once its grid is filled: a message box of
-    ''' its Load runs the messages, so the act is posted again until that box returns.
+    ''' its Load runs the messages, so the act is tried again on a timer of its own until that box
+    ''' returns (a timer, so that the driver's timer, which answers the box, gets its turns too).
     ''' </summary>
     Private Shared Sub AfterLoad(f As FrmTarget, act As Action(Of FrmTarget))
-        If f.grdEst.Rows.Count = 0 Then f.BeginInvoke(Sub() AfterLoad(f, act)) : Return
+        If f.grdEst.Rows.Count = 0 Then
+            Dim retry As New Timer With {.Interval = 100}
+            AddHandler retry.Tick, Sub()
+                                       retry.Dispose()
+                                       AfterLoad(f, act)
+                                   End Sub
+            retry.Start()
+            Return
+        End If
         act(f)
         If f.Visible Then f.Close()
     End Sub
@@ -38,7 +47,7 @@ Public Class TargetTests
                                           End Sub)
             Assert.Equal("Customer Date - 12/1", shown)
             Assert.Contains("Spoke to Jo Adjuster in person.", note)
-            Assert.Contains("target date: 12/01/2026.", note)
+            Assert.Contains("target date: 12/1/2026.", note)
             Assert.Contains("Skipped holidays: Thanksgiving", note)
             Assert.Equal(note, Clipboard.GetText)
             OpenTarget(ui, main, "10101", Sub(f) shown = f.lblCustomerDate.Text & "|" & f.grdEst.Rows(0).Cells("Level").Value)
