@@ -21,8 +21,10 @@ start_webapi "$ROOT/build/webapi-requests.jsonl" || exit 1
 # The internet check pings this host instead of a public address.
 export PingHost="${PingHost:-127.0.0.1}"
 cd build/ProductionReport
-if [ -n "${DISPLAY:-}" ]; then
-  exec mono ProductionReport.exe "$@"
-else
-  exec xvfb-run -a -s "-screen 0 1600x1000x24" mono ProductionReport.exe "$@"
+if [ -z "${DISPLAY:-}" ]; then
+  exec xvfb-run -a -s "-screen 0 1920x1200x24" bash "$ROOT/start.sh" "$@"
 fi
+# The main window asks to be maximized and the dialogs show their titles: on a display without a
+# window manager, one is started, as a desktop has.
+xprop -root _NET_SUPPORTING_WM_CHECK 2>/dev/null | grep -q "window id" || { openbox >/dev/null 2>&1 & sleep 1; }
+exec mono ProductionReport.exe "$@"

@@ -3,7 +3,7 @@
 PACKAGES="mono-runtime mono-devel libmono-system-windows-forms4.0-cil libmono-system-data4.0-cil
   libmono-system-web4.0-cil libmono-system-net-http4.0-cil libgdiplus xvfb xauth fonts-dejavu-core
   cups cups-bsd cups-client printer-driver-cups-pdf poppler-utils python3-pyftpdlib ca-certificates-mono openssl
-  gcc libc6-dev libx11-dev"
+  gcc libc6-dev libx11-dev fonts-crosextra-carlito fonts-crosextra-caladea fonts-liberation openbox x11-utils"
 
 install_missing() {
   local missing=""
@@ -112,5 +112,8 @@ mkdir -p "$UserProfile" "$Temp"
 unset LC_ALL
 export LANG=en_US.UTF-8
 export MONO_IOMAP=all
+# The fonts the forms name, by their metric twins (Calibri, Cambria, Arial come aliased with their
+# packages; Microsoft Sans Serif, also Mono's menu and message font, is aliased here).
+export FONTCONFIG_FILE="$ROOT/scripts/fonts.conf"
 export PATH="$ROOT/stubs/bin:$PATH"
 export DESKTOP_OPEN_LOG="${DESKTOP_OPEN_LOG:-$ROOT/build/desktop-open.log}"

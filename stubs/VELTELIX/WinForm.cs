@@ -28,6 +28,14 @@ namespace VELTELIX.WinForm
             Controls.Add(pane);
         }
 
+        /// <summary>The pane fills the host from its first layout on (Mono keeps a docked text box
+        /// at one line's height until the host is resized again).</summary>
+        protected override void OnLayout(LayoutEventArgs levent)
+        {
+            base.OnLayout(levent);
+            pane.Bounds = ClientRectangle;
+        }
+
         internal void ShowText(string text)
         {
             if (pane.InvokeRequired) pane.Invoke((Action)(() => pane.Text = text));
