@@ -36,12 +36,14 @@ Public Class FrmShop
                 tbxAddress.Text = .Address
                 tbxCity.Text = .City
                 tbxState.Text = .State
-                mtbZip.Text = .Zip
-                mtbPhone1.Text = .Phone1
-                mtbPhone3.Text = .Phone3
+                ' A new shop has no value yet where the places search found none; Mono's masked
+                ' boxes take no Nothing, so those show empty.
+                mtbZip.Text = If(.Zip, "")
+                mtbPhone1.Text = If(.Phone1, "")
+                mtbPhone3.Text = If(.Phone3, "")
                 tbxContactEmail.Text = .ContactEmail
                 tbxPassword.Text = .Password
-                mtbBillingPhone.Text = .BillingPhone
+                mtbBillingPhone.Text = If(.BillingPhone, "")
                 tbxAPContact.Text = .APContact
                 tbxAPEmail.Text = .APContactEmail
 

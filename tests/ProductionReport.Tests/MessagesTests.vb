@@ -118,6 +118,8 @@ Public Class MessagesTests
     <Fact>
     Public Sub UnknownShopIsLookedUpInPlacesAndCreated()
         Dim found As String = Nothing
+        Dim record = Environment.GetEnvironmentVariable("WEBAPI_RECORD")
+        Dim before = If(IO.File.Exists(record), IO.File.ReadAllLines(record).Length, 0)
         Using ui As New UiDriver
             ui.AnswerMessageBox("Create New Shop", DialogResult.Yes)
             ui.AnswerMessageBox("Create Contact", DialogResult.No)
@@ -142,7 +144,10 @@ Public Class MessagesTests
         ' Created as a prospect (4) and verified in FrmShop again when it is first loaded.
         Assert.Equal(3, CInt(shop("StatusID")))
         Assert.Equal("1", Common.Data.GetSingleValue("SELECT COUNT(*) FROM DataFiles WHERE ShopID = " & shop("ID")).Ret.ToString)
-        Assert.Contains(IO.File.ReadAllLines(Environment.GetEnvironmentVariable("WEBAPI_RECORD")), Function(r) r.Contains("maps.googleapis.com") AndAlso r.Contains("Lakeside"))
+        Dim sent = IO.File.ReadAllLines(record).Skip(before)
+        Assert.Contains(sent, Function(r) r.Contains("maps.googleapis.com") AndAlso r.Contains("Lakeside"))
+        ' The new shop's FrmShop loads without an error texted to support.
+        Assert.DoesNotContain(sent, Function(r) r.Contains("Error at frmShop load"))
     End Sub
 
     <Fact>
