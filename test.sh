@@ -27,12 +27,13 @@ RUNNER=$(ls ~/.nuget/packages/xunit.runner.console/2.9.3/tools/net48/xunit.conso
 passed=0; failed=0
 for dll in build/*.Tests/*.Tests.dll; do
   out="build/$(basename "$dll" .dll).log"
-  xvfb-run -a mono "$RUNNER" "$dll" -noshadow -parallel none 2>&1 | tee "$out"
-  summary=$(grep -E "Total: [0-9]+" "$out" | tail -1)
-  if [ -z "$summary" ]; then failed=$((failed + 1)); continue; fi
-  total=$(echo "$summary" | sed -E 's/.*Total: ([0-9]+).*/\1/')
-  bad=$(echo "$summary" | sed -E 's/.*Errors: ([0-9]+), Failed: ([0-9]+).*/\1 + \2/')
-  bad=$((bad))
+  # Each test's end is listed (-verbose) and counted, so the counts hold when Mono now and then
+  # aborts while unloading the tests' AppDomain after the run ("double free or corruption" in
+  # mono_domain_free), before the summary; no-gdb-backtrace keeps that abort from hanging in
+  # Mono's crash report, and the timeout ends a run that hangs all the same.
+  MONO_DEBUG=no-gdb-backtrace xvfb-run -a timeout 1800 mono "$RUNNER" "$dll" -noshadow -parallel none -verbose 2>&1 | tee "$out"
+  if ! grep -q "Finished: " "$out"; then failed=$((failed + 1)); continue; fi
+  total=$(grep -c "\[FINISHED\]" "$out"); bad=$(grep -c "\[FAIL\]" "$out")
   passed=$((passed + total - bad)); failed=$((failed + bad))
 done
 stop_sql_server
