@@ -582,7 +582,7 @@ Public Class ClsProdSettings
                     .Type = types(i).Trim(),
                     .Count = If(i < counts.Count, counts(i), CByte(0)),
                     .Desc = If(i < descs.Count, descs(i).Trim(), ""),
-                    .DataID = GetDataIDForType(types(i))
+                    .DataID = GetDataIDForType(types(i).Trim())
                 })
             Next
 
