@@ -913,7 +913,7 @@ Public Class ClsProdSettingsOld
             Return True
         Else
             TextSupport(New ClsEmail With {
-            .Body = "Mismatch of phases/aliases. Phases: " & WB(PhaseList.Count) & " Phase alias: " & WB(PhaseAliasList.Count)
+            .Body = "Mismatch of phases/aliases. Phases: " & WB(pl.Count) & " Phase alias: " & WB(pdl.Count)
             })
             Return False
         End If
@@ -1133,10 +1133,10 @@ Public Class ClsProdSettingsOld
         For i As SByte = 0 To l.Count - 1
             Dim ap As New AutoPrintItem
             Dim ID As Byte
-            ' Matching uses the entry as split, before Trim, so a space after a comma stops it
-            ' matching. The Writer variants share IDs with the plain ones: PreProd and
+            ' Matching uses the trimmed entry, and an entry with an unknown name gets 0.
+            ' The Writer variants share IDs with the plain ones: PreProd and
             ' WriterPreProd are 2, Prod and WriterProd are 3, GoList and WriterGoList are 9.
-            Select Case l(i)
+            Select Case l(i).Trim
                 Case "AllRO" : ID = 0
                 Case "Writer" : ID = 1
                 Case "WriterGoList" : ID = 9
@@ -1155,6 +1155,7 @@ Public Class ClsProdSettingsOld
                 Case "Sublet" : ID = 14
                 Case "Parts" : ID = 15
                 Case "Painters" : ID = 16
+                Case Else : ID = 0
             End Select
 
             With ap
