@@ -24,15 +24,16 @@ Public Class ClsRO
                 Else
                     With ret.RetData.Tables(0)
 
-                        ' Cleared only once a result set has arrived, so the dictionary then holds
-                        ' just the rows of this read.
-                        RODic.Clear()
+                        ' Cleared only on a full read once a result set has arrived; a read since
+                        ' the last check updates the rows it returns and keeps the rest.
+                        If Not IsDate(S.LastRODataCheck) Then RODic.Clear()
+                        Dim seen As New HashSet(Of Long)
 
                         With RODic
                             For Each r As DataRow In ret.RetData.Tables(0).Rows
                                 ' On a repeated RO the first row is kept and the rest are only
                                 ' reported to support.
-                                If RODic.ContainsKey(r("RO")) Then
+                                If Not seen.Add(CLng(r("RO"))) Then
                                     Email.TextSupport(New ClsEmail With {.Body = "Duplicate ROData. RO: " & r("RO")})
                                 Else
                                     Dim oRO As New ROData With {.RO = r("RO"),
@@ -54,7 +55,7 @@ Public Class ClsRO
                                     If IsDate(r("Time")) Then
                                         oRO.Time = r("Time")
                                     End If
-                                    .Add(r("RO"), oRO)
+                                    .Item(CLng(r("RO"))) = oRO
                                 End If
                             Next
                         End With
@@ -100,6 +101,7 @@ Public Class ClsRO
             If .TempPaint IsNot Nothing Then sa.Add("TempPaint") : sv.Add(WQ(.TempPaint))
             If .TempMech IsNot Nothing Then sa.Add("TempMech") : sv.Add(WQ(.TempMech))
             If IsDate(.Time) Then sa.Add("Time") : sv.Add(WQ(.Time))
+            If IsDate(.DelDate) Then sa.Add("DelDate") : sv.Add(WQ(.DelDate))
             ' A fresh Stamp lets the next BuildRODic read, which filters on Stamp, pick up this
             ' row.
             sa.Add("Stamp") : sv.Add(WQ(Now))
@@ -110,8 +112,9 @@ Public Class ClsRO
 
         If ret.ErrorFound Then
             Dim oEmail As New ClsEmail
-            oEmail.Body = String.Format("Upsert ROData  {0}", vbCrLf & ret.ErrorFound & vbCrLf & ret.SQLStatement)
+            oEmail.Body = String.Format("Upsert ROData  {0}", vbCrLf & ret.ErrorInfo & vbCrLf & ret.SQLStatement)
             Email.TextSupport(oEmail)
+            Exit Sub
         End If
 
 
