@@ -31,14 +31,21 @@ Public Class ClsRegistry
                 ' section that threw.
                 oErrLoc = "Initial load"
                 ' Creating the key here lets the later OpenSubKey calls in SetRegValue find it.
-                If My.Computer.Registry.CurrentUser.OpenSubKey(RegPath, True) Is Nothing Then
-                    My.Computer.Registry.CurrentUser.CreateSubKey(RegPath)
-                End If
+                Using oKey As RegistryKey = My.Computer.Registry.CurrentUser.OpenSubKey(RegPath, True)
+                    If oKey Is Nothing Then
+                        Using oNewKey As RegistryKey = My.Computer.Registry.CurrentUser.CreateSubKey(RegPath)
+                        End Using
+                    End If
+                End Using
                 oErrLoc = "oUID"
                 ' A missing or non-numeric UID leaves oUID as Nothing.
                 If IsNumeric(.GetValue(RegFullPath, "UID", Nothing)) Then oUID = .GetValue(RegFullPath, "UID", Nothing)
                 oErrLoc = "oUIDTemp"
                 oUIDTemp = .GetValue(RegFullPath, "UIDTemp", Nothing)
+                oErrLoc = "oUserName"
+                oUserName = .GetValue(RegFullPath, "UserName", Nothing)
+                oErrLoc = "oPassword"
+                oPassword = .GetValue(RegFullPath, "Password", Nothing)
                 oErrLoc = "oProdPath"
                 oProdPath = .GetValue(RegFullPath, "ProdPath", Nothing)
                 oErrLoc = "oLastDelDate"
