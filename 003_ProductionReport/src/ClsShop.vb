@@ -135,9 +135,9 @@ Public Class ClsShop
             oStripeCustomerId = oRow("StripeCustomerId").ToString
             oCCCLocation = oRow("CCCLocation").ToString
             If IsDate(oRow("RODataUpdate")) Then oRODataUpdate = CDate(oRow("RODataUpdate"))
-            oROLength = IIf(IsNumeric(oRow("ROLength")), CByte(oRow("ROLength")), 5)
-            oTechPCT = IIf(IsNumeric(oRow("TechPCT")), CByte(oRow("TechPCT")), 60)
-            oROHoursPCT = IIf(IsNumeric(oRow("ROHoursPCT")), CByte(oRow("ROHoursPCT")), 60)
+            oROLength = If(IsNumeric(oRow("ROLength")), CByte(oRow("ROLength")), CByte(5))
+            oTechPCT = If(IsNumeric(oRow("TechPCT")), CByte(oRow("TechPCT")), CByte(60))
+            oROHoursPCT = If(IsNumeric(oRow("ROHoursPCT")), CByte(oRow("ROHoursPCT")), CByte(60))
             If IsDate(oRow("LastProdPurgeDate")) Then oLastProdPurgeDate = CDate(oRow("LastProdPurgeDate"))
 
         Catch ex As Exception
@@ -217,6 +217,9 @@ Public Class ClsShop
                 oListValue.Add(WSQ((NewShop.Phone3)))
             End If
             If IsNumeric((NewShop.Random)) Then
+                oListInsert.Add("[RandomNumber]")
+                oListValue.Add(NewShop.Random.Value)
+            Else
                 oListInsert.Add("[RandomNumber]")
                 oListValue.Add(CreateRandom)
             End If
@@ -587,7 +590,7 @@ Public Class ClsShop
             Case TypeCode.Empty, TypeCode.DBNull
 
                 If IsNumeric(ID) Then
-                    ret = Common.Data.DoCommand("UPDATE " & dbName & " SET " & oSetting & " = NULL WHERE ID = " & ID)
+                    RunUpdate("UPDATE " & dbName & " SET " & oSetting & " = NULL WHERE ID = " & ID)
                 End If
 
                 Return Nothing
@@ -595,7 +598,7 @@ Public Class ClsShop
             Case TypeCode.Boolean
 
                 If IsNumeric(ID) Then
-                    ret = Common.Data.DoCommand("UPDATE " & dbName & " SET " & oSetting & " = " & (WSQ(CBool(oValue))) & " WHERE ID = " & ID)
+                    RunUpdate("UPDATE " & dbName & " SET " & oSetting & " = " & (WSQ(CBool(oValue))) & " WHERE ID = " & ID)
                 End If
 
                 Return CBool(oValue)
@@ -604,67 +607,67 @@ Public Class ClsShop
             Case TypeCode.Char
 
                 If IsNumeric(ID) Then
-                    ret = Common.Data.DoCommand("UPDATE " & dbName & " SET " & oSetting & " = " & CChar(oValue) & " WHERE ID = " & ID)
+                    RunUpdate("UPDATE " & dbName & " SET " & oSetting & " = " & CChar(oValue) & " WHERE ID = " & ID)
                 End If
                 Return CChar(oValue)
 
             Case TypeCode.Byte
 
                 If IsNumeric(ID) Then
-                    ret = Common.Data.DoCommand("UPDATE " & dbName & " SET " & oSetting & " = " & CByte(oValue) & " WHERE ID = " & ID)
+                    RunUpdate("UPDATE " & dbName & " SET " & oSetting & " = " & CByte(oValue) & " WHERE ID = " & ID)
                 End If
                 Return CByte(oValue)
 
             Case TypeCode.Int16
 
                 If IsNumeric(ID) Then
-                    ret = Common.Data.DoCommand("UPDATE " & dbName & " SET " & oSetting & " = " & CShort(oValue) & " WHERE ID = " & ID)
+                    RunUpdate("UPDATE " & dbName & " SET " & oSetting & " = " & CShort(oValue) & " WHERE ID = " & ID)
                 End If
                 Return CShort(oValue)
 
             Case TypeCode.Int32
 
                 If IsNumeric(ID) Then
-                    ret = Common.Data.DoCommand("UPDATE " & dbName & " SET " & oSetting & " = " & CInt(oValue) & " WHERE ID = " & ID)
+                    RunUpdate("UPDATE " & dbName & " SET " & oSetting & " = " & CInt(oValue) & " WHERE ID = " & ID)
                 End If
                 Return CInt(oValue)
 
             Case TypeCode.Int64
                 If IsNumeric(ID) Then
-                    ret = Common.Data.DoCommand("UPDATE " & dbName & " SET " & oSetting & " = " & CLng(oValue) & " WHERE ID = " & ID)
+                    RunUpdate("UPDATE " & dbName & " SET " & oSetting & " = " & CLng(oValue) & " WHERE ID = " & ID)
                 End If
                 Return CLng(oValue)
 
             Case TypeCode.Single
                 If IsNumeric(ID) Then
-                    ret = Common.Data.DoCommand("UPDATE " & dbName & " SET " & oSetting & " = " & CSng(oValue) & " WHERE ID = " & ID)
+                    RunUpdate("UPDATE " & dbName & " SET " & oSetting & " = " & CSng(oValue) & " WHERE ID = " & ID)
                 End If
                 Return CSng(oValue)
 
             Case TypeCode.Double
                 If IsNumeric(ID) Then
-                    ret = Common.Data.DoCommand("UPDATE " & dbName & " SET " & oSetting & " = " & CDbl(oValue) & " WHERE ID = " & ID)
+                    RunUpdate("UPDATE " & dbName & " SET " & oSetting & " = " & CDbl(oValue) & " WHERE ID = " & ID)
                 End If
                 Return CDbl(oValue)
 
             Case TypeCode.Decimal
                 If IsNumeric(ID) Then
-                    ret = Common.Data.DoCommand("UPDATE " & dbName & " SET " & oSetting & " = " & CDec(oValue) & " WHERE ID = " & ID)
+                    RunUpdate("UPDATE " & dbName & " SET " & oSetting & " = " & CDec(oValue) & " WHERE ID = " & ID)
                 End If
                 Return CDec(oValue)
 
             Case TypeCode.DateTime
                 If IsNumeric(ID) Then
-                    ret = Common.Data.DoCommand("UPDATE " & dbName & " SET " & oSetting & " = " & WSQ(CDate(oValue)) & " WHERE ID = " & ID)
+                    RunUpdate("UPDATE " & dbName & " SET " & oSetting & " = " & WSQ(CDate(oValue)) & " WHERE ID = " & ID)
                 End If
                 Return CDate(oValue)
 
             Case TypeCode.String
                 If IsNumeric(ID) Then
                     If String.IsNullOrEmpty(CStr(oValue)) Then
-                        ret = Common.Data.DoCommand("UPDATE " & dbName & " SET " & oSetting & " = NULL WHERE ID = " & ID)
+                        RunUpdate("UPDATE " & dbName & " SET " & oSetting & " = NULL WHERE ID = " & ID)
                     Else
-                        ret = Common.Data.DoCommand("UPDATE " & dbName & " SET " & oSetting & " = " & WSQ(CStr(oValue)) & " WHERE ID = " & ID)
+                        RunUpdate("UPDATE " & dbName & " SET " & oSetting & " = " & WSQ(CStr(oValue)) & " WHERE ID = " & ID)
                     End If
                 End If
                 Return CStr(oValue)
@@ -677,5 +680,10 @@ Public Class ClsShop
         Return oValue
 
     End Function
+
+    Private Sub RunUpdate(sql As String)
+        ret = Common.Data.DoCommand(sql)
+        If ret.ErrorFound Then SendSQLError("ClsShop setting", ret)
+    End Sub
 
 End Class
