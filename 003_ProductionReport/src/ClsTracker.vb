@@ -22,6 +22,7 @@ Public Class ClsTracker
 
         ' SCOPE_IDENTITY returns the ID of the row inserted by this same statement.
         ret = Data.GetSingleValue("Insert INTO Tracker(" & String.Join(",", a.ToArray) & ") VALUES(" & String.Join(",", v.ToArray) & ") SELECT NEWID = SCOPE_IDENTITY()")
+        If ret.ErrorFound OrElse Not IsNumeric(ret.Ret) Then Return False
 
         Dim oTrack As New Track
         With oTrack
