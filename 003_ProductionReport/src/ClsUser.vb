@@ -200,10 +200,10 @@ Public Class ClsUser
 
     Public Property EmailAddress As String
         Set(value As String)
-            oEmailAddress = SetdbValue("Email", value)
+            oEmail = SetdbValue("Email", value)
         End Set
         Get
-            Return oEmailAddress
+            Return oEmail
         End Get
     End Property
 
