@@ -50,10 +50,12 @@ Public Class ClsUserPref
     End Sub
 
     ''' <summary>
-    ''' On a query error the dialog is shown and every field keeps its default. When no row exists,
+    ''' On a query error the dialog is shown and every field but the user ID keeps its default. When no row exists,
     ''' one is inserted and then loaded.
     ''' </summary>
     Public Sub New(ByVal oUserID As Short)
+
+        Me.oUserID = oUserID
 
         ret = Data.GetSingleRow("SELECT * FROM UserPrefCrab WHERE UserID = " & oUserID)
 
@@ -71,10 +73,13 @@ Public Class ClsUserPref
 
     ''' <summary>
     ''' ShopID and CompanyID go through their property setters, so each sends an UPDATE keyed on
-    ''' oUserID as it stands at that moment. UserID is only read from the row further down. Every
+    ''' oUserID as it stands at that moment. UserID is read from the row before them. Every
     ''' other field is assigned directly and sends nothing.
     ''' </summary>
     Private Sub LoadDataRow(ByVal dr As DataRow)
+
+        ' A UserID that is not numeric leaves oUserID as it was.
+        If IsNumeric(dr("UserID")) Then oUserID = dr("UserID")
 
         If Not IsDBNull(dr("ShopID")) Then ShopID = dr("ShopID")
         If Not IsDBNull(dr("CompanyID")) Then CompanyID = dr("CompanyID")
@@ -106,9 +111,6 @@ Public Class ClsUserPref
         oPrintTracker = GetBool(dr("PrintTracker"), False)
         oWebTracker = GetBool(dr("WebTracker"), False)
         oSaveLast = GetBool(dr("SaveLast"), False)
-
-        ' A UserID that is not numeric leaves oUserID as it was.
-        If IsNumeric(dr("UserID")) Then oUserID = dr("UserID")
 
         If IsDate(dr("LastNotifyUpdate")) Then oLastNotifyUpdate = dr("LastNotifyUpdate")
 
@@ -154,7 +156,7 @@ Public Class ClsUserPref
         End If
 
         ' Reads the stored row back so the fields also reflect columns not named in the insert.
-        ret = Data.GetSingleRow("Use [obroRaDB] SELECT * FROM UserPrefCrab WHERE UserID = " & oClsUser.ID)
+        ret = Data.GetSingleRow("Use [obroRaDB] SELECT * FROM UserPrefCrab WHERE UserID = " & oID)
 
         LoadDataRow(ret.RetRow)
 
