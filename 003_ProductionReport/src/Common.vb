@@ -66,9 +66,11 @@ Module Common
             oVer2.AddRange(oSentVerB.Split(CChar(".")))
 
             For i As Byte = 0 To 3
-                If CSByte(oVer1(i)) > CSByte(oVer2(i)) Then
+                Dim oPartA As Integer = If(i < oVer1.Count, CInt(oVer1(i)), 0)
+                Dim oPartB As Integer = If(i < oVer2.Count, CInt(oVer2(i)), 0)
+                If oPartA > oPartB Then
                     Return 1
-                ElseIf CSByte(oVer1(i)) < CSByte(oVer2(i)) Then
+                ElseIf oPartA < oPartB Then
                     Return -1
                 End If
             Next
@@ -487,6 +489,7 @@ Module Common
             Dim str() As Object = Regex.Split(oString.Trim, "\s+").ToArray
             Dim afterOperand As SByte
             For s As Byte = 0 To str.Count - 1
+                afterOperand = 0
                 If str(s).Contains("'"c) Then
                     afterOperand = str(s).IndexOf("'"c) + 1
                 ElseIf str(s).Contains("-"c) Then
@@ -511,6 +514,7 @@ Module Common
             If IsNothing(oString2) Then
                 Return Nothing
             End If
+            Return Nothing
         ElseIf IsNothing(oString2) Then
             If IsMixedCasingPlus(oString1) Then Return oString1
             Return FormatSentence(oString1, Nothing, True)
@@ -591,7 +595,7 @@ Module Common
                     If Crab.oCasingDic.ContainsKey(str(i).ToUpper) Then str(i) = Crab.oCasingDic(str(i).ToUpper)
                     ' Only the first word is capitalized unless oAll is set, and runs of
                     ' whitespace collapse to one space.
-                    If i = 0 Or oAll Then str(i) = Char.ToUpper(str(i)(0)) & str(i).Substring(1)
+                    If (i = 0 Or oAll) AndAlso CStr(str(i)).Length > 0 Then str(i) = Char.ToUpper(str(i)(0)) & str(i).Substring(1)
                 End If
             Next
             Return String.Join(" ", str.ToArray)
@@ -947,23 +951,32 @@ Module Common
             DlgDownload.Refresh()
             Application.DoEvents()
             Dim client As New WebClient()
+            Dim oFinished As Boolean = False
             AddHandler client.DownloadProgressChanged, Sub(sender, e)
                                                            ' Math.Min keeps the value within the bar's range.
                                                            DlgDownload.ProgressBar1.Value = Math.Min(e.ProgressPercentage, 100)
                                                            DlgDownload.lblText.Text = $"Downloading Team Viewer... {e.ProgressPercentage}%"
                                                        End Sub
             AddHandler client.DownloadFileCompleted, Sub(sender, e)
+                                                         If e.Error IsNot Nothing OrElse e.Cancelled Then
+                                                             If File.Exists(S.TeamViewerPath) Then File.Delete(S.TeamViewerPath)
+                                                             DlgDownload.Close()
+                                                             If e.Error IsNot Nothing Then MessageBox.Show("Failed to download file: " & e.Error.Message)
+                                                             oFinished = True
+                                                             Return
+                                                         End If
                                                          DlgDownload.lblText.Text = "Download complete"
                                                          DlgDownload.ProgressBar1.Value = 100
                                                          DlgDownload.Refresh()
                                                          Threading.Thread.Sleep(1000)
                                                          DlgDownload.Close()
+                                                         oFinished = True
                                                      End Sub
             Try
                 client.DownloadFileAsync(New Uri(oTeamViewerURL), S.TeamViewerPath)
                 ' DownloadFileAsync returns at once. Pumping messages here keeps the progress
                 ' events flowing and holds Process.Start until the transfer ends.
-                While client.IsBusy
+                While client.IsBusy OrElse Not oFinished
                     Application.DoEvents()
                 End While
             Catch ex As Exception
@@ -973,6 +986,7 @@ Module Common
             End Try
         End If
 
+        If Not File.Exists(S.TeamViewerPath) Then Return
         Process.Start(S.TeamViewerPath)
         DlgDownload.Show()
         DlgDownload.lblText.Text = "Launching Team Viewer..."
