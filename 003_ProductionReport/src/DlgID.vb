@@ -77,6 +77,7 @@ Public Class DlgID
                         If tkStr.Count > 1 Then
                             DialogResult = DialogResult.OK
                             Close()
+                            Exit Sub
                         End If
                     End If
 
@@ -131,7 +132,7 @@ Public Class DlgID
         ret = Data.GetSingleRow(Join(Sql.ToArray, " "))
         If IsNumeric(ret.RetRow.Item("ShopID")) Then
             oInstShopID = ret.RetRow.Item("ShopID")
-            oInstShops = (ret.RetRow.Item("ShopID"))
+            oInstShops = (ret.RetRow.Item("Shops"))
         End If
         If IsNumeric(oInstCompanyID) Then oInstCompanyID = ret.RetRow.Item("CompanyID")
     End Sub
