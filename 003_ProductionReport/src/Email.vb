@@ -163,8 +163,9 @@ Module Email
             ' link.
             urlstring = "textfile/" & iran & Path.GetExtension(filenamestring)
 
-            FTP.FTPUpload(filenamestring, S.FTPPath & urlstring)
-            humanResponses.Add("https://eshoptech.com/" & urlstring)
+            If FTP.FTPUpload(filenamestring, S.FTPPath & urlstring) Then
+                humanResponses.Add("https://eshoptech.com/" & urlstring)
+            End If
             My.Computer.FileSystem.DeleteFile(filenamestring)
         End If
 
@@ -184,7 +185,9 @@ Module Email
             oSent.ToList.Add("support@eshoptechnologies.com")
             oSent.ShowUI = False
             oSent.Attach = filenamestring
+            oSent.AttList.Add(filenamestring)
             SendSystemEmail(oSent)
+            oSent.AttList.Remove(filenamestring)
             oSent.Attach = String.Empty
             ' The body notes that the XML went by e-mail, since it is not among the links.
             oSent.Body &= "Attachment sent"
@@ -257,6 +260,7 @@ Module Email
                 If FTP.FTPUpload(oSent.AttList(i), S.FTPPath & urlstring) Then
                     humanResponses.Add("https://eshoptech.com/" & urlstring)
                 Else
+                    frm.Dispose()
                     Return False
                 End If
             Next
@@ -585,6 +589,7 @@ Module Email
             End If
         Finally
             oSent = Nothing
+            myMessage.Dispose()
             myMessage = Nothing
         End Try
 
@@ -630,7 +635,7 @@ Module Email
                             .Attachments.Add(New Attachment(att))
                         Next
                         .IsBodyHtml = False
-                        If .ReplyToList.Count = 0 Then .ReplyToList.Add(.From)
+                        If .ReplyToList.Count = 0 AndAlso .From IsNot Nothing Then .ReplyToList.Add(.From)
 
                         If oSent.ShowUI Then
                             With frm
@@ -652,11 +657,13 @@ Module Email
                     ' blocked meanwhile.
                     System.Threading.Thread.Sleep(2000)
                     Return True
-                Catch ex As SmtpException
+                Catch ex As Exception When TypeOf ex Is SmtpException OrElse Message.From Is Nothing
                     frm.lblTopLine.Text = "Email from obroRa " & My.Application.Info.AssemblyName
                     frm.lblBottomLine.Text = "Your email message has failed. You can go to options and verify your settings or contact support"
                     Application.DoEvents()
                     Return False
+                Finally
+                    Message.Dispose()
                 End Try
             End Using
         End If
