@@ -169,7 +169,7 @@ Module Errors
 
             If oSendText Then
                 Dim oMail As New ClsEmail With {
-                    .Body = oLocation & vbCrLf & ret.ErrorInfo
+                    .Body = oLocation & vbCrLf & oErr
                 }
 
                 TextSupport(oMail)
