@@ -74,12 +74,13 @@ Module FTP
             Catch ex As Net.WebException
                 Dim response As Net.FtpWebResponse =
                     DirectCast(ex.Response, Net.FtpWebResponse)
-                ' 550 means the folder exists and gives False, while other FTP statuses carry on
-                ' to return True.
-                If response.StatusCode = Net.FtpStatusCode.ActionNotTakenFileUnavailable Then
+                ' 550 means the folder exists and gives False, and any other failure also
+                ' gives False.
+                If response IsNot Nothing AndAlso response.StatusCode = Net.FtpStatusCode.ActionNotTakenFileUnavailable Then
                     ' The folder exists.
                     Return Nothing
                 End If
+                Return False
             End Try
         End If
         Return True
