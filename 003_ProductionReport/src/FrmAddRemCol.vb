@@ -35,6 +35,9 @@ Public Class FrmAddRemCol
 
     Private Sub BtnInsert_Click(sender As Object, e As EventArgs) Handles btnInsert.Click
 
+        Me.Height = Me.Height - (lvwColumns.Items.Count * 20)
+        lvwColumns.Items.Clear()
+
         For Each kvp As KeyValuePair(Of String, String) In oClsProd.ColumnNamesDic
             If oClsProd.DisplayDic(oButton).ColList.Contains(kvp.Key) = False Then
                 Dim Items As New ListViewItem
@@ -60,6 +63,9 @@ Public Class FrmAddRemCol
 
         ' The caller tells a move (Retry) from an insert (Yes) by the result BtnInsertCol returns.
         BtnInsertCol.DialogResult = DialogResult.Retry
+
+        Me.Height = Me.Height - (lvwColumns.Items.Count * 20)
+        lvwColumns.Items.Clear()
 
         With oClsProd.DisplayDic(oButton)
 
@@ -113,8 +119,8 @@ Public Class FrmAddRemCol
             End If
 
             vText = FormatSentence(vText, Nothing, True)
-            vText = vText.Replace("ro ", "RO ")
-            vText = vText.Replace("Ro ", "RO ")
+            vText = System.Text.RegularExpressions.Regex.Replace(vText, "\bro ", "RO ")
+            vText = System.Text.RegularExpressions.Regex.Replace(vText, "\bRo ", "RO ")
             vText = vText.Replace("RO ", "RO ")
 
             oClsProd.ColumnNamesDic(lblColName.Text) = vText
