@@ -11,7 +11,10 @@ Public Class FrmAutoPrint
         objgraph = System.Drawing.Graphics.FromHwnd(System.IntPtr.Zero)
         ' Form width is Label1's text width at 12pt plus 100, and height is 0.38 of that, e.g.
         ' text 600 gives 700 by 266.
-        objsize2 = objgraph.MeasureString(Label1.Text, New Font("Microsoft sans serif", 12))
+        Using measureFont As New Font("Microsoft sans serif", 12)
+            objsize2 = objgraph.MeasureString(Label1.Text, measureFont)
+        End Using
+        objgraph.Dispose()
         Me.Width = objsize2.Width + 100 ' Add, so that it has room between text and edge of form.
         Me.Height = Me.Width * 0.38
 
