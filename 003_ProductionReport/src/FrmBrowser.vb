@@ -236,6 +236,7 @@ Public Class FrmBrowser
 
     Private Sub BtnEmailHtm_MouseUp(sender As Object, e As MouseEventArgs) Handles BtnEmailHtm.MouseUp
         Dim oEmail As ClsEmail = oClsEmail
+        oEmail.AttList.Clear()
 
         'If one has no path, not sure when that might happen, but just in case
         If oSent.FilePath = Nothing Then
