@@ -49,10 +49,23 @@ Public Class FrmCaptureImage
     ''' </summary>
     Private Sub Captured(sender As Object, eventargs As NewFrameEventArgs)
         ' get new frame
-        bmp = DirectCast(eventargs.Frame.Clone(), Bitmap)
+        Dim frame As Bitmap = DirectCast(eventargs.Frame.Clone(), Bitmap)
         ' process the frame
-        PictureBox1.Image = DirectCast(eventargs.Frame.Clone(), Bitmap)
-        BtnCapture.Visible = True
+        Dim preview As Bitmap = DirectCast(eventargs.Frame.Clone(), Bitmap)
+        Me.BeginInvoke(New MethodInvoker(Sub()
+                                             If sender IsNot CAMERA OrElse Not CAMERA.IsRunning Then
+                                                 frame.Dispose()
+                                                 preview.Dispose()
+                                                 Return
+                                             End If
+                                             Dim oldBmp As Bitmap = bmp
+                                             Dim oldPreview As Image = PictureBox1.Image
+                                             bmp = frame
+                                             PictureBox1.Image = preview
+                                             If oldBmp IsNot Nothing Then oldBmp.Dispose()
+                                             If oldPreview IsNot Nothing Then oldPreview.Dispose()
+                                             BtnCapture.Visible = True
+                                         End Sub))
     End Sub
 
     Private Sub BtnCapture_Click(sender As Object, e As EventArgs) Handles BtnCapture.Click
@@ -72,17 +85,17 @@ Public Class FrmCaptureImage
     Private Sub BtnSaveImage_Click(sender As Object, e As EventArgs) Handles btnSaveImage.Click
         Dim image As Byte()
         Dim SQL As String
+        If bmp Is Nothing Then Return
         Using oMS As New MemoryStream() ' Create a new memory stream.
             ' Uncompressed BMP; a 24-bit 640×480 frame is 640 × 480 × 3 + 54 = 921,654 bytes.
             bmp.Save(oMS, System.Drawing.Imaging.ImageFormat.Bmp)
             image = oMS.ToArray() ' This line of code makes a byte array from the MemoryStream.
-            ' The RODic entry picks UPDATE or INSERT; adding it here sends later saves of this
-            ' order to UPDATE.
+            ' The RODic entry picks UPDATE or INSERT; adding it after a successful save sends later
+            ' saves of this order to UPDATE.
             If ClsRO.RODic.ContainsKey(RONo) Then
                 SQL = "UPDATE ROData SET Image = @Image WHERE ShopID = @ShopID AND RO = @RO"
             Else
                 SQL = "INSERT INTO ROData(ShopID, RO, Image) values (@ShopID,@RO,@Image)"
-                ClsRO.RODic.Add(RONo, New ClsRO.ROData())
             End If
             Dim oComm = New SqlCommand(SQL)
             With oComm
@@ -92,6 +105,7 @@ Public Class FrmCaptureImage
             End With
             image = Nothing
             If Data.UpsertCommand(oComm) Then
+                If Not ClsRO.RODic.ContainsKey(RONo) Then ClsRO.RODic.Add(RONo, New ClsRO.ROData())
             Else
                 SendSQLError("Data.UpsertCommand failed at save image", ret, True, True)
             End If

@@ -38,6 +38,8 @@ namespace AForge.Video.DirectShow
 
         public event NewFrameEventHandler NewFrame;
 
+        public bool IsRunning { get { return timer != null; } }
+
         public void Start()
         {
             if (timer == null) timer = new System.Threading.Timer(_ => RaiseFrame(), null, 0, 100);
