@@ -37,9 +37,12 @@ Public Partial Class FrmChanges
 
         WebView1 = New VELTELIX.WebBrowser.WebView
         WebControl1.WebView = WebView1
-        WebView1.LoadUrlAndWait("https://vendor.example/crab/upgrade.htm")
-        Application.DoEvents()
-        dlg.Dispose()
+        Try
+            WebView1.LoadUrlAndWait("https://vendor.example/crab/upgrade.htm")
+            Application.DoEvents()
+        Finally
+            dlg.Dispose()
+        End Try
     End Sub
 
 End Class
