@@ -64,8 +64,8 @@ Public Class FrmDB
     End Sub
     Private Function SearchUID() As Boolean    ' Return True or False that the data base user search worked
         btnSearch.Visible = False
-        If IsNumeric(tbxUID.Text) Then
-            ' CShort limits the ID to the Short range. Larger numbers throw OverflowException.
+        If IsNumeric(tbxUID.Text) AndAlso CDbl(tbxUID.Text) >= Short.MinValue AndAlso CDbl(tbxUID.Text) <= Short.MaxValue Then
+            ' CShort limits the ID to the Short range. Larger numbers count as an invalid entry.
             ret = Data.GetSingleRow("EXECUTE GetAdminUser @UserID = " & CShort(tbxUID.Text) & ",@ProgID = " & oClSeShopProgram.ID)
             If ret.IsNothing Then
                 MsgBox("Invalid Entry")
@@ -189,7 +189,7 @@ Public Class FrmDB
     End Sub
 
     Private Sub FindShop()
-        If IsNumeric(tbxShopNO.Text) Then
+        If IsNumeric(tbxShopNO.Text) AndAlso CDbl(tbxShopNO.Text) >= Short.MinValue AndAlso CDbl(tbxShopNO.Text) <= Short.MaxValue Then
             ' The number is kept in the Tag because selecting the company reloads cbxShops and
             ' overwrites tbxShopNO.
             tbxShopNO.Tag = tbxShopNO.Text
@@ -260,6 +260,7 @@ Public Class FrmDB
         tbxUID.Enabled = True
 
         tbxShops.Text = String.Empty
+        oShopsList.Clear()
         BtnAddShop.Visible = False
         BtnRemoveShop.Visible = False
     End Sub
@@ -347,15 +348,17 @@ Public Class FrmDB
 
     Private Sub BtnSQL_Click(sender As Object, e As EventArgs) Handles btnSQL.Click
         Using f As New FrmSQL
-            ' Hidden while FrmSQL is open, so this TopMost form does not cover it. It is shown
-            ' again when FrmSQL closes.
-            Hide()
-            f.ShowDialog()
-            MyBase.Show()
+            ' Not TopMost while FrmSQL is open, so this form does not cover it. TopMost is
+            ' restored when FrmSQL closes.
+            Dim wasTopMost As Boolean = TopMost
+            TopMost = False
+            f.ShowDialog(Me)
+            TopMost = wasTopMost
         End Using
     End Sub
 
     Private Sub BtnAddShop_Click(sender As Object, e As EventArgs) Handles BtnAddShop.Click
+        If Not IsNumeric(cbxShops.SelectedValue) OrElse cbxShops.SelectedValue = 0 Then Return
         oShopsList.Add(cbxShops.SelectedValue)
         tbxShops.Text = String.Join(",", oShopsList.ToArray)
         CheckList()
