@@ -85,7 +85,7 @@ Public Class FrmLogin
         Else
 
 
-            If String.IsNullOrEmpty(oClsShop.ContactEmail) Then
+            If oClsShop Is Nothing OrElse String.IsNullOrEmpty(oClsShop.ContactEmail) Then
 
                 MsgBox("No contact email address listed. Contact support at (555) 555-0100")
 
