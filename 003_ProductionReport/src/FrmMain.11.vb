@@ -214,9 +214,9 @@ Partial Public Class FrmMain
                 Dim oTotals As New List(Of Decimal)
                 For i As SByte = 0 To oWrkList.Techs.Count - 1
 
-                    ' A new row opens before techs 0, 4 and 8. It is closed after techs 3, 7 or
-                    ' the last tech, so a row holds up to four tables.
-                    If i = 0 Or i = 4 Or i = 8 Then
+                    ' A new row opens before every fourth tech, starting with tech 0. It is closed
+                    ' after the fourth tech of the row or the last tech, so a row holds up to four tables.
+                    If i Mod 4 = 0 Then
                         .Add("<p>")
                         .Add("</p>")
                         .Add("<div class=""row"">")
@@ -258,7 +258,7 @@ Partial Public Class FrmMain
                     ' row's tables and then cleared for the next row.
                     oTotals.Add(CDec(FormatNumber(oWrkList.Techs(i).Total, 1)))
 
-                    If i = 3 Or i = 7 Or i = oWrkList.Techs.Count - 1 Then
+                    If i Mod 4 = 3 Or i = oWrkList.Techs.Count - 1 Then
                         .Add("</div>")
                         .Add("<div class=""row"">")
 
@@ -301,6 +301,7 @@ Partial Public Class FrmMain
         Dim oLocPath As String = S.FTPPath & "shoplists/" & oClsShop.ID
         Dim oDebug As Boolean
         Dim oNewDir As Boolean
+        Dim oAllOk As Boolean = True
 
         ' Holding Shift while clicking makes the run end by listing every uploaded page link.
         If My.Computer.Keyboard.ShiftKeyDown Then
@@ -334,16 +335,21 @@ Partial Public Class FrmMain
                 Dim oFolders As New List(Of String) From {"/shop", "/writer", "/tech", "/paint", "/detail", "/golist", "/sublet"}
 
                 For i As Byte = 0 To oFolders.Count - 1
-                    t = CreateFtpFolder(oLocPath & oFolders(i))
+                    t = CreateFtpFolder(oLocPath & oFolders(i)) And t
                 Next
 
-                Using dlg As New DlgMini("Shop folder and all subfolders have been created.", 2000, True)
-                    dlg.Show()
-                    My.Application.DoEvents()
-                End Using
+                If t = True Then
+                    Using dlg As New DlgMini("Shop folder and all subfolders have been created.", 2000, True)
+                        dlg.Show()
+                        My.Application.DoEvents()
+                    End Using
+                Else
+                    MessageBox.Show("Failed to create new directories on the cloud web address." & vbCrLf & "Contact support on this issue at (555) 555-0100.", "Create Directory Failed", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                End If
 
             Else
                 MessageBox.Show("Failed to create new directories on the cloud web address." & vbCrLf & "Contact support on this issue at (555) 555-0100.", "Create Directory Failed", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                Exit Sub
             End If
         End If
 
@@ -367,7 +373,7 @@ Partial Public Class FrmMain
             ' The All ROs page is created without calling BuildPrintFilter first, unlike every
             ' other page here.
             oHTML = CreateWebPage(oClsProd.DisplayDic(0))
-            SaveHtml(oHTML, "Shop", "All ROs")
+            oAllOk = SaveHtml(oHTML, "Shop", "All ROs") And oAllOk
             oHTML = Nothing
 
             'Create and Save PreProduction List page.
@@ -377,7 +383,7 @@ Partial Public Class FrmMain
 
             BuildPrintFilter(oClsProd.DisplayDic(2))
             oHTML = CreateWebPage(oClsProd.DisplayDic(2))
-            SaveHtml(oHTML, "Shop", "PreProduction")
+            oAllOk = SaveHtml(oHTML, "Shop", "PreProduction") And oAllOk
             oHTML = Nothing
 
             'Create and Save Production List page.
@@ -387,7 +393,7 @@ Partial Public Class FrmMain
 
             BuildPrintFilter(oClsProd.DisplayDic(3))
             oHTML = CreateWebPage(oClsProd.DisplayDic(3))
-            SaveHtml(oHTML, "Shop", "Production")
+            oAllOk = SaveHtml(oHTML, "Shop", "Production") And oAllOk
             oHTML = Nothing
 
             'Create and save each writer page.
@@ -404,7 +410,7 @@ Partial Public Class FrmMain
 
                 BuildPrintFilter(oClsProd.DisplayDic(1))
                 oHTML = CreateWebPage(oClsProd.DisplayDic(1))
-                SaveHtml(oHTML, "Writer", oWriterList(i))
+                oAllOk = SaveHtml(oHTML, "Writer", oWriterList(i)) And oAllOk
                 oHTML = Nothing
 
             Next
@@ -422,7 +428,7 @@ Partial Public Class FrmMain
 
                 BuildPrintFilter(oClsProd.DisplayDic(6))
                 oHTML = CreateWebPage(oClsProd.DisplayDic(6))
-                SaveHtml(oHTML, "Tech", oBodyList(i))
+                oAllOk = SaveHtml(oHTML, "Tech", oBodyList(i)) And oAllOk
                 oHTML = Nothing
 
             Next
@@ -439,7 +445,7 @@ Partial Public Class FrmMain
 
                 BuildPrintFilter(oClsProd.DisplayDic(7))
                 oHTML = CreateWebPage(oClsProd.DisplayDic(7))
-                SaveHtml(oHTML, "Paint", oPaintList(i))
+                oAllOk = SaveHtml(oHTML, "Paint", oPaintList(i)) And oAllOk
                 oHTML = Nothing
             Next
 
@@ -456,7 +462,7 @@ Partial Public Class FrmMain
             BuildPrintFilter(oClsProd.DisplayDic(8))
 
             oHTML = CreateWebPage(oClsProd.DisplayDic(8))
-            SaveHtml(oHTML, "Detail", "Detail")
+            oAllOk = SaveHtml(oHTML, "Detail", "Detail") And oAllOk
             oHTML = Nothing
 
             'Create and save Go List web page.
@@ -470,7 +476,7 @@ Partial Public Class FrmMain
             BuildPrintFilter(oClsProd.DisplayDic(9))
 
             oHTML = CreateWebPage(oClsProd.DisplayDic(9))
-            SaveHtml(oHTML, "Golist", "Golist")
+            oAllOk = SaveHtml(oHTML, "Golist", "Golist") And oAllOk
             oHTML = Nothing
 
             'Create and save sublet list web page.
@@ -494,7 +500,7 @@ Partial Public Class FrmMain
 
                 oHTML = CreateWebPage(oClsProd.DisplayDic(14))
                 ' The file is named after the category title, not the code.
-                SaveHtml(oHTML, "Sublet", oSublet.Value)
+                oAllOk = SaveHtml(oHTML, "Sublet", oSublet.Value) And oAllOk
                 oDisplay = Nothing
                 oHTML = Nothing
             Next
@@ -508,15 +514,19 @@ Partial Public Class FrmMain
             ' The All Reports page is built last, after every other page of this run has been
             ' created.
             oHTML = AllPage()
-            SaveHtml(oHTML, "Shop", "AllReports")
+            oAllOk = SaveHtml(oHTML, "Shop", "AllReports") And oAllOk
 
             oDlg.Hide()
 
         End Using
 
-        Using dlg As New DlgMini("All lists updated successfully", 3000, True)
-            dlg.ShowDialog()
-        End Using
+        If oAllOk = True Then
+            Using dlg As New DlgMini("All lists updated successfully", 3000, True)
+                dlg.ShowDialog()
+            End Using
+        Else
+            MessageBox.Show("One or more lists failed to update.", "Update Incomplete", MessageBoxButtons.OK, MessageBoxIcon.Error)
+        End If
 
         If oDebug = True Then
             Using oFrmMsg As New frmMsgFormat(String.Join(vbCrLf & vbCrLf, oLinkList.ToArray))
