@@ -256,7 +256,7 @@ Partial Public Class FrmMain
     Private Sub SearchShops()
         Dim exist As Boolean
         ' CShort limits shop IDs to the Int16 range.
-        If IsNumeric(tbxSearch.Text) Then
+        If IsNumeric(tbxSearch.Text) AndAlso CDbl(tbxSearch.Text) >= Short.MinValue AndAlso CDbl(tbxSearch.Text) <= Short.MaxValue Then
             For iRow As Integer = 0 To oShopsDT.Rows.Count - 1
                 If oShopsDT.Rows(iRow).Item("ID") = CShort(tbxSearch.Text) Then
                     exist = True
