@@ -219,7 +219,7 @@ Partial Public Class FrmMain
     End Function
 
     Private Function ProcessDateChanges() As Boolean
-        ProcessNoLoad()
+        Return ProcessNoLoad()
     End Function
 
     ''' <summary>
