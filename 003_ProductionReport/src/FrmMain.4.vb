@@ -223,6 +223,7 @@ Partial Public Class FrmMain
                     ' ROs matching more than one export row get no overrides and no delete date.
                     If foundRows.Count = 1 Then
                         ProcessRODataRow(foundRows(0), oDelList)
+                        If ClsRO.RODic(Ro).DelDate IsNot Nothing Then oDelList.Add(Ro) : ClsRO.RODic(Ro).DelDate = Nothing
                     ElseIf foundRows.Count = 0 Then  'RO not on current SS
                         ' An RO missing from the current export is first given a delete date seven
                         ' days out. Example: missing on the 1st sets the 8th. A later run deletes
@@ -240,6 +241,7 @@ Partial Public Class FrmMain
                         'More than one row found.
                     End If
                 Next
+                If oDelList.Count > 0 Then CleanupDeletedROs(oDelList)
             End If
 
             Return True
