@@ -517,6 +517,7 @@ Partial Public Class FrmMain
                     Email.TextSupport(New ClsEmail With {.Body = "Error at build dataview - Filter: " & ActiveReport.NewFilter & vbCrLf & "Sort: " & ActiveReport.Sort})
 
                     MessageBox.Show("Error creating new dataview. Error message: " & ex.Message & vbCrLf & "This message has been sent to support. For help call (555) 010-0100.")
+                    grdMain.Show()
 
                     Return False
                 End Try
@@ -610,6 +611,7 @@ Partial Public Class FrmMain
                 Catch ex As Exception
 
                     MessageBox.Show("Error at display columns. Message: " & ex.Message & vbCrLf & "Try just saving the column widths and this should fix the problem (link down below)")
+                    grdMain.Show()
 
                     Return False
 
