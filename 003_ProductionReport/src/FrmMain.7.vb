@@ -182,15 +182,19 @@ Partial Public Class FrmMain
     ''' </summary>
     Private Function GetWeekdays(ByVal oStart As Date, ByVal oEnd As Date) As SByte
         Try
-            ' Both ends are counted, so the same date gives 1. SByte holds -128 to 127; a span
-            ' outside that raises, the message shows and the function returns 0.
-            Dim oTotalDays As SByte = DateDiff(DateInterval.Day, oStart, oEnd) + 1
+            ' Both ends are counted, so the same date gives 1. The result is held to the SByte
+            ' range, -128 to 127.
+            Dim oTotalDays As Long = DateDiff(DateInterval.Day, oStart, oEnd) + 1
             Dim oDay As Byte = oStart.DayOfWeek 'Sun = 0, Mon = 1, Tue = 2, etc....
             ' Each full week counted from the start's weekday adds two weekend days. Example:
             ' Monday to the next Monday gives 8 days, (8 + 1) \ 7 * 2 = 2, so 6 weekdays. Monday
             ' to Friday gives (5 + 1) \ 7 = 0, so 5 weekdays.
-            Dim oWeekendDays As SByte = (oTotalDays + oDay) \ 7 * 2
-            GetWeekdays = oTotalDays - oWeekendDays
+            Dim oWeekendDays As Long = (oTotalDays + oDay) \ 7 * 2
+            ' An end on Saturday has its Sunday counted above though it lies outside the range.
+            If oTotalDays > 0 AndAlso oEnd.DayOfWeek = DayOfWeek.Saturday Then oWeekendDays -= 1
+            ' A start on Sunday has that Sunday left out above.
+            If oTotalDays > 0 AndAlso oDay = DayOfWeek.Sunday Then oWeekendDays += 1
+            GetWeekdays = CSByte(Math.Max(SByte.MinValue, Math.Min(SByte.MaxValue, oTotalDays - oWeekendDays)))
         Catch ex As Exception
             MessageBox.Show("Get weekdays error: " & ex.Message)
         End Try
