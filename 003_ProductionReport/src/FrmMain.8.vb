@@ -361,6 +361,10 @@ Partial Public Class FrmMain
     Private Sub TsmViewFilter_Click(sender As Object, e As EventArgs) Handles tsmViewFilter.Click
 
         'show the currently used filter
+        If Crab.ActiveReport Is Nothing Then
+            MessageBox.Show("Run a display to view its filter")
+            Return
+        End If
         MessageBox.Show(String.Join(vbCrLf, Crab.ActiveReport.FilterDetails.ToArray), "obroRa Production (Crab) Current Filter", MessageBoxButtons.OK, MessageBoxIcon.None)
 
     End Sub
@@ -489,10 +493,9 @@ Partial Public Class FrmMain
             oEm.Body = Message
 
             If Email.TextSupport(oEm) Then
-                Using oFrm As New DlgMini("Message sent successfully", 3000, True)
-                    oFrm.Show()
-                    Application.DoEvents()
-                End Using
+                Dim oFrm As New DlgMini("Message sent successfully", 3000, True)
+                oFrm.Show()
+                Application.DoEvents()
             End If
 
         End If
@@ -668,7 +671,7 @@ Partial Public Class FrmMain
     ''' </summary>
     Private Sub GrdMain_CellMouseDown(sender As Object, e As DataGridViewCellMouseEventArgs) Handles grdMain.CellMouseDown
         'deliberate dragging follows mouse move
-        If e.Button = MouseButtons.Left AndAlso e.RowIndex >= 0 AndAlso grdMain.Columns(e.ColumnIndex).Name = "RO" Then
+        If e.Button = MouseButtons.Left AndAlso e.RowIndex >= 0 AndAlso e.ColumnIndex >= 0 AndAlso grdMain.Columns(e.ColumnIndex).Name = "RO" Then
             isDragging = True
             grdMain.SelectionMode = DataGridViewSelectionMode.FullRowSelect
             startRowIndex = e.RowIndex
