@@ -440,7 +440,7 @@ Partial Public Class FrmMain
 
             Dim strList As List(Of String) = New List(Of String)
             If Not IsDate(dr.Item("Vehicle In")) Then strList.Add("Arrival date")
-            If String.IsNullOrEmpty(dr.Item("Insurance Company")) Then strList.Add("Insurance commpany")
+            If IsDBNull(dr.Item("Insurance Company")) OrElse String.IsNullOrEmpty(dr.Item("Insurance Company")) Then strList.Add("Insurance commpany")
             ' OrElse keeps non-numeric hours out of the zero comparison.
             If Not IsNumeric(dr.Item("RO Hours")) OrElse dr.Item("RO Hours") = 0.0 Then strList.Add("RO hours")
 
