@@ -3,7 +3,7 @@
 ''' back.
 ''' </summary>
 Public Class FrmNote
-    Dim oNoteIdx As Byte?
+    Dim oNoteIdx As Integer?
     Dim oRO As Long
     Dim oNoteStart As Short
     Dim oHead As String = String.Empty
