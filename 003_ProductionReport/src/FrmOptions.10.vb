@@ -122,12 +122,12 @@ Partial Public Class FrmOptions
         Dim oSQL As New List(Of String)
         Dim oDB As String = IIf(chkActiveCopy.Checked, "obroRaDB", "obroRaDBTest")
         If IsNumeric(oCoID) Then
-            oSQL.Add("Select 4 As Sequence, P.ID, S.ShopName + ' (' + cast(S.ID as varchar) + ')' As Shops FROM obroRaDB.dbo.Shops S " &
-                     "LEFT Join obroRaDB.dbo.SubletSettings P on P.shopID = S.id WHERE S.CompanyID = " & oCoID & " And P.ID Is Not NULL")
+            oSQL.Add("Select 4 As Sequence, P.ID, S.ShopName + ' (' + cast(S.ID as varchar) + ')' As Shops FROM " & oDB & ".dbo.Shops S " &
+                     "LEFT Join " & oDB & ".dbo.SubletSettings P on P.shopID = S.id WHERE S.CompanyID = " & oCoID & " And P.ID Is Not NULL")
             oSQL.Add("UNION")
             oSQL.Add("SELECT 1 as Sequence,(SELECT ID FROM " & oDB & ".dbo.SubletSettings WHERE ShopID Is NULL and CompanyID Is NULL) as 'ID', 'System Settings' As Shops")
             oSQL.Add("UNION")
-            oSQL.Add("SELECT 3 as Sequence,(SELECT ID FROM " & oDB & ".dbo.SubletSettings WHERE ShopID Is NULL and CompanyID = " & oCoID & ") as 'ID', (SELECT CompanyName FROM Companies WHERE ID = " & oCoID & ") As 'Shops'")
+            oSQL.Add("SELECT 3 as Sequence,(SELECT ID FROM " & oDB & ".dbo.SubletSettings WHERE ShopID Is NULL and CompanyID = " & oCoID & ") as 'ID', (SELECT CompanyName FROM " & oDB & ".dbo.Companies WHERE ID = " & oCoID & ") As 'Shops'")
             oSQL.Add("UNION")
 
         Else
@@ -174,7 +174,7 @@ Partial Public Class FrmOptions
         ' at the same position as the clicked button.
         Me.cbxCats.SelectedIndex = Me.tlpCopySublet.GetRow(CType(sender, Control)) + 1
         ' Needs a source shop to be loaded first, because only the shop list sets oCopySublet.
-        If oCopySublet.CodeItemsDic(oColLetter).Count > 0 Then
+        If oCopySublet IsNot Nothing AndAlso oCopySublet.CodeItemsDic(oColLetter).Count > 0 Then
             For ix As Short = 0 To oCopySublet.CodeItemsDic(oColLetter).Count - 1
                 Me.lvwCopySublet.Items.Add(oCopySublet.CodeItemsDic(oColLetter)(ix))
             Next
@@ -210,6 +210,10 @@ Partial Public Class FrmOptions
                     ' "Glass,Tow". The write goes to the current shop (oClsShop.ID) without a
                     ' database prefix, whichever database the source came from.
                     ret = Data.DoCommand("UPDATE SubletSettings SET " & Me.cbxCats.SelectedValue & " = " & WSQ(Join(oDelim.ToArray, ",")) & "WHERE ShopID = " & oClsShop.ID)
+                    If ret.ErrorFound Then
+                        MsgBox("Error updating database with copied items.", MsgBoxStyle.OkOnly, "Database Error")
+                        Exit Sub
+                    End If
                     ' Keeps the in-memory categories in line with the row just written, so later
                     ' adds build on the new list.
                     oClsSublet.CodeItemsDic(CStr(Me.cbxCats.SelectedValue)) = oDelim
