@@ -34,9 +34,10 @@ Partial Public Class FrmOptions
         ' The width comes from btnCancel's designer text measured in Calibri 12, before that text
         ' is replaced below. A text 500 px wide gives a form 520 wide and CInt(520 * 0.61) = 317
         ' high.
-        Dim g As Graphics = Graphics.FromHwnd(IntPtr.Zero)
-        Dim sizeF As SizeF = g.MeasureString(btnCancel.Text, New Font("Calibri", 12))
-        Me.Width = sizeF.Width + 20
+        Using g As Graphics = Graphics.FromHwnd(IntPtr.Zero), oFont As New Font("Calibri", 12)
+            Dim sizeF As SizeF = g.MeasureString(btnCancel.Text, oFont)
+            Me.Width = sizeF.Width + 20
+        End Using
         Me.Height = CInt(Me.Width * 0.61)
         btnCancel.Text = "Close"
         ' Stops the form from growing past the primary screen's working area.
@@ -389,7 +390,8 @@ Partial Public Class FrmOptions
             If oClsUserPref.SaveLast = True Then
                 Me.BtnStartup.Text = "Startup options - currently start with last viewed location"
             ElseIf IsNumeric(oClsUserPref.ShopID) Then
-                BtnStartup.Text = "Startup options - start always with " & oClsShop.ShopName
+                ret = Data.GetSingleValue("SELECT ShopName FROM Shops WHERE ID = " & oClsUserPref.ShopID)
+                BtnStartup.Text = "Startup options - start always with " & ret.Ret
             Else
                 BtnStartup.Text = "Startup options - currently start with no selected location"
             End If
@@ -490,14 +492,16 @@ Partial Public Class FrmOptions
         ' on the next visit.
         If oPage4Loaded Then Exit Sub
 
-        ' Nothing in this method enables these two controls again once they are disabled, even if
-        ' a later visit loads.
+        ' These two controls are disabled while no shop is selected and enabled again when a
+        ' later visit has one.
         If oClsShop Is Nothing Then
             MsgBox("No shop selected")
             Me.nudROLength.Enabled = False
             Me.btnEditShop.Enabled = False
             Exit Sub
         End If
+        Me.nudROLength.Enabled = True
+        Me.btnEditShop.Enabled = True
         Try
             ' sMsg names the current step, so the error message shows where loading stopped.
             sMsg = "RO length"
