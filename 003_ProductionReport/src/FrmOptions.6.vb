@@ -93,7 +93,7 @@ Partial Public Class FrmOptions
             If frm.ShowDialog() <> DialogResult.OK Then Exit Sub
 
             ' This works on a copy. The chosen mode only changes tmpDic and the list view, and
-            ' oClsProd.PhasesDic is not touched in this routine.
+            ' oClsProd.PhasesDic is then rebuilt from the list view.
             Dim tmpDic As New Dictionary(Of String, String)(oClsProd.PhasesDic)
 
             If frm.RbnImportNew.Checked Then
@@ -152,6 +152,7 @@ Partial Public Class FrmOptions
                 lvItem.SubItems.Add(kvp.Value)
                 lvwPhaseList.Items.Add(lvItem)
             Next
+            SavePhaseEditing()
 
         End Using
     End Sub
@@ -249,6 +250,7 @@ Partial Public Class FrmOptions
             If Not String.Compare(oSentPhase, lvwPhaseList.SelectedItems(0).Text) = 0 Then
                 'but case has changed then
                 lvwPhaseList.SelectedItems(0).Text = oSentPhase         ' just accept change
+                SavePhaseEditing()
             End If
             Exit Sub
         End If
@@ -260,7 +262,7 @@ Partial Public Class FrmOptions
 
 
         For Each oItem As ListViewItem In lvwPhaseList.Items
-            If oItem.Text = oSentPhase Then
+            If String.Compare(oItem.Text, oSentPhase, True) = 0 Then
                 MsgBox(oSentPhase & " already exists.")
                 Exit Sub
             End If
@@ -355,6 +357,8 @@ Partial Public Class FrmOptions
         'check if it's a new alias or an existing one
         If Not oClsProd.PhaseAliasDistList.Contains(OldAlias) Then
             ReplaceAlias(OldAlias, oNewAlias)
+        ElseIf Not oNewAlias = OldAlias Then
+            AddNewIfOldExists(OldAlias, oNewAlias)
         End If
 
     End Sub
@@ -378,11 +382,10 @@ Partial Public Class FrmOptions
                 Dim col As Short = hti.Item.SubItems.IndexOf(hti.SubItem)
                 ' The alias column is always copied, whichever column was clicked.
                 Clipboard.SetText(lvwPhaseList.Items(row).SubItems(1).Text)
-                Using frm As New DlgMini("Phase alias copied to clipboard", 2000, True)
-                    frm.Show()
-                    ' DoEvents lets the popup paint before the Using block disposes it.
-                    Application.DoEvents()
-                End Using
+                Dim frm As New DlgMini("Phase alias copied to clipboard", 2000, True)
+                frm.Show()
+                ' DoEvents lets the popup paint straight away.
+                Application.DoEvents()
             End If
         End If
 
