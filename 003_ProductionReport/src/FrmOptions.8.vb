@@ -39,7 +39,7 @@ Partial Public Class FrmOptions
                                                      "AND ([Paint Technician]  = '' OR [Paint Technician] = [TempPaint])" & vbNewLine &
                                                      "AND ([Mechanical Technician]  = '' OR [Mechanical Technician] = [TempMech]))" & vbNewLine &
                                                      "AND [Scheduled Out] Is Not NULL"
-                        Case .RepID = 7 : tbxFilter.Text = " And [Paint Technician] Is Not NULL And [Scheduled Out] Is Not NULL)"
+                        Case .RepID = 7 : tbxFilter.Text = " And [Paint Technician] Is Not NULL And [Scheduled Out] Is Not NULL"
                         Case .RepID = 10 : tbxFilter.Text = "[Current Phase] LIKE 'X%'"
                         Case .RepID = 11 : tbxFilter.Text = "[Current Phase] LIKE 'W/%'"
                         Case .RepID = 13 : tbxFilter.Text = " And [Mechanical Technician] <> ''"
@@ -382,6 +382,7 @@ Partial Public Class FrmOptions
     Private Sub BtnInsSortDown_Click(sender As Object, e As EventArgs) Handles btnInsSortDown.Click
         With LbxSortInsSel
             Dim j As Int16
+            If .SelectedIndices.Count > 0 AndAlso .SelectedIndices(.SelectedIndices.Count - 1) = .Items.Count - 1 Then Exit Sub
             For i As Int16 = .SelectedIndices.Count - 1 To 0 Step -1
                 j = .SelectedIndices(i)
                 Dim selectedItem As Object = .Items(j + 1)
@@ -439,9 +440,9 @@ Partial Public Class FrmOptions
                 m.Show()
                 With oClsProd.DisplayDic(CType(CbxReportTypes.SelectedValue, Byte))
                     Dim cols As String = String.Join(",", .ColList.ToArray)
-                    ' Widths are joined using the current culture's number format. For example,
-                    ' 1.5 and 2 give "1.5,2" where the decimal separator is a point.
-                    Dim wids As String = String.Join(Of Decimal)(",", .WidList.ToArray)
+                    ' Widths are joined using the invariant number format. For example,
+                    ' 1.5 and 2 give "1.5,2".
+                    Dim wids As String = String.Join(",", .WidList.Select(Function(w) w.ToString(Globalization.CultureInfo.InvariantCulture)).ToArray)
                     For Each lvwi As ListViewItem In LvwDestReports.CheckedItems
                         ' The destination list item's Text is the report key and must convert to a
                         ' Byte.
