@@ -153,7 +153,7 @@ Partial Public Class FrmOptions
             work.Add("UNION")
             work.Add("SELECT 1 as Sequence,(SELECT ID FROM obroRaDBTest.dbo.ProdSettings WHERE ShopID Is NULL and CompanyID Is NULL) as 'ID', 'System Settings' As Shops")
             work.Add("UNION")
-            work.Add("SELECT 3 as Sequence,(SELECT ID FROM obroRaDBTest.dbo.ProdSettings WHERE ShopID Is NULL and CompanyID = " & oCoID & ") as 'ID', (SELECT CompanyName FROM Companies WHERE ID = " & oCoID & ") As 'Shops'")
+            work.Add("SELECT 3 as Sequence,(SELECT ID FROM obroRaDBTest.dbo.ProdSettings WHERE ShopID Is NULL and CompanyID = " & oCoID & ") as 'ID', (SELECT CompanyName FROM obroRaDBTest.dbo.Companies WHERE ID = " & oCoID & ") As 'Shops'")
             work.Add("UNION")
             work.Add("SELECT 0,'',''")
             work.Add("UNION")
@@ -324,11 +324,11 @@ Partial Public Class FrmOptions
         If MessageBox.Show("This will copy all of the selected settings and will overwrite the settings to the destination shop and cannot be reversed." & vbNewLine &
                            "You should do a backup of your settings before you continue." & vbNewLine &
                            "Are your sure you want to continue?", "Report Settings Copy", MessageBoxButtons.YesNoCancel, MessageBoxIcon.Warning, MessageBoxDefaultButton.Button2) <> DialogResult.Yes Then Exit Sub
-        If cbxSource.SelectedValue = 0 Then
+        If IsDBNull(cbxSource.SelectedValue) OrElse cbxSource.SelectedValue = 0 Then
             MessageBox.Show("A source option must be selected.", "Copy Report Settings", MessageBoxButtons.OK)
             Exit Sub
         End If
-        If cbxDest.SelectedValue = 0 Then
+        If IsDBNull(cbxDest.SelectedValue) OrElse cbxDest.SelectedValue = 0 Then
             MessageBox.Show("A destination option must be selected.", "Copy Report Settings", MessageBoxButtons.OK)
             Exit Sub
         End If
