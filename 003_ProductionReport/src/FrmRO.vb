@@ -42,7 +42,8 @@ Public Class FrmRO
         Dim e As Drawing.Graphics = System.Drawing.Graphics.FromHwnd(IntPtr.Zero)
         ' Width is fitted to the designer's placeholder note text in Calibri 12, plus 20. Height
         ' keeps a 0.609 ratio, so 800 measured gives 820 by 499.
-        Dim fz As SizeF = e.MeasureString(TbxNote.Text, New Font("Calibri", 12))
+        Dim fz As SizeF = e.MeasureString(TbxNote.Text, oFont)
+        e.Dispose()
         Me.Width = fz.Width + 20
         Me.Height = Me.Width * 0.609
         Me.MaximumSize = My.Computer.Screen.WorkingArea.Size
@@ -158,6 +159,7 @@ Public Class FrmRO
 
         lbxSublet.Items.Clear()
         lvwDone.Items.Clear()
+        lbxNotes.Items.Clear()
 
         TbxNote.Clear()
         'get the RO from the DataView index, then the DataTable index from the RO
@@ -192,12 +194,15 @@ Public Class FrmRO
                 End If
             End With
             LoadImage()
+        Else
+            ClearImage()
         End If
         'now the row layout
         For i = 0 To ActiveReport.ColList.Count - 1
             Select Case ActiveReport.ColList.Item(i)
                 Case "Sublet", "Notes", "Codes"
-                    'special cases - do not do anything because they're handled separately - no normal row
+                    'special cases - handled separately - Codes still has a layout row to step past
+                    If ActiveReport.ColList.Item(i) = "Codes" Then oIdx += 1
                 Case "Created Date", "Scheduled Out", "Repairs Completed"
                     If IsDate(oDTRow(ActiveReport.ColList.Item(i))) Then
                         ' Shows as "3/7 (Thu)". Anything that is not a date leaves the field
@@ -247,12 +252,22 @@ Public Class FrmRO
     Private Sub LoadImage()
         ret = Common.Data.GetSingleArray("SELECT Image FROM ROData WHERE ShopID = " & oClsShop.ID & " AND RO = " & CLng(oRO))
         ' With no stored image the box is cleared, so the previous RO's photo does not stay.
-        If ret.IsNothing Then PictureBox1.Image = Nothing : Exit Sub
+        If ret.IsNothing Then ClearImage() : Exit Sub
         Using ms = New IO.MemoryStream()
             ms.Write(ret.Img, 0, ret.Img.Length)
-            Dim bmp As New Bitmap(ms)
-            PictureBox1.Image = bmp
+            ms.Position = 0
+            Using src As New Bitmap(ms)
+                Dim bmp As New Bitmap(src)
+                ClearImage()
+                PictureBox1.Image = bmp
+            End Using
         End Using
+    End Sub
+
+    Private Sub ClearImage()
+        Dim old As Image = PictureBox1.Image
+        PictureBox1.Image = Nothing
+        If old IsNot Nothing Then old.Dispose()
     End Sub
 
     Private Sub BtnEditSublet_Click(sender As Object, e As EventArgs) Handles BtnEditSublet.Click
@@ -291,6 +306,7 @@ Public Class FrmRO
 
     Private Sub BtnClear_Click(sender As Object, e As EventArgs) Handles BtnClear.Click
         TbxNote.Text = String.Empty
+        lbxNotes.Items.Clear()
         ' Clears the note in RODic, the table row and ROData, and stamps the shop's update
         ' time.
         If ClsRO.RODic.ContainsKey(oRO) AndAlso ClsRO.RODic(oRO) IsNot Nothing Then 'exists, remove the note
@@ -394,6 +410,7 @@ Public Class FrmRO
                 .BorderStyle = BorderStyle.FixedSingle
 
                 .Text = lbxNotes.SelectedItem
+                oNoteStart = lbxNotes.SelectedIndex
                 oLen = .Text.Length
                 .SelectionStart = oLen
                 lbxNotes.Controls.Add(oTbx)
@@ -404,8 +421,8 @@ Public Class FrmRO
                 btnDel.Visible = False
             End With
         Else
-            ' This relies on the selection still being the note being edited.
-            lbxNotes.Items(lbxNotes.SelectedIndex) = oTbx.Text
+            ' This replaces the note that was selected when editing began.
+            lbxNotes.Items(oNoteStart) = oTbx.Text
             oTbx.Text = String.Empty
             oTbx.Hide()
             btnEdit.Text = "Edit" & vbNewLine & "Note"
