@@ -5,7 +5,7 @@ Public Class FrmSelectTech
         Dim oSelectTech As New List(Of String)
         ' Duplicates are dropped here, and the list box sorts the names itself.
         oSelectTech.AddRange(oList.Distinct)
-        Dim y As SByte
+        Dim y As Integer
         For y = 0 To oSelectTech.Count - 1
             lbxTechs.Items.Add(oSelectTech(y))
             ' The list and form grow 22 pixels per name so every entry shows.
