@@ -6,9 +6,10 @@ Public Class FrmSQL
     Private Sub BtnRun_Click(sender As Object, e As EventArgs) Handles btnRun.Click
         lblSQL.Text = ""
         ' Each branch tests for its keyword anywhere in the text, case-insensitively, and the
-        ' first match wins. Text containing none of the keywords runs nothing and leaves lblSQL
+        ' first match wins, except that text starting with UPDATE or DELETE skips the SELECT
+        ' branch. Text containing none of the keywords runs nothing and leaves lblSQL
         ' blank.
-        If tbxSQL.Text.ToUpper.IndexOf("SELECT") > -1 Then
+        If tbxSQL.Text.ToUpper.IndexOf("SELECT") > -1 AndAlso Not tbxSQL.Text.TrimStart.ToUpper.StartsWith("UPDATE") AndAlso Not tbxSQL.Text.TrimStart.ToUpper.StartsWith("DELETE") Then
             Common.ret = Common.Data.GetData(tbxSQL.Text)
             If Common.ret.ErrorFound Then
                 lblSQL.Text = "Error in SQL statement:  " & Common.ret.ErrorInfo
@@ -38,8 +39,8 @@ Public Class FrmSQL
                     ' The prompt is zero-based. For example, 3 tables gives "0 to 2".
                     Dim TableCount As String = InputBox(Common.ret.RetData.Tables.Count & " tables have been returned. Enter table number to display (0 to " & Common.ret.RetData.Tables.Count - 1 & ")")
                     If IsNumeric(TableCount) Then
-                        If CShort(TableCount) > Common.ret.RetData.Tables.Count - 1 Then
-                            MsgBox("Number too large.")
+                        If CDbl(TableCount) < 0 OrElse CDbl(TableCount) > Common.ret.RetData.Tables.Count - 1 Then
+                            MsgBox("Number out of range.")
                         Else
                             grdMain.DataSource = Common.ret.RetData.Tables(CShort(TableCount))
                         End If
@@ -67,19 +68,31 @@ Public Class FrmSQL
     Private Sub FrmSQL_Load(sender As Object, e As EventArgs) Handles Me.Load
         Common.ret = Common.Data.GetData("SELECT Name FROM sys.Tables Order by name")
         ' The buttons read cbxTables.Text as the table name.
-        cbxTables.DataSource = Common.ret.RetData.Tables(0)
-        cbxTables.DisplayMember = "Name"
+        If Common.ret.ErrorFound Then
+            MsgBox("Error getting data")
+        Else
+            cbxTables.DataSource = Common.ret.RetData.Tables(0)
+            cbxTables.DisplayMember = "Name"
+        End If
     End Sub
 
     Private Sub BtnViewTable_Click(sender As Object, e As EventArgs) Handles btnInfo.Click
         ' Doubling single quotes keeps a name with an apostrophe inside the string literal.
         Common.ret = Common.Data.GetData("SELECT Column_Name,Column_Default,Is_Nullable,Data_Type,Character_Maximum_Length FROM information_schema.columns WHERE table_name = '" & cbxTables.Text.Replace("'", "''") & "' Order BY ordinal_position")
-        grdMain.DataSource = Common.ret.RetData.Tables(0)
+        If Common.ret.ErrorFound Then
+            MsgBox("Error getting data")
+        Else
+            grdMain.DataSource = Common.ret.RetData.Tables(0)
+        End If
     End Sub
 
     Private Sub BtnList_Click(sender As Object, e As EventArgs) Handles btnListTop.Click
         Common.ret = Common.Data.GetData("SELECT Top 200 * FROM " & cbxTables.Text)
-        grdMain.DataSource = Common.ret.RetData.Tables(0)
+        If Common.ret.ErrorFound Then
+            MsgBox("Error getting data")
+        Else
+            grdMain.DataSource = Common.ret.RetData.Tables(0)
+        End If
     End Sub
 
     Private Sub BtnListAll_Click(sender As Object, e As EventArgs) Handles btnListAll.Click
