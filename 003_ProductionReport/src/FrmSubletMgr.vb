@@ -61,7 +61,7 @@ Public Class FrmSubletMgr
                 complete.AddRange(.Complete.Split(","))
                 For i As Short = 0 To complete.Count - 1
                     Dim IsSublet As New ListViewItem(complete(i).Split("\")(0))
-                    IsSublet.SubItems.Add(complete(i).Split("\")(1))
+                    IsSublet.SubItems.Add(complete(i).Split(New Char() {"\"c}, 2)(1))
                     lvwDone.Items.Add(IsSublet)
                 Next
             End If
@@ -270,6 +270,7 @@ Public Class FrmSubletMgr
 
     Private Sub BtnClear_Click(sender As Object, e As EventArgs) Handles btnClear.Click
         lvwSel.Items.Clear()
+        If Not String.IsNullOrEmpty(oCatLtr) Then FillCatItems()
         btnSave.Visible = True
     End Sub
 
