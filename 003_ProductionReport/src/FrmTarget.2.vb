@@ -95,7 +95,7 @@ Partial Public Class FrmTarget
                 Dim tempHrsTotal As Decimal = 0
                 Dim tempDaysTotal As Decimal = 0
                 Dim tempAmtTotal As Decimal = 0
-                If oTargDT.Rows.Count = 0 Then
+                If oTargDT Is Nothing OrElse oTargDT.Rows.Count = 0 Then
                     grdEst.Rows.Add(1)
                     With grdEst.Rows(grdEst.Rows.Count - 1)
                         .Cells("Level").Value = "Original Estimate"
@@ -106,7 +106,7 @@ Partial Public Class FrmTarget
                             .Cells("Days").Value = CSng(dr.Item("RO Hours")) / CSng(nudHPD.Value)
                             ' This is a plain assignment because the original estimate is the only
                             ' row in this branch.
-                            tempAmtTotal = CDec(dr.Item("Estimate $"))
+                            If IsNumeric(dr.Item("Estimate $")) Then tempAmtTotal = CDec(dr.Item("Estimate $"))
                             .Cells("Amount").Value = dr.Item("Estimate $")
                         End If
                     End With
@@ -124,7 +124,7 @@ Partial Public Class FrmTarget
                     LoadTarget()
                 End If
 
-                btnSave.Visible = False
+                If oTargDT Is Nothing OrElse oTargDT.Rows.Count > 0 Then btnSave.Visible = False
             Else
                 MsgBox("Data from Production failed to load")
             End If
