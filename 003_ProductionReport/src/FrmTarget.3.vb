@@ -41,7 +41,7 @@ Partial Public Class FrmTarget
 
         If oInsDR.Item("DayAfter") Then
             For i = 22 To 28
-                If oYearOffset = 0 Then If DateSerial(dSdate.Year, 11, i) < dSdate Then oYearOffset = 1 : i = 22
+                If oYearOffset = 0 Then If DateSerial(dSdate.Year, 11, 28) < dSdate Then oYearOffset = 1 : i = 22
                 If DateSerial(dSdate.Year + oYearOffset, 11, i).DayOfWeek = 5 Then
                     tdate = DateSerial(dSdate.Year + oYearOffset, 11, i)
                     oHol.Add(tdate.ToShortDateString, "Day after Thanksgiving - " & WeekdayName(tdate.DayOfWeek + 1) & " " & tdate.ToShortDateString)
@@ -52,7 +52,7 @@ Partial Public Class FrmTarget
 
         If oInsDR.Item("Thanks") Then
             For i = 21 To 27
-                If oYearOffset = 0 Then If DateSerial(dSdate.Year, 11, i) < dSdate Then oYearOffset = 1 : i = 21
+                If oYearOffset = 0 Then If DateSerial(dSdate.Year, 11, 27) < dSdate Then oYearOffset = 1 : i = 21
                 If DateSerial(dSdate.Year + oYearOffset, 11, i).DayOfWeek = 4 Then
                     tdate = DateSerial(dSdate.Year + oYearOffset, 11, i)
                     oHol.Add(tdate.ToShortDateString, "Thanksgiving - " & WeekdayName(tdate.DayOfWeek + 1) & " " & tdate.ToShortDateString)
@@ -77,19 +77,19 @@ Partial Public Class FrmTarget
         If oInsDR.Item("Columbus") Then
             Dim i As Byte = 8
             Do Until i > 14
-                If oYearOffset = 0 Then If DateSerial(dSdate.Year, 10, i) < dSdate Then oYearOffset = 1 : i = 8
-                i += 1
+                If oYearOffset = 0 Then If DateSerial(dSdate.Year, 10, 14) < dSdate Then oYearOffset = 1 : i = 8
                 If DateSerial(dSdate.Year + oYearOffset, 10, i).DayOfWeek = 1 Then
                     tdate = DateSerial(dSdate.Year + oYearOffset, 10, i)
                     oHol.Add(tdate.ToShortDateString, "Columbus Day - " & WeekdayName(tdate.DayOfWeek + 1) & " " & tdate.ToShortDateString)
                     Exit Do
                 End If
+                i += 1
             Loop
         End If
 
         If oInsDR.Item("Labor") Then
             For i = 1 To 7
-                If oYearOffset = 0 Then If DateSerial(dSdate.Year, 9, i) < dSdate Then oYearOffset = 1 : i = 7
+                If oYearOffset = 0 Then If DateSerial(dSdate.Year, 9, 7) < dSdate Then oYearOffset = 1 : i = 1
                 If DateSerial(dSdate.Year + oYearOffset, 9, i).DayOfWeek = 1 Then
                     tdate = DateSerial(dSdate.Year + oYearOffset, 9, i)
                     oHol.Add(tdate.ToShortDateString, "Labor Day - " & WeekdayName(tdate.DayOfWeek + 1) & " " & tdate.ToShortDateString)
@@ -126,7 +126,7 @@ Partial Public Class FrmTarget
 
         If oInsDR.Item("Memorial") Then
             For i = 25 To 31
-                If oYearOffset = 0 Then If DateSerial(dSdate.Year, 5, i) < dSdate Then oYearOffset = 1 : i = 25
+                If oYearOffset = 0 Then If DateSerial(dSdate.Year, 5, 31) < dSdate Then oYearOffset = 1 : i = 25
                 If DateSerial(dSdate.Year + oYearOffset, 5, i).DayOfWeek = 1 Then
                     tdate = DateSerial(dSdate.Year + oYearOffset, 5, i)
                     oHol.Add(tdate.ToShortDateString, "Memorial Day - " & WeekdayName(tdate.DayOfWeek + 1) & " " & tdate.ToShortDateString)
@@ -137,9 +137,9 @@ Partial Public Class FrmTarget
 
         If oInsDR.Item("Presidents") Then
             For i = 15 To 21
-                If oYearOffset = 0 Then If DateSerial(dSdate.Year, 2, i) < dSdate Then oYearOffset = 1 : i = 15
-                If DateSerial(dSdate.Year, 2, i).DayOfWeek = 1 Then
-                    tdate = DateSerial(dSdate.Year, 2, i)
+                If oYearOffset = 0 Then If DateSerial(dSdate.Year, 2, 21) < dSdate Then oYearOffset = 1 : i = 15
+                If DateSerial(dSdate.Year + oYearOffset, 2, i).DayOfWeek = 1 Then
+                    tdate = DateSerial(dSdate.Year + oYearOffset, 2, i)
                     oHol.Add(tdate.ToShortDateString, "Presidents Day - " & WeekdayName(tdate.DayOfWeek + 1) & " " & tdate.ToShortDateString)
                     Exit For
                 End If
@@ -148,9 +148,9 @@ Partial Public Class FrmTarget
 
         If oInsDR.Item("MLK") Then
             For i = 15 To 21
-                If oYearOffset = 0 Then If DateSerial(dSdate.Year, 1, i) < dSdate Then oYearOffset = 1 : i = 15
-                If DateSerial(dSdate.Year, 1, i).DayOfWeek = 1 Then
-                    tdate = DateSerial(dSdate.Year, 1, i)
+                If oYearOffset = 0 Then If DateSerial(dSdate.Year, 1, 21) < dSdate Then oYearOffset = 1 : i = 15
+                If DateSerial(dSdate.Year + oYearOffset, 1, i).DayOfWeek = 1 Then
+                    tdate = DateSerial(dSdate.Year + oYearOffset, 1, i)
                     oHol.Add(tdate.ToShortDateString, "MLK - " & WeekdayName(tdate.DayOfWeek + 1) & " " & tdate.ToShortDateString)
                     Exit For
                 End If
