@@ -124,8 +124,8 @@ Partial Public Class FrmTarget
             End If
             If chkInclWeekends.Checked = False Then
                 ' Weekday defaults to Sunday = 1 and Saturday = 7. A holiday on a weekend, with
-                ' both excluded, extends the window by two days.
-                If Weekday(iDate) = 1 Or Weekday(iDate) = 7 Then
+                ' both excluded, extends the window by one day and counts as a holiday.
+                If (Weekday(iDate) = 1 Or Weekday(iDate) = 7) And Not (chkInclHolidays.Checked = False AndAlso oHol.ContainsKey(iDate.ToShortDateString)) Then
                     i = i + 1
                     oSkipWeekends += 1
                 End If
@@ -318,8 +318,9 @@ Partial Public Class FrmTarget
 
     End Sub
     Private Sub CbxDed_MouseUp(sender As Object, e As MouseEventArgs) Handles chkDed.MouseUp
-        ' Cleared first so that "$", empty text or a placeholder leaves no deductible recorded.
-        gbxDed.Tag = ""
+        ' Cleared first, unless a preset is in use, so that "$", empty text or the typed-amount
+        ' placeholder leaves no deductible recorded.
+        If tbxDed.Text <> "Other amt." Then gbxDed.Tag = ""
         If tbxDed.Text = "$" Then
         ElseIf tbxDed.Text = "" Then
         ElseIf tbxDed.Text = "Other amt." Then
@@ -340,9 +341,11 @@ Partial Public Class FrmTarget
     End Sub
 
     Private Sub TbxDed_KeyUp(sender As Object, e As KeyEventArgs) Handles tbxDed.KeyUp
-        ' "$", empty text and the placeholders are accepted silently as partial input.
+        ' "$" and empty text clear the recorded amount; the placeholders are accepted silently.
         If tbxDed.Text = "$" Then
+            gbxDed.Tag = ""
         ElseIf tbxDed.Text = "" Then
+            gbxDed.Tag = ""
         ElseIf tbxDed.Text = "Other amt." Then
         ElseIf tbxDed.Text = "Enter Deductible" Then
         ElseIf IsNumeric(tbxDed.Text) Then
