@@ -67,7 +67,7 @@ Partial Public Class FrmTarget
                 oStrb.Append("This authorization covers the " & grdEst.Rows(grdEst.RowCount - 2).Cells("Level").Value)
                 If tbxEstLines.Text <> String.Empty Then oStrb.Append(" lines " & tbxEstLines.Text)
                 ' In the note the amount clause is left out when the label isn't numeric. The
-                ' email and text versions pass the label to FormatCurrency unconditionally.
+                ' email and text versions leave it out in the same way.
                 If IsNumeric(lblEstimateAmt.Text) Then oStrb.Append(" in the amount of " & FormatCurrency(lblEstimateAmt.Text, 2) & "." & ControlChars.NewLine)
                 oStrb.AppendLine("Calculate " & grdEst.Rows(grdEst.RowCount - 2).Cells("Level").Value & " RO hours " & "(" & grdEst.Rows(grdEst.RowCount - 2).Cells("Hours").Value & ") at " & CStr(lblDaysRounded.Text) & " days")
                 ' The delay section appears only when the total delay label is numeric and above
@@ -188,7 +188,7 @@ Partial Public Class FrmTarget
 
                     oStrb.Append("This authorization covers the " & grdEst.Rows(grdEst.RowCount - 2).Cells("Level").Value)
                     If tbxEstLines.Text <> String.Empty Then oStrb.Append(" lines " & tbxEstLines.Text)
-                    oStrb.Append(" in the amount of " & FormatCurrency(lblEstimateAmt.Text, 2) & "." & ControlChars.NewLine)
+                    If IsNumeric(lblEstimateAmt.Text) Then oStrb.Append(" in the amount of " & FormatCurrency(lblEstimateAmt.Text, 2) & "." & ControlChars.NewLine)
                     oStrb.AppendLine("Calculate " & grdEst.Rows(grdEst.RowCount - 2).Cells("Level").Value & " RO hours " & "(" & grdEst.Rows(grdEst.RowCount - 2).Cells("Hours").Value & ") at " & CStr(lblDaysRounded.Text) & " days")
                     If IsNumeric(lblTotalDelay.Text) Then
                         If CDbl(lblTotalDelay.Text) > 0 Then
@@ -291,7 +291,7 @@ Partial Public Class FrmTarget
                 Else
                     oStrb.Append("This authorization covers the " & grdEst.Rows(grdEst.RowCount - 2).Cells("Level").Value)
                     If tbxEstLines.Text <> String.Empty Then oStrb.Append(" lines " & tbxEstLines.Text)
-                    oStrb.Append(" in the amount of " & FormatCurrency(lblEstimateAmt.Text, 2) & "." & ControlChars.NewLine)
+                    If IsNumeric(lblEstimateAmt.Text) Then oStrb.Append(" in the amount of " & FormatCurrency(lblEstimateAmt.Text, 2) & "." & ControlChars.NewLine)
                     oStrb.AppendLine("Calculate " & grdEst.Rows(grdEst.RowCount - 2).Cells("Level").Value & " RO hours " & "(" & grdEst.Rows(grdEst.RowCount - 2).Cells("Hours").Value & ") at " & CStr(lblDaysRounded.Text) & " days")
                     If IsNumeric(lblTotalDelay.Text) Then
                         If CDbl(lblTotalDelay.Text) > 0 Then
