@@ -45,16 +45,20 @@ Partial Public Class FrmTarget
                 oInsVlSB.Append("," & oInsDR.Item("ID"))
                 oInsSB.Append(",ROHours")
                 oInsVlSB.Append("," & dr.Item("RO Hours")) 'this will be the hour of the estimate
-                oInsSB.Append(",ROAmount")
-                oInsVlSB.Append("," & dr.Item("Estimate $"))
+                If IsNumeric(dr.Item("Estimate $")) Then
+                    oInsSB.Append(",ROAmount")
+                    oInsVlSB.Append("," & dr.Item("Estimate $"))
+                End If
                 oInsSB.Append(",[Start]")
                 oInsVlSB.Append("," & WSQ(calStart.SelectionStart))
                 oInsSB.Append(",[Level]")
                 oInsVlSB.Append("," & oInsDT.Rows.Count)
                 oInsSB.Append(",[Hours]")
                 oInsVlSB.Append("," & (CSng(dr.Item("RO Hours")) - oPriorEstHrs))
-                oInsSB.Append(",Amount")
-                oInsVlSB.Append("," & Decimal.Subtract(dr.Item("Estimate $"), oPriorEstAmt))
+                If IsNumeric(dr.Item("Estimate $")) Then
+                    oInsSB.Append(",Amount")
+                    oInsVlSB.Append("," & Decimal.Subtract(dr.Item("Estimate $"), oPriorEstAmt))
+                End If
                 oInsSB.Append(",[DaysCust]")
                 oInsVlSB.Append("," & (CSng(dr.Item("RO Hours")) - oPriorEstHrs) / Convert.ToSingle(nudHPD.Value))
 
@@ -63,10 +67,11 @@ Partial Public Class FrmTarget
                                                "SELECT NEWID = SCOPE_IDENTITY()")
 
                 If ret.ErrorFound Then
-
+                    Errors.SendSQLError("Insert supplement", ret, True, True)
+                Else
+                    ret = Data.GetData("SELECT * FROM Targets WHERE ShopID = " & oClsShop.ID & " And RONo = " & dr.Item("RO Number") & " Order by Level")
+                    oTgtDt = ret.RetData.Tables(0)
                 End If
-                ret = Data.GetData("SELECT * FROM Targets WHERE ShopID = " & oClsShop.ID & " And RONo = " & dr.Item("RO Number") & " Order by Level")
-                oTgtDt = ret.RetData.Tables(0)
 
             End If
 
