@@ -225,6 +225,7 @@ Public Class FrmUserSetup
             End If
 
         Catch ex As Exception
+            MsgBox("Error creating user: " & ex.Message, MsgBoxStyle.Critical, "Error")
             Return False
         End Try
     End Function
