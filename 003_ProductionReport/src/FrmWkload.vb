@@ -57,6 +57,9 @@ Public Class FrmWkload
     ''' </summary>
     Private Sub BtnOK_Click(sender As Object, e As EventArgs) Handles btnOK.Click
         oClsUserPref.WkldHide = chkNoShow.Checked
+        RbnGraph_MouseUp(rbnGraph, Nothing)
+        RbnTables_MouseUp(rbnTables, Nothing)
+        RbnBoth_MouseUp(rbnBoth, Nothing)
         Close()
     End Sub
 
