@@ -27,7 +27,7 @@ Module HTML
             .AppendLine("<!DOCTYPE html>")
             .AppendLine("<html>")
             .AppendLine("<head>")
-            .AppendLine("<meta name=""viewport"" content=""width=device-width, initial - scale = 1"">")
+            .AppendLine("<meta name=""viewport"" content=""width=device-width, initial-scale=1"">")
             .AppendLine("<style>")   'Set the indentation of the paragraph
             .AppendLine("   div.a {Text-indent: 30px;}")
             .AppendLine("   div.b {Text-indent: 60px;}")
@@ -42,8 +42,8 @@ Module HTML
             .AppendLine("   table.mytable td {border: 1px solid #ccc;font-size: 12pt;Text-align:Left;font-family:Calibri}")
             .AppendLine("</style>")
             .AppendLine("<style>")
-            .AppendLine("   .collapsible {background-Color:#777;color:white;cursor:pointer;padding: 6px;width: 100%;border:none;Text-align: Left();outline:none;Font-Size:15px;>}")
-            .AppendLine("   .active, .collapsible: hover {background - color:  #555;}")
+            .AppendLine("   .collapsible {background-Color:#777;color:white;cursor:pointer;padding: 6px;width: 100%;border:none;Text-align: Left;outline:none;Font-Size:15px;}")
+            .AppendLine("   .active, .collapsible:hover {background-color:  #555;}")
             .AppendLine("   .content {padding:0 18px;max-height:0;overflow: hidden;transition: max-height 0.2s ease-out;background-color:#f1f1f1;}")
             .AppendLine("</style>")
 
@@ -452,7 +452,7 @@ Module HTML
             Return ""
         ElseIf oState Is Nothing Then
             Return ""
-        ElseIf oState Is GetType(Boolean) Then
+        ElseIf TypeOf oState Is Boolean Then
             Return IIf(oState, "&#x2705;", "&#10060;")
         Else
             ' Text "True" and "False" become a tick and a no-entry sign. Any other text is
