@@ -38,6 +38,12 @@ Module PreShopProd
         Next
 
         ret = Data.GetData($"SELECT * FROM [obroRaDB].[dbo].[InsLike] ORDER BY Name")
+        If ret.IsNothing Or ret.ErrorFound Then
+            oEmail = New ClsEmail
+            oEmail.Body = IIf(ret.IsNothing, "Returned nothing", "") & IIf(ret.ErrorFound, "Error: " & ret.ErrorInfo, "")
+            Email.TextSupport(oEmail)
+            Return DialogResult.Cancel
+        End If
         For Each ooRow As DataRow In ret.RetData.Tables(0).Rows
             oInsLikeDic.Add(ooRow.Item("Name"), ooRow.Item("Alias"))
         Next
@@ -91,6 +97,12 @@ Module PreShopProd
         Next
 
         ret = Data.GetData($"SELECT * FROM [obroRaDB].[dbo].[Casing] ORDER BY Typed")
+        If ret.IsNothing Or ret.ErrorFound Then
+            oEmail = New ClsEmail
+            oEmail.Body = IIf(ret.IsNothing, "Returned nothing", "") & IIf(ret.ErrorFound, "Error: " & ret.ErrorInfo, "")
+            Email.TextSupport(oEmail)
+            Return DialogResult.Cancel
+        End If
         For Each ooRow As DataRow In ret.RetData.Tables(0).Rows
             ' Keys are upper-cased while values keep their cased form, so callers must look up
             ' with upper-case text.
@@ -114,17 +126,17 @@ Module PreShopProd
             End If
 
             Dim ooDT = ret.RetData.Tables(0)
-            For ix As SByte = 0 To ooDT.Rows.Count - 1
+            For ix As Integer = 0 To ooDT.Rows.Count - 1
                 ' Only cccCols rows go into CCC_Col; rows from both tables become columns of oDT
                 ' and entries in ColsList.
-                If ooDT(ix).Item("Seq") = 1 Then
-                    CCC_Col.Add(ooDT(ix).Item("SentColName"))
+                If ooDT.Rows(ix).Item("Seq") = 1 Then
+                    CCC_Col.Add(ooDT.Rows(ix).Item("SentColName"))
                 End If
                 ' Coltype must hold a type name Type.GetType resolves, such as System.String; a
                 ' repeated SentColName makes Columns.Add throw, which the Catch below turns into a
                 ' shutdown dialog.
-                oDT.Columns.Add(ooDT(ix).Item("SentColName"), Type.GetType(ooDT(ix).Item("Coltype")))
-                ColsList.Add(ooDT(ix).Item("SentColName"))
+                oDT.Columns.Add(ooDT.Rows(ix).Item("SentColName"), Type.GetType(ooDT.Rows(ix).Item("Coltype")))
+                ColsList.Add(ooDT.Rows(ix).Item("SentColName"))
             Next
             'Used for debugging purposes.
             ooDT = Nothing
@@ -141,6 +153,10 @@ Module PreShopProd
     Private Function BuildReportTypes() As DialogResult
         ' ID is the key in every dictionary built here.
         ret = Data.GetData("SELECT * FROM ReportTypes Order By MenuDept")
+        If ret.IsNothing Or ret.ErrorFound Then
+            SendSQLError("Get PreShop/BuildReportTypes/ReportTypes", ret, True, True)
+            Return DialogResult.Cancel
+        End If
         oReportTypeDT = ret.RetData.Tables(0)
         For Each ooRow As DataRow In oReportTypeDT.Rows
             'This dictionary is used in the arguments fof a report.
