@@ -21,18 +21,17 @@ Module PrintReport
         Dim f As Font = New Font(oClsProd.PrtCellsFont, oClsProd.PrtCellsSize)
 
         Dim dum As String
-        ' These widths are Byte, so they only hold 0 to 255 pixels. Assigning a measured width
-        ' above 255 throws an OverflowException.
-        Dim vehicleLen As Byte
-        Dim ownerLen As Byte
-        Dim colorLen As Byte
-        Dim subletLen As Byte
-        Dim writerLen As Byte
-        Dim insLen As Byte
-        Dim phaseLen As Byte
-        Dim techLen As Byte
-        Dim paintLen As Byte
-        Dim notesLen As Byte
+        ' These widths are whole pixels.
+        Dim vehicleLen As Integer
+        Dim ownerLen As Integer
+        Dim colorLen As Integer
+        Dim subletLen As Integer
+        Dim writerLen As Integer
+        Dim insLen As Integer
+        Dim phaseLen As Integer
+        Dim techLen As Integer
+        Dim paintLen As Integer
+        Dim notesLen As Integer
         ' Each width is the pixel width of N copies of "a", where N is the column's character
         ' limit. The cells are cut to that same N below, so the text fits the header width. A
         ' limit of 0 leaves the width at 0 and the column unsized.
@@ -81,6 +80,7 @@ Module PrintReport
         ' The screen device context is only needed for measuring, so it is released before the
         ' table is built.
         g.Dispose()
+        f.Dispose()
 
         If oPrintGrid Then
             dv = Crab.dv
@@ -333,6 +333,8 @@ Module PrintReport
                                     sb.AppendLine("<td class=""td_l" & tclass & """>" & HtmlText(r("Sublet")) & "</td>")
                                 End If
                                 subcodes = Nothing
+                            Else
+                                sb.AppendLine("<td class=""td_l" & tclass & """></td>")
                             End If
                         End If
 
@@ -424,18 +426,17 @@ Module PrintReport
         Dim f As Font = New Font(oClsProd.PrtCellsFont, oClsProd.PrtCellsSize)
 
         Dim dum As String
-        ' Byte widths only hold 0 to 255 pixels. A larger measured width throws an
-        ' OverflowException.
-        Dim vehicleLen As Byte
-        Dim ownerLen As Byte
-        Dim colorLen As Byte
-        Dim subletLen As Byte
-        Dim writerLen As Byte
-        Dim insLen As Byte
-        Dim phaseLen As Byte
-        Dim techLen As Byte
-        Dim paintLen As Byte
-        Dim notesLen As Byte
+        ' The widths are whole pixels.
+        Dim vehicleLen As Integer
+        Dim ownerLen As Integer
+        Dim colorLen As Integer
+        Dim subletLen As Integer
+        Dim writerLen As Integer
+        Dim insLen As Integer
+        Dim phaseLen As Integer
+        Dim techLen As Integer
+        Dim paintLen As Integer
+        Dim notesLen As Integer
         ' The width is the pixel width of N letters "a", where N is the character limit that the
         ' cells are also cut to below.
         With oClsProd
@@ -481,6 +482,7 @@ Module PrintReport
             End If
         End With
         g.Dispose()
+        f.Dispose()
 
         If oPrintGrid Then
             ' With oPrintGrid, the grid's own view is printed, and the display filter and sort are
@@ -697,6 +699,8 @@ Module PrintReport
                                     sb.AppendLine("<td class=""td_l" & tclass & """>" & HtmlText(r("Sublet")) & "</td>")
                                 End If
                                 subcodes = Nothing
+                            Else
+                                sb.AppendLine("<td class=""td_l" & tclass & """></td>")
                             End If
                         End If
 
