@@ -1208,7 +1208,7 @@ Exit_CheckAndUpdate:
                 .CCCLocation = Info.Locations,
                 .ShopName = Info.LocShop
                  }
-                Dim oShopSearch As String = ShopSearch.GetShopSearch(Info.Locations)
+                Dim oShopSearch As String = ShopSearch.GetShopSearch(Info.Location)
                 If String.IsNullOrEmpty(oShopSearch) Then oShopSearch = Info.Location
                 Dim oGet As Boolean
                 Try

@@ -11,7 +11,7 @@ Module ShopSearch
         ' Upper-casing lets the case-sensitive Contains checks match the upper-case chain names.
         ' The first match wins, and with no match an empty query is returned and oClsShop is left
         ' unchanged.
-        oLocation = Crab.Info.Location.ToUpper()
+        oLocation = oLocation.ToUpper()
 
         If oLocation.Contains("CALIBER") Then
             'Shop Name
@@ -54,11 +54,11 @@ Module ShopSearch
             shopParts.Remove("CHAMPIONS")
 
             'Handle shop number, if present
-            If shopParts(0).StartsWith("#") Then
+            If shopParts.Count > 0 AndAlso shopParts(0).StartsWith("#") Then
                 Common.oClsShop.ShopNo = shopParts(0).Substring(1)
             End If
             'Remove shop number from the list regardless of whether it was found
-            shopParts.RemoveAt(0)
+            If shopParts.Count > 0 Then shopParts.RemoveAt(0)
 
             'Build ClsShop.ShopName by joining the remaining parts
             Common.oClsShop.ShopName = Globalization.CultureInfo.CurrentCulture.TextInfo.ToTitleCase(String.Join(" ", shopParts.ToArray).ToLower)
@@ -135,8 +135,10 @@ Module ShopSearch
         selectionForm.Controls.Add(buttonPanel)
 
         ' Show dialog and return selected business
-        If selectionForm.ShowDialog() = DialogResult.OK AndAlso listBox.SelectedIndex >= 0 Then
-            Return results(listBox.SelectedIndex)
+        Dim selectedIndex As Integer = If(selectionForm.ShowDialog() = DialogResult.OK, listBox.SelectedIndex, -1)
+        selectionForm.Dispose()
+        If selectedIndex >= 0 Then
+            Return results(selectedIndex)
         End If
         Return Nothing
     End Function
