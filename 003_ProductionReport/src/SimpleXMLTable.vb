@@ -97,7 +97,10 @@ Public Module SimpleXMLTable
                     ' Reached only when no header was written. Every row is then output as plain,
                     ' untrimmed td cells.
                     For Each row As XmlNode In dataNodes
-                        Dim cellNodes = row.SelectNodes(".//Data")
+                        Dim cellNodes = row.SelectNodes(".//ss:Data", CreateNamespaceManager(xmlDoc))
+                        If cellNodes Is Nothing OrElse cellNodes.Count = 0 Then
+                            cellNodes = row.SelectNodes(".//Data")
+                        End If
                         If cellNodes.Count > 0 Then
                             html.AppendLine("  <tr>")
                             For Each cell As XmlNode In cellNodes
@@ -128,7 +131,7 @@ Public Module SimpleXMLTable
                 Dim columnsPerRow = 10
 
                 ' Create HTML rows based on column pattern
-                For i As Short = 0 To dataValues.Count - 1 Step columnsPerRow
+                For i As Integer = 0 To dataValues.Count - 1 Step columnsPerRow
                     html.AppendLine("  <tr>")
                     ' The last row takes only the remaining values, so it can be shorter than 10.
                     For j As Short = 0 To Math.Min(columnsPerRow - 1, dataValues.Count - i - 1)
