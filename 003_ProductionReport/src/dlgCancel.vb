@@ -44,6 +44,7 @@ Public Class dlgCancel
                 ' No or Cancel keeps the dialog open and returns to the name field.
                 If MessageBox.Show("Send message with no information?", "Send Message",
                                    MessageBoxButtons.YesNoCancel, MessageBoxIcon.Question) <> DialogResult.Yes Then
+                    Me.DialogResult = DialogResult.None
                     tbxName.Focus()
                     Exit Sub
                 End If
