@@ -94,11 +94,11 @@ Public Class frmIns
 
         '* Size and position form
         Me.Width = 560
+        ' The height is capped at the screen's working area however many rows are added.
+        Me.MaximumSize = New Size(My.Computer.Screen.WorkingArea.Width, My.Computer.Screen.WorkingArea.Height)
         ' This must come after the row loop so the grown height is centred.
         Me.Top = (My.Computer.Screen.WorkingArea.Height - Me.Height) / 2
         Me.Left = (My.Computer.Screen.WorkingArea.Width - Me.Width) / 2
-        ' The height is capped at the screen's working area however many rows are added.
-        Me.MaximumSize = New Size(My.Computer.Screen.WorkingArea.Width, My.Computer.Screen.WorkingArea.Height)
 
         '* Unselect rows and clear selected rows count
         grdMain.ClearSelection()
