@@ -82,8 +82,12 @@ Partial Public Class FrmOptions
                 Dim oDic As Dictionary(Of String, String) = ExtractRowData(oRowColl, Crab.XLCol)
                 ' A row with the wrong value count is reported and dropped, and the loop carries
                 ' on with the next one.
-                If Not AddDataRowToTable(oDic) Then
-                End If
+                Try
+                    If Not AddDataRowToTable(oDic) Then
+                    End If
+                Catch ex As KeyNotFoundException
+                    MsgBox("Mismatch column count - headers: " & WB(Crab.XLCol.Count) & " and cell count: " & WB(oRowColl.Count))
+                End Try
             End If
         Next
         grdOptions.DataSource = oTestDT
@@ -523,6 +527,8 @@ Partial Public Class FrmOptions
     Private Sub UpdateInsNumeric(oInsID As Short, oCol As String, oValue As Decimal)
         ret = Data.DoCommand("UPDATE InsCos Set " & oCol & " = " & oValue & " WHERE ID = " & oInsID)
         If ret.ErrorFound Then
+            MsgBox("Error saving profile setting." & vbCrLf & "Error: " & ret.ErrorInfo)
+            FillTarget(oInsID)
         Else
             oRbldInsCos = True
         End If
@@ -535,6 +541,8 @@ Partial Public Class FrmOptions
     Private Sub UpdateInsBoolean(oInsID As Short, oCol As String, oValue As Boolean)
         ret = Data.DoCommand("UPDATE InsCos SET " & oCol & " = " & IIf(oValue, 1, 0) & " WHERE ID = " & oInsID)
         If ret.ErrorFound Then
+            MsgBox("Error saving profile setting." & vbCrLf & "Error: " & ret.ErrorInfo)
+            FillTarget(oInsID)
         Else
             oRbldInsCos = True
         End If
