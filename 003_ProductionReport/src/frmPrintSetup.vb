@@ -37,7 +37,7 @@ Public Class frmPrintSetup
             Next
         Catch ex As Exception
             MsgBox("Failed at loading installed printers" & vbCrLf & "Error: " & ex.Message _
-                   & vbCrLf & "Installed printers:" & vbCrLf & Join({cbxPrinters.Items.ToString}, vbCrLf))
+                   & vbCrLf & "Installed printers:" & vbCrLf & Join(cbxPrinters.Items.Cast(Of String).ToArray, vbCrLf))
         End Try
 
         Try
@@ -153,5 +153,10 @@ Public Class frmPrintSetup
     Private Sub ChkSystemDefault_MouseUp(sender As Object, e As MouseEventArgs) Handles ChkSystemDefault.MouseUp
         ' By MouseUp the click has already toggled Checked, so this reads the new state.
         cbxPrinters.Enabled = Not ChkSystemDefault.Checked
+    End Sub
+
+    Private Sub ChkSystemDefault_CheckedChanged(sender As Object, e As EventArgs) Handles ChkSystemDefault.CheckedChanged
+        ' Load sets Checked in both modes, and a single print keeps its printer list enabled.
+        If Not oLoading Then cbxPrinters.Enabled = Not ChkSystemDefault.Checked
     End Sub
 End Class
