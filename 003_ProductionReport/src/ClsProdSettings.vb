@@ -140,7 +140,7 @@ Public Class ClsProdSettings
     ''' <summary>
     ''' Blank entries are skipped and the rest trimmed, so "10, 12.5,,8" gives [10,12.5,8]. One
     ''' entry that will not parse empties the whole list and is reported to support. Parsing uses
-    ''' the current culture.
+    ''' the invariant culture, as the widths are saved.
     ''' </summary>
     Private Function ParseDecimalList(value As String) As List(Of Decimal)
         If String.IsNullOrEmpty(value) Then
@@ -150,7 +150,7 @@ Public Class ClsProdSettings
         Try
             Return value.Split(","c).
                      Where(Function(s) Not String.IsNullOrWhiteSpace(s)).
-                     Select(Function(s) Decimal.Parse(s.Trim())).
+                     Select(Function(s) Decimal.Parse(s.Trim(), Globalization.CultureInfo.InvariantCulture)).
                      ToList()
         Catch ex As Exception
             LogError("ParseDecimalList", ex)
