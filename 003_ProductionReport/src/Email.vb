@@ -574,10 +574,9 @@ Module Email
             S.SMTPSupport.Send(myMessage)
 
             If oSent.ShowUI Or oSent.ShowMsg Then
-                Using frm As New DlgMini("Email sent successfully.", 2000, True)
-                    frm.Show()
-                    Application.DoEvents()
-                End Using
+                Dim frm As New DlgMini("Email sent successfully.", 2000, True)
+                frm.Show()
+                Application.DoEvents()
             End If
         Catch ex As System.Exception
             If oSent.ShowUI Then

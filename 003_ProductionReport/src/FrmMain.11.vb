@@ -319,10 +319,9 @@ Partial Public Class FrmMain
         'Create cloud folders if first time use of this feature.
         If oNewDir = True Then
 
-            Using dlg As New DlgMini("Please wait while program is preparing for first time use of this feature.", 2000, True)
-                dlg.Show()
-                My.Application.DoEvents()
-            End Using
+            Dim oWaitDlg As New DlgMini("Please wait while program is preparing for first time use of this feature.", 2000, True)
+            oWaitDlg.Show()
+            My.Application.DoEvents()
 
             My.Application.DoEvents()
 
@@ -339,10 +338,9 @@ Partial Public Class FrmMain
                 Next
 
                 If t = True Then
-                    Using dlg As New DlgMini("Shop folder and all subfolders have been created.", 2000, True)
-                        dlg.Show()
-                        My.Application.DoEvents()
-                    End Using
+                    Dim oDoneDlg As New DlgMini("Shop folder and all subfolders have been created.", 2000, True)
+                    oDoneDlg.Show()
+                    My.Application.DoEvents()
                 Else
                     MessageBox.Show("Failed to create new directories on the cloud web address." & vbCrLf & "Contact support on this issue at (555) 555-0100.", "Create Directory Failed", MessageBoxButtons.OK, MessageBoxIcon.Error)
                 End If
