@@ -433,45 +433,50 @@ Public Class ClsCompany
 
         Select Case CStr(If(oValue Is Nothing, TypeCode.Empty, Type.GetTypeCode(oValue.GetType)))
             Case TypeCode.Empty, TypeCode.DBNull
-                If IsNumeric(oID) Then ret = Data.DoCommand("UPDATE " & dbName & " SET " & oSetting & " = NULL WHERE ID = " & oID)
+                If IsNumeric(oID) Then RunUpdate("UPDATE " & dbName & " SET " & oSetting & " = NULL WHERE ID = " & oID)
                 Return Nothing
             Case TypeCode.Boolean
-                If IsNumeric(oID) Then ret = Data.DoCommand("UPDATE " & dbName & " SET " & oSetting & " = " & WSQ(CBool(oValue)) & " WHERE ID = " & oID)
+                If IsNumeric(oID) Then RunUpdate("UPDATE " & dbName & " SET " & oSetting & " = " & WSQ(CBool(oValue)) & " WHERE ID = " & oID)
                 Return CBool(oValue)
             Case TypeCode.Char
-                If IsNumeric(oID) Then ret = Data.DoCommand("UPDATE " & dbName & " SET " & oSetting & " = " & CChar(oValue) & " WHERE ID = " & oID)
+                If IsNumeric(oID) Then RunUpdate("UPDATE " & dbName & " SET " & oSetting & " = " & CChar(oValue) & " WHERE ID = " & oID)
                 Return CChar(oValue)
             Case TypeCode.Byte
-                If IsNumeric(oID) Then ret = Data.DoCommand("UPDATE " & dbName & " SET " & oSetting & " = " & CByte(oValue) & " WHERE ID = " & oID)
+                If IsNumeric(oID) Then RunUpdate("UPDATE " & dbName & " SET " & oSetting & " = " & CByte(oValue) & " WHERE ID = " & oID)
                 Return CByte(oValue)
             Case TypeCode.Int16
-                If IsNumeric(oID) Then ret = Data.DoCommand("UPDATE " & dbName & " SET " & oSetting & " = " & CShort(oValue) & " WHERE ID = " & oID)
+                If IsNumeric(oID) Then RunUpdate("UPDATE " & dbName & " SET " & oSetting & " = " & CShort(oValue) & " WHERE ID = " & oID)
                 Return CShort(oValue)
             Case TypeCode.Int32
-                If IsNumeric(oID) Then ret = Data.DoCommand("UPDATE " & dbName & " SET " & oSetting & " = " & CInt(oValue) & " WHERE ID = " & oID)
+                If IsNumeric(oID) Then RunUpdate("UPDATE " & dbName & " SET " & oSetting & " = " & CInt(oValue) & " WHERE ID = " & oID)
                 Return CInt(oValue)
             Case TypeCode.Int64
-                If IsNumeric(oID) Then ret = Data.DoCommand("UPDATE " & dbName & " SET " & oSetting & " = " & CLng(oValue) & " WHERE ID = " & oID)
+                If IsNumeric(oID) Then RunUpdate("UPDATE " & dbName & " SET " & oSetting & " = " & CLng(oValue) & " WHERE ID = " & oID)
                 Return CLng(oValue)
             Case TypeCode.Single
-                If IsNumeric(oID) Then ret = Data.DoCommand("UPDATE " & dbName & " SET " & oSetting & " = " & CSng(oValue) & " WHERE ID = " & oID)
+                If IsNumeric(oID) Then RunUpdate("UPDATE " & dbName & " SET " & oSetting & " = " & CSng(oValue) & " WHERE ID = " & oID)
                 Return CSng(oValue)
             Case TypeCode.Double
-                If IsNumeric(oID) Then ret = Data.DoCommand("UPDATE " & dbName & " SET " & oSetting & " = " & CDbl(oValue) & " WHERE ID = " & oID)
+                If IsNumeric(oID) Then RunUpdate("UPDATE " & dbName & " SET " & oSetting & " = " & CDbl(oValue) & " WHERE ID = " & oID)
                 Return CDbl(oValue)
             Case TypeCode.Decimal
-                If IsNumeric(oID) Then ret = Data.DoCommand("UPDATE " & dbName & " SET " & oSetting & " = " & CDec(oValue) & " WHERE ID = " & oID)
+                If IsNumeric(oID) Then RunUpdate("UPDATE " & dbName & " SET " & oSetting & " = " & CDec(oValue) & " WHERE ID = " & oID)
                 Return CDec(oValue)
             Case TypeCode.DateTime
-                If IsNumeric(oID) Then ret = Data.DoCommand("UPDATE " & dbName & " SET " & oSetting & " = " & WSQ(CDate(oValue)) & " WHERE ID = " & oID)
+                If IsNumeric(oID) Then RunUpdate("UPDATE " & dbName & " SET " & oSetting & " = " & WSQ(CDate(oValue)) & " WHERE ID = " & oID)
                 Return CDate(oValue)
             Case TypeCode.String
-                If IsNumeric(oID) Then ret = Data.DoCommand("UPDATE " & dbName & " SET " & oSetting & " = " & WSQ(CStr(oValue)) & " WHERE ID = " & oID)
+                If IsNumeric(oID) Then RunUpdate("UPDATE " & dbName & " SET " & oSetting & " = " & WSQ(CStr(oValue)) & " WHERE ID = " & oID)
                 Return CStr(oValue)
             Case Else
                 MsgBox("No value for " & CStr(If(oValue Is Nothing, TypeCode.Empty, Type.GetTypeCode(oValue.GetType))) & " (" & oSetting & ")")
                 Return oValue
         End Select
     End Function
+
+    Private Sub RunUpdate(sql As String)
+        ret = Data.DoCommand(sql)
+        If ret.ErrorFound Then SendSQLError("ClsCompany setting", ret)
+    End Sub
 
 End Class

@@ -301,66 +301,66 @@ Public Class ClsUser
         Select Case otype
             Case TypeCode.Empty, TypeCode.DBNull
                 If IsNumeric(ID) Then
-                    ret = Data.DoCommand("Use [obroRaDB] UPDATE " & dbName & " SET " & oSetting & " = NULL WHERE ID = " & ID)
+                    RunUpdate("Use [obroRaDB] UPDATE " & dbName & " SET " & oSetting & " = NULL WHERE ID = " & ID)
                 End If
                 Return Nothing
             Case TypeCode.Boolean
                 If IsNumeric(ID) Then
-                    ret = Data.DoCommand("Use [obroRaDB] UPDATE " & dbName & " SET " & oSetting & " = " & WSQ(CBool(oValue)) & " WHERE ID = " & ID)
+                    RunUpdate("Use [obroRaDB] UPDATE " & dbName & " SET " & oSetting & " = " & WSQ(CBool(oValue)) & " WHERE ID = " & ID)
                 End If
                 Return CBool(oValue)
             Case TypeCode.Char
                 If IsNumeric(ID) Then
-                    ret = Data.DoCommand("Use [obroRaDB] UPDATE " & dbName & " SET " & oSetting & " = " & CStr(CChar(oValue)) & " WHERE ID = " & ID)
+                    RunUpdate("Use [obroRaDB] UPDATE " & dbName & " SET " & oSetting & " = " & CStr(CChar(oValue)) & " WHERE ID = " & ID)
                 End If
                 Return CChar(oValue)
             Case TypeCode.Byte
                 If IsNumeric(ID) Then
-                    ret = Data.DoCommand("Use [obroRaDB] UPDATE " & dbName & " SET " & oSetting & " = " & CStr(CByte(oValue)) & " WHERE ID = " & ID)
+                    RunUpdate("Use [obroRaDB] UPDATE " & dbName & " SET " & oSetting & " = " & CStr(CByte(oValue)) & " WHERE ID = " & ID)
                 End If
                 Return CByte(oValue)
             Case TypeCode.Int16
                 If IsNumeric(ID) Then
-                    ret = Data.DoCommand("Use [obroRaDB] UPDATE " & dbName & " SET " & oSetting & " = " & CStr(CShort(oValue)) & " WHERE ID = " & ID)
+                    RunUpdate("Use [obroRaDB] UPDATE " & dbName & " SET " & oSetting & " = " & CStr(CShort(oValue)) & " WHERE ID = " & ID)
                 End If
                 Return CShort(oValue)
             Case TypeCode.Int32
                 If IsNumeric(ID) Then
-                    ret = Data.DoCommand("Use [obroRaDB] UPDATE " & dbName & " SET " & oSetting & " = " & CStr(CInt(oValue)) & " WHERE ID = " & ID)
+                    RunUpdate("Use [obroRaDB] UPDATE " & dbName & " SET " & oSetting & " = " & CStr(CInt(oValue)) & " WHERE ID = " & ID)
                 End If
                 Return CInt(oValue)
             Case TypeCode.Int64
                 If IsNumeric(ID) Then
-                    ret = Data.DoCommand("Use [obroRaDB] UPDATE " & dbName & " SET " & oSetting & " = " & CStr(CLng(oValue)) & " WHERE ID = " & ID)
+                    RunUpdate("Use [obroRaDB] UPDATE " & dbName & " SET " & oSetting & " = " & CStr(CLng(oValue)) & " WHERE ID = " & ID)
                 End If
                 Return CLng(oValue)
             Case TypeCode.Single
                 If IsNumeric(ID) Then
-                    ret = Data.DoCommand("Use [obroRaDB] UPDATE " & dbName & " SET " & oSetting & " = " & CStr(CSng(oValue)) & " WHERE ID = " & ID)
+                    RunUpdate("Use [obroRaDB] UPDATE " & dbName & " SET " & oSetting & " = " & CStr(CSng(oValue)) & " WHERE ID = " & ID)
                 End If
                 Return CSng(oValue)
             Case TypeCode.Double
                 If IsNumeric(ID) Then
-                    ret = Data.DoCommand("Use [obroRaDB] UPDATE " & dbName & " SET " & oSetting & " = " & CStr(CDbl(oValue)) & " WHERE ID = " & ID)
+                    RunUpdate("Use [obroRaDB] UPDATE " & dbName & " SET " & oSetting & " = " & CStr(CDbl(oValue)) & " WHERE ID = " & ID)
                 End If
                 Return CDbl(oValue)
             Case TypeCode.Decimal
                 If IsNumeric(ID) Then
-                    ret = Data.DoCommand("Use [obroRaDB] UPDATE " & dbName & " SET " & oSetting & " = " & CStr(CDec(oValue)) & " WHERE ID = " & ID)
+                    RunUpdate("Use [obroRaDB] UPDATE " & dbName & " SET " & oSetting & " = " & CStr(CDec(oValue)) & " WHERE ID = " & ID)
                 End If
                 Return CDec(oValue)
             Case TypeCode.DateTime
                 If IsNumeric(ID) Then
-                    ret = Data.DoCommand("Use [obroRaDB] UPDATE " & dbName & " SET " & oSetting & " = " & WSQ(CDate(oValue)) & " WHERE ID = " & ID)
+                    RunUpdate("Use [obroRaDB] UPDATE " & dbName & " SET " & oSetting & " = " & WSQ(CDate(oValue)) & " WHERE ID = " & ID)
 
                 End If
                 Return CDate(oValue)
             Case TypeCode.String
                 If IsNumeric(ID) Then
                     If String.IsNullOrEmpty(CStr(oValue)) Then
-                        ret = Data.DoCommand("Use [obroRaDB] UPDATE " & dbName & " SET " & oSetting & " = NULL WHERE ID = " & ID)
+                        RunUpdate("Use [obroRaDB] UPDATE " & dbName & " SET " & oSetting & " = NULL WHERE ID = " & ID)
                     Else
-                        ret = Data.DoCommand("Use [obroRaDB] UPDATE " & dbName & " SET " & oSetting & " = " & WSQ(CStr(oValue)) & " WHERE ID = " & ID)
+                        RunUpdate("Use [obroRaDB] UPDATE " & dbName & " SET " & oSetting & " = " & WSQ(CStr(oValue)) & " WHERE ID = " & ID)
                     End If
                 End If
                 Return CStr(oValue)
@@ -370,5 +370,10 @@ Public Class ClsUser
         End Select
 
     End Function
+
+    Private Sub RunUpdate(sql As String)
+        ret = Data.DoCommand(sql)
+        If ret.ErrorFound Then SendSQLError("ClsUser setting", ret)
+    End Sub
 
 End Class

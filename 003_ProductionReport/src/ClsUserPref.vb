@@ -432,77 +432,77 @@ Public Class ClsUserPref
             Case 0, 2
 
                 If IsNumeric(oUserID) Then
-                    ret = Data.DoCommand("Use [obroRaDB] UPDATE " & dbName & " SET " & oSetting & " = NULL WHERE UserID = " & oUserID)
+                    RunUpdate("Use [obroRaDB] UPDATE " & dbName & " SET " & oSetting & " = NULL WHERE UserID = " & oUserID)
                 End If
                 Return Nothing
 
             Case 3 'boolean
 
                 If IsNumeric(oUserID) Then
-                    ret = Data.DoCommand("Use [obroRaDB] UPDATE " & dbName & " SET " & oSetting & " = " & WSQ(CBool(oValue)) & " WHERE UserID = " & oUserID)
+                    RunUpdate("Use [obroRaDB] UPDATE " & dbName & " SET " & oSetting & " = " & WSQ(CBool(oValue)) & " WHERE UserID = " & oUserID)
                 End If
                 Return CBool(oValue)
 
             Case 4 'char
 
                 If IsNumeric(oUserID) Then
-                    ret = Data.DoCommand("Use [obroRaDB] UPDATE " & dbName & " SET " & oSetting & " = " & CChar(oValue) & " WHERE UserID = " & oUserID)
+                    RunUpdate("Use [obroRaDB] UPDATE " & dbName & " SET " & oSetting & " = " & CChar(oValue) & " WHERE UserID = " & oUserID)
                 End If
                 Return CChar(oValue)
 
             Case 6 'byte
 
                 If IsNumeric(oUserID) Then
-                    ret = Data.DoCommand("Use [obroRaDB] UPDATE " & dbName & " SET " & oSetting & " = " & CByte(oValue) & " WHERE UserID = " & oUserID)
+                    RunUpdate("Use [obroRaDB] UPDATE " & dbName & " SET " & oSetting & " = " & CByte(oValue) & " WHERE UserID = " & oUserID)
                 End If
                 Return CByte(oValue)
 
             Case 7 'short
 
                 If IsNumeric(oUserID) Then
-                    ret = Data.DoCommand("Use [obroRaDB] UPDATE " & dbName & " SET " & oSetting & " = " & CShort(oValue) & " WHERE UserID = " & oUserID)
+                    RunUpdate("Use [obroRaDB] UPDATE " & dbName & " SET " & oSetting & " = " & CShort(oValue) & " WHERE UserID = " & oUserID)
                 End If
                 Return CShort(oValue)
 
             Case 9 'integer
 
                 If IsNumeric(oUserID) Then
-                    ret = Data.DoCommand("Use [obroRaDB] UPDATE " & dbName & " SET " & oSetting & " = " & CInt(oValue) & " WHERE UserID = " & oUserID)
+                    RunUpdate("Use [obroRaDB] UPDATE " & dbName & " SET " & oSetting & " = " & CInt(oValue) & " WHERE UserID = " & oUserID)
                 End If
                 Return CInt(oValue)
 
             Case 11 'long
 
                 If IsNumeric(oUserID) Then
-                    ret = Data.DoCommand("Use [obroRaDB] UPDATE " & dbName & " SET " & oSetting & " = " & CLng(oValue) & " WHERE UserID = " & oUserID)
+                    RunUpdate("Use [obroRaDB] UPDATE " & dbName & " SET " & oSetting & " = " & CLng(oValue) & " WHERE UserID = " & oUserID)
                 End If
                 Return CLng(oValue)
 
             Case 13 'single
 
                 If IsNumeric(oUserID) Then
-                    ret = Data.DoCommand("Use [obroRaDB] UPDATE " & dbName & " SET " & oSetting & " = " & CSng(oValue) & " WHERE UserID = " & oUserID)
+                    RunUpdate("Use [obroRaDB] UPDATE " & dbName & " SET " & oSetting & " = " & CSng(oValue) & " WHERE UserID = " & oUserID)
                 End If
                 Return CSng(oValue)
 
             Case 14 'double
 
                 If IsNumeric(oUserID) Then
-                    ret = Data.DoCommand("Use [obroRaDB] UPDATE " & dbName & " SET " & oSetting & " = " & CDbl(oValue) & " WHERE UserID = " & oUserID)
+                    RunUpdate("Use [obroRaDB] UPDATE " & dbName & " SET " & oSetting & " = " & CDbl(oValue) & " WHERE UserID = " & oUserID)
                 End If
                 Return CDbl(oValue)
 
             Case 15 'decimal
 
                 If IsNumeric(oUserID) Then
-                    ret = Data.DoCommand("Use [obroRaDB] UPDATE " & dbName & " SET " & oSetting & " = " & CDec(oValue) & " WHERE UserID = " & oUserID)
+                    RunUpdate("Use [obroRaDB] UPDATE " & dbName & " SET " & oSetting & " = " & CDec(oValue) & " WHERE UserID = " & oUserID)
                 End If
                 Return CDec(oValue)
 
             Case 16 'datetime
 
                 If IsNumeric(oUserID) Then
-                    ret = Data.DoCommand("Use [obroRaDB] UPDATE " & dbName & " SET " & oSetting & " = " & WSQ(CDate(oValue)) & " WHERE UserID = " & oUserID)
+                    RunUpdate("Use [obroRaDB] UPDATE " & dbName & " SET " & oSetting & " = " & WSQ(CDate(oValue)) & " WHERE UserID = " & oUserID)
                 End If
                 Return CDate(oValue)
 
@@ -512,9 +512,9 @@ Public Class ClsUserPref
                 ' differ until the next load.
                 If IsNumeric(oUserID) Then
                     If String.IsNullOrEmpty(oValue) Then
-                        ret = Data.DoCommand("Use [obroRaDB] UPDATE " & dbName & " SET " & oSetting & " = NULL WHERE UserID = " & oUserID)
+                        RunUpdate("Use [obroRaDB] UPDATE " & dbName & " SET " & oSetting & " = NULL WHERE UserID = " & oUserID)
                     Else
-                        ret = Data.DoCommand("Use [obroRaDB] UPDATE " & dbName & " SET " & oSetting & " = " & WSQ(CStr(oValue)) & " WHERE UserID = " & oUserID)
+                        RunUpdate("Use [obroRaDB] UPDATE " & dbName & " SET " & oSetting & " = " & WSQ(CStr(oValue)) & " WHERE UserID = " & oUserID)
                     End If
                 End If
                 Return CStr(oValue)
@@ -530,6 +530,11 @@ Public Class ClsUserPref
         End Select
 
     End Function
+
+    Private Sub RunUpdate(sql As String)
+        ret = Data.DoCommand(sql)
+        If ret.ErrorFound Then SendSQLError("ClsUserPref setting", ret)
+    End Sub
 
 
 End Class
