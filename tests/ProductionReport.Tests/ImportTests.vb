@@ -293,15 +293,30 @@ Public Class ImportTests
 
     <Fact>
     Public Sub NoteAddedInTheROWindowIsSavedToROData()
+        Dim addNote = Sub(number As Long, text As String)
+                          Using ro As New FrmRO(number, Nothing)
+                              ro.Show()
+                              UiDriver.Click(ro.btnAdd)
+                              Dim note = DirectCast(GetType(FrmRO).GetField("oTbx", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(ro), TextBox)
+                              note.Text &= text
+                              UiDriver.Click(ro.btnAdd)
+                          End Using
+                      End Sub
+        Dim shownAgain As String() = Nothing
         Using ui As New UiDriver, main = StartAndImport(ui)
+            addNote(10102L, "call owner about the bumper")
+            Assert.EndsWith("Call owner about the bumper", Common.Data.GetSingleValue("SELECT Note FROM ROData WHERE ShopID = 1 AND RO = 10102").Ret)
+            ' A later note on another RO: the next report reads only the rows stamped since the last
+            ' read (stamps set apart here, as saves a minute apart are), and keeps the others.
+            Common.Data.DoCommand($"UPDATE ROData SET Stamp = {Common.WQ(Now.AddMinutes(-1))} WHERE ShopID = 1 AND RO = 10102")
+            addNote(10103L, "ask about rental")
+            Common.Data.DoCommand($"UPDATE ROData SET Stamp = {Common.WQ(Now.AddMinutes(1))} WHERE ShopID = 1 AND RO = 10103")
+            UiDriver.Click(main.btnAll)
             Using ro As New FrmRO(10102L, Nothing)
                 ro.Show()
-                UiDriver.Click(ro.btnAdd)
-                Dim note = DirectCast(GetType(FrmRO).GetField("oTbx", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(ro), TextBox)
-                note.Text &= "call owner about the bumper"
-                UiDriver.Click(ro.btnAdd)
+                shownAgain = ro.lbxNotes.Items.Cast(Of String).ToArray
             End Using
         End Using
-        Assert.EndsWith("Call owner about the bumper", Common.Data.GetSingleValue("SELECT Note FROM ROData WHERE ShopID = 1 AND RO = 10102").Ret)
+        Assert.Contains(shownAgain, Function(n) n.EndsWith("Call owner about the bumper"))
     End Sub
 End Class

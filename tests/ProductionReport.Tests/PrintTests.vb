@@ -46,6 +46,8 @@ Public Class PrintTests
     <Fact>
     Public Sub PrintedReportLandsOnThePrinterWithTheDialogsSettings()
         Using ui As New UiDriver, main = ImportTests.StartAndImport(ui)
+            ' Vehicles cut to 60 characters: a column wider than 255 pixels.
+            Crab.oClsProd.VehicleLen = 60
             UiDriver.Click(main.btnAll)
             ChoosePdfPrinter(ui, main)
             ' Print: landscape, margins left 10, right 20, top 30, bottom 40, two copies.

@@ -83,8 +83,11 @@ Public Class TargetTests
             Common.Data.DoCommand("UPDATE InsCos SET Vet = 1 WHERE ShopID = 1 AND Company = 'PROGRESSIVE'")
 
             OpenTarget(ui, main, "10103", Sub(f) shownAfter(f, Sub() f.calStart.SetDate(#11/9/2026#)))
+            ' Labor Day (Monday 9/7) is skipped from a start in September before it, Thursday 9/3.
+            Common.Data.DoCommand("UPDATE InsCos SET Labor = 1 WHERE ShopID = 1 AND Company = 'PROGRESSIVE'")
+            OpenTarget(ui, main, "10103", Sub(f) shownAfter(f, Sub() f.calStart.SetDate(#9/3/2026#)))
         End Using
-        Assert.Equal({"11/5", "11/4", "11/3", "11/10", "11/13"}, dates)
+        Assert.Equal({"11/5", "11/4", "11/3", "11/10", "11/13", "9/9"}, dates)
     End Sub
 
     <Fact>
