@@ -28,9 +28,9 @@ Partial Public Class FrmTarget
             ' order when adding a holiday.
             If DateSerial(dSdate.Year, 12, 25) < dSdate Then oYearOffset = 1
             Select Case DateSerial(dSdate.Year + oYearOffset, 12, 25).DayOfWeek
-                Case 0
+                Case DayOfWeek.Sunday
                     tdate = DateSerial(dSdate.Year + oYearOffset, 12, 26) 'Sunday, add a day for Monday
-                Case 6
+                Case DayOfWeek.Saturday
                     tdate = DateSerial(dSdate.Year + oYearOffset, 12, 24) 'Saturday, sub a day for Friday
                 Case Else
                     tdate = DateSerial(dSdate.Year + oYearOffset, 12, 25)
@@ -42,7 +42,7 @@ Partial Public Class FrmTarget
         If oInsDR.Item("DayAfter") Then
             For i = 22 To 28
                 If oYearOffset = 0 Then If DateSerial(dSdate.Year, 11, 28) < dSdate Then oYearOffset = 1 : i = 22
-                If DateSerial(dSdate.Year + oYearOffset, 11, i).DayOfWeek = 5 Then
+                If DateSerial(dSdate.Year + oYearOffset, 11, i).DayOfWeek = DayOfWeek.Friday Then
                     tdate = DateSerial(dSdate.Year + oYearOffset, 11, i)
                     oHol.Add(tdate.ToShortDateString, "Day after Thanksgiving - " & WeekdayName(tdate.DayOfWeek + 1) & " " & tdate.ToShortDateString)
                     Exit For
@@ -53,7 +53,7 @@ Partial Public Class FrmTarget
         If oInsDR.Item("Thanks") Then
             For i = 21 To 27
                 If oYearOffset = 0 Then If DateSerial(dSdate.Year, 11, 27) < dSdate Then oYearOffset = 1 : i = 21
-                If DateSerial(dSdate.Year + oYearOffset, 11, i).DayOfWeek = 4 Then
+                If DateSerial(dSdate.Year + oYearOffset, 11, i).DayOfWeek = DayOfWeek.Thursday Then
                     tdate = DateSerial(dSdate.Year + oYearOffset, 11, i)
                     oHol.Add(tdate.ToShortDateString, "Thanksgiving - " & WeekdayName(tdate.DayOfWeek + 1) & " " & tdate.ToShortDateString)
                     Exit For
@@ -64,9 +64,9 @@ Partial Public Class FrmTarget
         If oInsDR.Item("Vet") Then
             If oYearOffset = 0 Then If DateSerial(dSdate.Year, 11, 11) < dSdate Then oYearOffset = 1
             Select Case DateSerial(dSdate.Year + oYearOffset, 11, 11).DayOfWeek
-                Case 0
+                Case DayOfWeek.Sunday
                     tdate = DateSerial(dSdate.Year + oYearOffset, 11, 12) 'Sunday, add a day for Monday
-                Case 6
+                Case DayOfWeek.Saturday
                     tdate = DateSerial(dSdate.Year + oYearOffset, 11, 10) 'Saturday, sub a day for Friday
                 Case Else
                     tdate = DateSerial(dSdate.Year + oYearOffset, 11, 11)
@@ -78,7 +78,7 @@ Partial Public Class FrmTarget
             Dim i As Byte = 8
             Do Until i > 14
                 If oYearOffset = 0 Then If DateSerial(dSdate.Year, 10, 14) < dSdate Then oYearOffset = 1 : i = 8
-                If DateSerial(dSdate.Year + oYearOffset, 10, i).DayOfWeek = 1 Then
+                If DateSerial(dSdate.Year + oYearOffset, 10, i).DayOfWeek = DayOfWeek.Monday Then
                     tdate = DateSerial(dSdate.Year + oYearOffset, 10, i)
                     oHol.Add(tdate.ToShortDateString, "Columbus Day - " & WeekdayName(tdate.DayOfWeek + 1) & " " & tdate.ToShortDateString)
                     Exit Do
@@ -90,7 +90,7 @@ Partial Public Class FrmTarget
         If oInsDR.Item("Labor") Then
             For i = 1 To 7
                 If oYearOffset = 0 Then If DateSerial(dSdate.Year, 9, 7) < dSdate Then oYearOffset = 1 : i = 1
-                If DateSerial(dSdate.Year + oYearOffset, 9, i).DayOfWeek = 1 Then
+                If DateSerial(dSdate.Year + oYearOffset, 9, i).DayOfWeek = DayOfWeek.Monday Then
                     tdate = DateSerial(dSdate.Year + oYearOffset, 9, i)
                     oHol.Add(tdate.ToShortDateString, "Labor Day - " & WeekdayName(tdate.DayOfWeek + 1) & " " & tdate.ToShortDateString)
                     Exit For
@@ -101,9 +101,9 @@ Partial Public Class FrmTarget
         If oInsDR.Item("Ind") Then
             If oYearOffset = 0 Then If DateSerial(dSdate.Year, 7, 4) < dSdate Then oYearOffset = 1
             Select Case DateSerial(dSdate.Year + oYearOffset, 7, 4).DayOfWeek
-                Case 0
+                Case DayOfWeek.Sunday
                     tdate = DateSerial(dSdate.Year + oYearOffset, 7, 5) 'Sunday, add a day for Monday
-                Case 6
+                Case DayOfWeek.Saturday
                     tdate = DateSerial(dSdate.Year + oYearOffset, 7, 3) 'Saturday, sub a day for Friday
                 Case Else
                     tdate = DateSerial(dSdate.Year + oYearOffset, 7, 4)
@@ -114,9 +114,9 @@ Partial Public Class FrmTarget
         If oInsDR.Item("June") Then
             If oYearOffset = 0 Then If DateSerial(dSdate.Year, 6, 19) < dSdate Then oYearOffset = 1
             Select Case DateSerial(dSdate.Year + oYearOffset, 6, 19).DayOfWeek
-                Case 0
+                Case DayOfWeek.Sunday
                     tdate = DateSerial(dSdate.Year + oYearOffset, 6, 20) 'Sunday, add a day for Monday
-                Case 6
+                Case DayOfWeek.Saturday
                     tdate = DateSerial(dSdate.Year + oYearOffset, 6, 18) 'Saturday, sub a day for Friday
                 Case Else
                     tdate = DateSerial(dSdate.Year + oYearOffset, 6, 19)
@@ -127,7 +127,7 @@ Partial Public Class FrmTarget
         If oInsDR.Item("Memorial") Then
             For i = 25 To 31
                 If oYearOffset = 0 Then If DateSerial(dSdate.Year, 5, 31) < dSdate Then oYearOffset = 1 : i = 25
-                If DateSerial(dSdate.Year + oYearOffset, 5, i).DayOfWeek = 1 Then
+                If DateSerial(dSdate.Year + oYearOffset, 5, i).DayOfWeek = DayOfWeek.Monday Then
                     tdate = DateSerial(dSdate.Year + oYearOffset, 5, i)
                     oHol.Add(tdate.ToShortDateString, "Memorial Day - " & WeekdayName(tdate.DayOfWeek + 1) & " " & tdate.ToShortDateString)
                     Exit For
@@ -138,7 +138,7 @@ Partial Public Class FrmTarget
         If oInsDR.Item("Presidents") Then
             For i = 15 To 21
                 If oYearOffset = 0 Then If DateSerial(dSdate.Year, 2, 21) < dSdate Then oYearOffset = 1 : i = 15
-                If DateSerial(dSdate.Year + oYearOffset, 2, i).DayOfWeek = 1 Then
+                If DateSerial(dSdate.Year + oYearOffset, 2, i).DayOfWeek = DayOfWeek.Monday Then
                     tdate = DateSerial(dSdate.Year + oYearOffset, 2, i)
                     oHol.Add(tdate.ToShortDateString, "Presidents Day - " & WeekdayName(tdate.DayOfWeek + 1) & " " & tdate.ToShortDateString)
                     Exit For
@@ -149,7 +149,7 @@ Partial Public Class FrmTarget
         If oInsDR.Item("MLK") Then
             For i = 15 To 21
                 If oYearOffset = 0 Then If DateSerial(dSdate.Year, 1, 21) < dSdate Then oYearOffset = 1 : i = 15
-                If DateSerial(dSdate.Year + oYearOffset, 1, i).DayOfWeek = 1 Then
+                If DateSerial(dSdate.Year + oYearOffset, 1, i).DayOfWeek = DayOfWeek.Monday Then
                     tdate = DateSerial(dSdate.Year + oYearOffset, 1, i)
                     oHol.Add(tdate.ToShortDateString, "MLK - " & WeekdayName(tdate.DayOfWeek + 1) & " " & tdate.ToShortDateString)
                     Exit For
@@ -160,9 +160,9 @@ Partial Public Class FrmTarget
         If oInsDR.Item("NewYears") Then
             If oYearOffset = 0 Then If DateSerial(dSdate.Year, 1, 1) < dSdate Then oYearOffset = 1
             Select Case DateSerial(dSdate.Year + oYearOffset, 1, 1).DayOfWeek
-                Case 0
+                Case DayOfWeek.Sunday
                     tdate = DateSerial(dSdate.Year + oYearOffset, 1, 2) 'Sunday, add a day for Monday
-                Case 6
+                Case DayOfWeek.Saturday
                     ' A Saturday New Year's Day is observed on the Friday before, which is 31
                     ' December of the prior year. With the offset at 1 that is the start date's
                     ' own year, so this holiday can land in the current year.
