@@ -231,44 +231,44 @@ Public Class ClsRegistry
     Private Function SetRegValue(oSetting As String, oValue As Object) As Object
         Dim oCase = If(oValue Is Nothing, 0, If(IsNothing(oValue), 0, Type.GetTypeCode(oValue.GetType)))
         Select Case oCase
-            Case 0, 2
+            Case TypeCode.Empty, TypeCode.DBNull
                 ' Relies on the key created in New. Deleting only when the value exists avoids an
                 ' error on a missing value.
                 Dim regKey As Microsoft.Win32.RegistryKey = Microsoft.Win32.Registry.CurrentUser.OpenSubKey(RegPath, True)
                 If regKey.GetValue(oSetting) IsNot Nothing Then regKey.DeleteValue(oSetting)
                 regKey.Close()
                 Return Nothing
-            Case 3
+            Case TypeCode.Boolean
                 My.Computer.Registry.SetValue(RegFullPath, oSetting, CBool(oValue))
                 Return CBool(oValue)
-            Case 4
+            Case TypeCode.Char
                 My.Computer.Registry.SetValue(RegFullPath, oSetting, CChar(oValue))
                 Return CChar(oValue)
-            Case 6
+            Case TypeCode.Byte
                 My.Computer.Registry.SetValue(RegFullPath, oSetting, CByte(oValue))
                 Return CByte(oValue)
-            Case 7
+            Case TypeCode.Int16
                 My.Computer.Registry.SetValue(RegFullPath, oSetting, CShort(oValue))
                 Return CShort(oValue)
-            Case 9
+            Case TypeCode.Int32
                 My.Computer.Registry.SetValue(RegFullPath, oSetting, CInt(oValue))
                 Return CInt(oValue)
-            Case 11
+            Case TypeCode.Int64
                 My.Computer.Registry.SetValue(RegFullPath, oSetting, CLng(oValue))
                 Return CLng(oValue)
-            Case 13
+            Case TypeCode.Single
                 My.Computer.Registry.SetValue(RegFullPath, oSetting, CSng(oValue))
                 Return CSng(oValue)
-            Case 14
+            Case TypeCode.Double
                 My.Computer.Registry.SetValue(RegFullPath, oSetting, CDbl(oValue))
                 Return CDbl(oValue)
-            Case 15
+            Case TypeCode.Decimal
                 My.Computer.Registry.SetValue(RegFullPath, oSetting, CDec(oValue))
                 Return CDec(oValue)
-            Case 16
+            Case TypeCode.DateTime
                 My.Computer.Registry.SetValue(RegFullPath, oSetting, CDate(oValue))
                 Return CDate(oValue)
-            Case 18
+            Case TypeCode.String
                 ' An empty string deletes the value instead of storing blank text.
                 If String.IsNullOrEmpty(oValue) Then
                     Dim Key As Microsoft.Win32.RegistryKey = Microsoft.Win32.Registry.CurrentUser.OpenSubKey(RegPath, True)

@@ -429,84 +429,84 @@ Public Class ClsUserPref
         Select Case CStr(oTypeCode)
 
             ' Writes NULL and returns Nothing.
-            Case 0, 2
+            Case TypeCode.Empty, TypeCode.DBNull
 
                 If IsNumeric(oUserID) Then
                     RunUpdate("Use [obroRaDB] UPDATE " & dbName & " SET " & oSetting & " = NULL WHERE UserID = " & oUserID)
                 End If
                 Return Nothing
 
-            Case 3 'boolean
+            Case TypeCode.Boolean
 
                 If IsNumeric(oUserID) Then
                     RunUpdate("Use [obroRaDB] UPDATE " & dbName & " SET " & oSetting & " = " & WSQ(CBool(oValue)) & " WHERE UserID = " & oUserID)
                 End If
                 Return CBool(oValue)
 
-            Case 4 'char
+            Case TypeCode.Char
 
                 If IsNumeric(oUserID) Then
                     RunUpdate("Use [obroRaDB] UPDATE " & dbName & " SET " & oSetting & " = " & CChar(oValue) & " WHERE UserID = " & oUserID)
                 End If
                 Return CChar(oValue)
 
-            Case 6 'byte
+            Case TypeCode.Byte
 
                 If IsNumeric(oUserID) Then
                     RunUpdate("Use [obroRaDB] UPDATE " & dbName & " SET " & oSetting & " = " & CByte(oValue) & " WHERE UserID = " & oUserID)
                 End If
                 Return CByte(oValue)
 
-            Case 7 'short
+            Case TypeCode.Int16
 
                 If IsNumeric(oUserID) Then
                     RunUpdate("Use [obroRaDB] UPDATE " & dbName & " SET " & oSetting & " = " & CShort(oValue) & " WHERE UserID = " & oUserID)
                 End If
                 Return CShort(oValue)
 
-            Case 9 'integer
+            Case TypeCode.Int32
 
                 If IsNumeric(oUserID) Then
                     RunUpdate("Use [obroRaDB] UPDATE " & dbName & " SET " & oSetting & " = " & CInt(oValue) & " WHERE UserID = " & oUserID)
                 End If
                 Return CInt(oValue)
 
-            Case 11 'long
+            Case TypeCode.Int64
 
                 If IsNumeric(oUserID) Then
                     RunUpdate("Use [obroRaDB] UPDATE " & dbName & " SET " & oSetting & " = " & CLng(oValue) & " WHERE UserID = " & oUserID)
                 End If
                 Return CLng(oValue)
 
-            Case 13 'single
+            Case TypeCode.Single
 
                 If IsNumeric(oUserID) Then
                     RunUpdate("Use [obroRaDB] UPDATE " & dbName & " SET " & oSetting & " = " & CSng(oValue) & " WHERE UserID = " & oUserID)
                 End If
                 Return CSng(oValue)
 
-            Case 14 'double
+            Case TypeCode.Double
 
                 If IsNumeric(oUserID) Then
                     RunUpdate("Use [obroRaDB] UPDATE " & dbName & " SET " & oSetting & " = " & CDbl(oValue) & " WHERE UserID = " & oUserID)
                 End If
                 Return CDbl(oValue)
 
-            Case 15 'decimal
+            Case TypeCode.Decimal
 
                 If IsNumeric(oUserID) Then
                     RunUpdate("Use [obroRaDB] UPDATE " & dbName & " SET " & oSetting & " = " & CDec(oValue) & " WHERE UserID = " & oUserID)
                 End If
                 Return CDec(oValue)
 
-            Case 16 'datetime
+            Case TypeCode.DateTime
 
                 If IsNumeric(oUserID) Then
                     RunUpdate("Use [obroRaDB] UPDATE " & dbName & " SET " & oSetting & " = " & WSQ(CDate(oValue)) & " WHERE UserID = " & oUserID)
                 End If
                 Return CDate(oValue)
 
-            Case 18 'string
+            Case TypeCode.String
 
                 ' An empty string is stored as NULL but still returned as "", so field and column
                 ' differ until the next load.
