@@ -125,7 +125,7 @@ Partial Public Class FrmTarget
             If chkInclWeekends.Checked = False Then
                 ' Weekday defaults to Sunday = 1 and Saturday = 7. A holiday on a weekend, with
                 ' both excluded, extends the window by one day and counts as a holiday.
-                If (Weekday(iDate) = 1 Or Weekday(iDate) = 7) And Not (chkInclHolidays.Checked = False AndAlso oHol.ContainsKey(iDate.ToShortDateString)) Then
+                If (Weekday(iDate) = vbSunday Or Weekday(iDate) = vbSaturday) And Not (chkInclHolidays.Checked = False AndAlso oHol.ContainsKey(iDate.ToShortDateString)) Then
                     i = i + 1
                     oSkipWeekends += 1
                 End If
