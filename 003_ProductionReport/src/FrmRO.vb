@@ -39,11 +39,11 @@ Public Class FrmRO
         End If
 
         'set size of form
-        Dim e As Drawing.Graphics = System.Drawing.Graphics.FromHwnd(IntPtr.Zero)
+        Dim g As Drawing.Graphics = System.Drawing.Graphics.FromHwnd(IntPtr.Zero)
         ' Width is fitted to the designer's placeholder note text in Calibri 12, plus 20. Height
         ' keeps a 0.609 ratio, so 800 measured gives 820 by 499.
-        Dim fz As SizeF = e.MeasureString(TbxNote.Text, oFont)
-        e.Dispose()
+        Dim fz As SizeF = g.MeasureString(TbxNote.Text, oFont)
+        g.Dispose()
         Me.Width = fz.Width + 20
         Me.Height = Me.Width * 0.609
         Me.MaximumSize = My.Computer.Screen.WorkingArea.Size
