@@ -9,8 +9,8 @@ install_missing
 start_printer
 mkdir -p build
 if [ ! -f build/ProductionReport/ProductionReport.exe ] || \
-   [ -n "$(find 003_ProductionReport stubs -newer build/ProductionReport/ProductionReport.exe -type f \( -name '*.vb' -o -name '*.cs' -o -name '*.resx' -o -name '*proj' \) | head -1)" ]; then
-  dotnet build 003_ProductionReport/src/ProductionReport.vbproj -nologo -v q || exit 1
+   [ -n "$(find ProductionReport stubs -newer build/ProductionReport/ProductionReport.exe -type f \( -name '*.vb' -o -name '*.cs' -o -name '*.resx' -o -name '*proj' \) | head -1)" ]; then
+  dotnet build ProductionReport/src/ProductionReport.vbproj -nologo -v q || exit 1
 fi
 # The remote-support program the web-API stand-in serves.
 [ -f build/TeamViewerQS/TeamViewerQS.exe ] || dotnet build stubs/teamviewer/TeamViewerQS.csproj -nologo -v q || exit 1

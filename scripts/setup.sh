@@ -99,7 +99,7 @@ stop_webapi() {
 }
 
 build_all() {
-  for project in tests/*/*.*proj 003_ProductionReport/src/ProductionReport.vbproj stubs/teamviewer/TeamViewerQS.csproj; do
+  for project in tests/*/*.*proj ProductionReport/src/ProductionReport.vbproj stubs/teamviewer/TeamViewerQS.csproj; do
     dotnet build "$project" -nologo -v q || return 1
   done
 }

@@ -7,7 +7,7 @@ errors. The T-SQL is rewritten for SQLite by sqlite_engine.py.
 
     python3 tds_server.py [--port 1433] [--data DIR] [--reset]
 
-A new data folder gets 003_ProductionReport/db (schema, reference rows, procedures) and this
+A new data folder gets ProductionReport/db (schema, reference rows, procedures) and this
 folder's env.sql (the rows of this machine's environment) in both databases.
 """
 import argparse
@@ -26,7 +26,7 @@ sys.path.insert(0, os.path.dirname(os.path.abspath(__file__)))
 import sqlite_engine as engine  # noqa: E402
 
 HERE = os.path.dirname(os.path.abspath(__file__))
-DB_DIR = os.path.join(HERE, '..', '..', '003_ProductionReport', 'db')
+DB_DIR = os.path.join(HERE, '..', '..', 'ProductionReport', 'db')
 DATABASES = ['obroRaDB', 'obroRaDBTest']
 PROCEDURES = {}
 NAMED_TYPES = {}

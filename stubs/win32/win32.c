@@ -1,6 +1,6 @@
 /* Stand-in for the three Windows calls the program makes to size a screen shot (user32's GetDC
  * and ReleaseDC, gdi32's GetDeviceCaps): the "device context" is the X display, and the sizes
- * asked for are its default screen's. Mapped in by 003_ProductionReport/src/App.config. */
+ * asked for are its default screen's. Mapped in by ProductionReport/src/App.config. */
 #include <X11/Xlib.h>
 
 enum { HORZRES = 8, VERTRES = 10, DESKTOPVERTRES = 117, DESKTOPHORZRES = 118 };
