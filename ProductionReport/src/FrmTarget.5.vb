@@ -69,7 +69,7 @@ Partial Public Class FrmTarget
                 ' In the note the amount clause is left out when the label isn't numeric. The
                 ' email and text versions leave it out in the same way.
                 If IsNumeric(lblEstimateAmt.Text) Then oStrb.Append(" in the amount of " & FormatCurrency(lblEstimateAmt.Text, 2) & "." & ControlChars.NewLine)
-                oStrb.AppendLine("Calculate " & grdEst.Rows(grdEst.RowCount - 2).Cells("Level").Value & " RO hours " & "(" & grdEst.Rows(grdEst.RowCount - 2).Cells("Hours").Value & ") at " & CStr(lblDaysRounded.Text) & " days")
+                oStrb.AppendLine("Calculate " & grdEst.Rows(grdEst.RowCount - 2).Cells("Level").Value & " RO hours " & "(" & grdEst.Rows(grdEst.RowCount - 2).Cells("Hours").Value & ") at " & lblDaysRounded.Text & " days")
                 ' The delay section appears only when the total delay label is numeric and above
                 ' zero. oSentCheck then turns on the "Total days" line below.
                 If IsNumeric(lblTotalDelay.Text) Then
@@ -189,7 +189,7 @@ Partial Public Class FrmTarget
                     oStrb.Append("This authorization covers the " & grdEst.Rows(grdEst.RowCount - 2).Cells("Level").Value)
                     If tbxEstLines.Text <> String.Empty Then oStrb.Append(" lines " & tbxEstLines.Text)
                     If IsNumeric(lblEstimateAmt.Text) Then oStrb.Append(" in the amount of " & FormatCurrency(lblEstimateAmt.Text, 2) & "." & ControlChars.NewLine)
-                    oStrb.AppendLine("Calculate " & grdEst.Rows(grdEst.RowCount - 2).Cells("Level").Value & " RO hours " & "(" & grdEst.Rows(grdEst.RowCount - 2).Cells("Hours").Value & ") at " & CStr(lblDaysRounded.Text) & " days")
+                    oStrb.AppendLine("Calculate " & grdEst.Rows(grdEst.RowCount - 2).Cells("Level").Value & " RO hours " & "(" & grdEst.Rows(grdEst.RowCount - 2).Cells("Hours").Value & ") at " & lblDaysRounded.Text & " days")
                     If IsNumeric(lblTotalDelay.Text) Then
                         If CDbl(lblTotalDelay.Text) > 0 Then
                             ' oSentCheck may already be True from the note pass. The same
@@ -292,7 +292,7 @@ Partial Public Class FrmTarget
                     oStrb.Append("This authorization covers the " & grdEst.Rows(grdEst.RowCount - 2).Cells("Level").Value)
                     If tbxEstLines.Text <> String.Empty Then oStrb.Append(" lines " & tbxEstLines.Text)
                     If IsNumeric(lblEstimateAmt.Text) Then oStrb.Append(" in the amount of " & FormatCurrency(lblEstimateAmt.Text, 2) & "." & ControlChars.NewLine)
-                    oStrb.AppendLine("Calculate " & grdEst.Rows(grdEst.RowCount - 2).Cells("Level").Value & " RO hours " & "(" & grdEst.Rows(grdEst.RowCount - 2).Cells("Hours").Value & ") at " & CStr(lblDaysRounded.Text) & " days")
+                    oStrb.AppendLine("Calculate " & grdEst.Rows(grdEst.RowCount - 2).Cells("Level").Value & " RO hours " & "(" & grdEst.Rows(grdEst.RowCount - 2).Cells("Hours").Value & ") at " & lblDaysRounded.Text & " days")
                     If IsNumeric(lblTotalDelay.Text) Then
                         If CDbl(lblTotalDelay.Text) > 0 Then
                             oSentCheck = True
