@@ -621,8 +621,7 @@ Public Class ClsProdSettings
     End Function
 
     Private Function GetButtonID(reportID As Byte) As Byte?
-        Dim buttonID As Byte? = If(oButtonIDDic?.ContainsKey(reportID), oButtonIDDic(reportID), 0)
-        Return buttonID
+        Return If(oButtonIDDic?.ContainsKey(reportID), oButtonIDDic(reportID), 0)
     End Function
 
     ''' <summary>
