@@ -159,6 +159,13 @@ Public Class ClsProdSettings
     End Function
 
     ''' <summary>
+    ''' Joins column widths as ParseDecimalList reads them back: invariant numbers, comma-separated.
+    ''' </summary>
+    Public Shared Function JoinWidths(widths As IEnumerable(Of Decimal)) As String
+        Return String.Join(",", widths.Select(Function(w) w.ToString(Globalization.CultureInfo.InvariantCulture)))
+    End Function
+
+    ''' <summary>
     ''' Same rules as ParseDecimalList. A value above 255, a negative value or a non-number empties
     ''' the whole list.
     ''' </summary>

@@ -56,7 +56,7 @@ Partial Public Class FrmMain
 
                         ' Column names and widths are each saved as one comma-joined string for
                         ' this report type.
-                        ret = Data.DoCommand($"UPDATE ProdSettings SET Columns{ .DBName} = {WQ(String.Join(",", .ColList.ToArray))}, ColumnWidths{ .DBName} = {WQ(String.Join(",", .WidList.Select(Function(w) w.ToString(Globalization.CultureInfo.InvariantCulture))))} WHERE ID = {oClsProd.ID}")
+                        ret = Data.DoCommand($"UPDATE ProdSettings SET Columns{ .DBName} = {WQ(String.Join(",", .ColList.ToArray))}, ColumnWidths{ .DBName} = {WQ(ClsProdSettings.JoinWidths(.WidList))} WHERE ID = {oClsProd.ID}")
                         oClsProd.DisplayDic(.RepID).ColList = New List(Of String)(.ColList)
                         oClsProd.DisplayDic(.RepID).WidList = New List(Of Decimal)(.WidList)
                         ' Renumber the visible columns to display positions 0 to n-1. The next

@@ -411,7 +411,7 @@ Partial Public Class FrmOptions
         Next
         ' The field names carry the report's DBName, so each report type has its own pair of
         ' fields.
-        ret = Data.DoCommand($"UPDATE ProdSettings SET Columns{oDisplay.DBName} = {WQ(String.Join(",", oDisplay.ColList.ToArray))},ColumnWidths{oDisplay.DBName} = {WQ(String.Join(",", oDisplay.WidList.Select(Function(w) w.ToString(Globalization.CultureInfo.InvariantCulture))))} WHERE ID = {oClsProd.ID}")
+        ret = Data.DoCommand($"UPDATE ProdSettings SET Columns{oDisplay.DBName} = {WQ(String.Join(",", oDisplay.ColList.ToArray))},ColumnWidths{oDisplay.DBName} = {WQ(ClsProdSettings.JoinWidths(oDisplay.WidList))} WHERE ID = {oClsProd.ID}")
         S.FullReset = True
         oDisplay = Nothing
     End Sub

@@ -442,7 +442,7 @@ Partial Public Class FrmOptions
                     Dim cols As String = String.Join(",", .ColList.ToArray)
                     ' Widths are joined using the invariant number format. For example,
                     ' 1.5 and 2 give "1.5,2".
-                    Dim wids As String = String.Join(",", .WidList.Select(Function(w) w.ToString(Globalization.CultureInfo.InvariantCulture)).ToArray)
+                    Dim wids As String = ClsProdSettings.JoinWidths(.WidList)
                     For Each lvwi As ListViewItem In LvwDestReports.CheckedItems
                         ' The destination list item's Text is the report key and must convert to a
                         ' Byte.
