@@ -293,6 +293,8 @@ Exit_CheckAndUpdate:
     Private Sub SearchForNewFiles(oPattern As String)
         'gets latest file based on xml.
         Dim oAllFileList As New List(Of String)
+        SortedfileList.Clear()
+        oKVP = New KeyValuePair(Of Date, String)
         Try
             ' Collect directories in the parent directory
             Dim parentDirs As New List(Of String)
@@ -494,6 +496,7 @@ Exit_CheckAndUpdate:
 
     Private Function LoadHeaderAndCols() As Boolean
         admindata.Clear()
+        headers.Clear()
         Dim cellNodes As XmlNodeList
 
         Try
@@ -844,7 +847,7 @@ Exit_CheckAndUpdate:
         If oClsProd.TimeDate = 0 Then
             Return Date.Today & " 5:00 PM"
         Else
-            Return If(IsDate(repairsCompleted), CDate(repairsCompleted), Nothing)
+            Return If(IsDate(repairsCompleted), CObj(CDate(repairsCompleted)), Nothing)
         End If
     End Function
 
@@ -870,7 +873,7 @@ Exit_CheckAndUpdate:
         Return oROStr
     End Function
     Private Function ParseOptionalDate(dateString As String) As Object
-        Return If(IsDate(dateString), CDate(dateString), Nothing)
+        Return If(IsDate(dateString), CObj(CDate(dateString)), Nothing)
     End Function
 
     Private Function ParseOptionalDecimal(decimalString As String) As Object

@@ -65,8 +65,10 @@ Public Class ImportTests
         ' The shop has not run the program before.
         UseSession()
         Common.Data.DoCommand("DELETE FROM ShopPrograms WHERE ShopID = 1 AND ProgID = 3")
-        Using ui As New UiDriver, main = StartAndImport(ui)
+        Using ui As New UiDriver, main = StartAndImport(ui, exportOptions:={"--no-created", "10104"})
             Assert.Equal({"10101", "10102", "10103", "10104", "10105", "10201"}, GridROs(main))
+            ' A blank date stays blank.
+            Assert.True(IsDBNull(Crab.oDt.Select("[RO Number] = 10104")(0)("Created Date")))
             Assert.Contains("obroRaMsg", ui.Seen)
             ' The amounts are shown in dollars, as the program's US English users see them.
             Assert.Contains("Total: $", main.lblAmt.Text)
@@ -242,10 +244,15 @@ Public Class ImportTests
 
     <Fact>
     Public Sub UnknownLocationOffersANewShopAndImportsNothingWhenDeclined()
+        ' The shop's stored export has its columns in another order.
+        Using ui As New UiDriver, main = StartAndImport(ui, exportOptions:={"--reversed"})
+        End Using
         Using ui As New UiDriver
             ui.AnswerMessageBox("Create New Shop", DialogResult.No)
-            Using main = StartAndImport(ui, exportOptions:={"--location", "Elm Auto Body - Oak Avenue", "--name", "Oak_Avenue"},
-                                        imported:=Function() ui.Seen.Contains("MessageBox: Shop creation declined"))
+            Using main = StartAndImport(ui, exportOptions:={"--location", "Elm Auto Body - Oak Avenue", "--name", "Oak_Avenue"})
+                Assert.Single(ui.Seen, "MessageBox: Shop creation declined")
+                ' The user's shop is shown from its stored export.
+                Assert.Equal({"10101", "10102", "10103", "10104", "10105", "10201"}, GridROs(main))
             End Using
         End Using
         Assert.Equal("0", Common.Data.GetSingleValue("SELECT COUNT(*) FROM Shops WHERE ShopName = 'Oak Avenue'").Ret)

@@ -4,6 +4,7 @@ file '<name>_Crab_Report.xls' with the report's heading rows (style xsHeader), t
 row and one row per RO (styles xs1/xs2). Used by the tests and for trying the program by hand.
 
     python3 make_export.py OUT_DIR [--location 'Try Collision Group - Main Street'] [--name Main_Street]
+                           [--reversed] [--no-created RO]
 """
 import argparse
 import datetime
@@ -37,11 +38,14 @@ def main():
     parser.add_argument('out_dir')
     parser.add_argument('--location', default='Try Collision Group - Main Street')
     parser.add_argument('--name', default='Main_Street')
+    parser.add_argument('--reversed', action='store_true', help='the columns in reverse order')
+    parser.add_argument('--no-created', type=int, help='the RO whose Created Date is blank')
     args = parser.parse_args()
+    columns = COLUMNS[::-1] if args.reversed else COLUMNS
     today = datetime.date.today()
     rows = ['<Row ss:StyleID="xsHeader"><Cell><Data ss:Type="String">Crab Production Report</Data></Cell></Row>',
             '<Row ss:StyleID="xsHeader"><Cell><Data ss:Type="String">Locations: %s</Data></Cell></Row>' % escape(args.location),
-            '<Row>' + ''.join(cell(c) for c in COLUMNS) + '</Row>']
+            '<Row>' + ''.join(cell(c) for c in columns) + '</Row>']
     for i, (ro, writer, body, paint, phase, ins, owner, vehicle, color, hours, sales, done, rental) in enumerate(ROS):
         completed = today + datetime.timedelta(days=done)
         values = {'Body Technician': body, 'Created Date': (today - datetime.timedelta(days=20)).strftime('%m/%d/%Y'), 'Current Phase': phase,
@@ -51,7 +55,9 @@ def main():
                   'Repairs Completed': completed.strftime('%m/%d/%Y'), 'RO Hours': hours, 'RO Number': ro, 'RO Status': 'Open', 'Sales $': sales,
                   'Scheduled Out': (completed + datetime.timedelta(days=1)).strftime('%m/%d/%Y'), 'Sublet $': 0, 'Total Loss': '',
                   'Vehicle': vehicle, 'Vehicle Color': color, 'Vehicle In': (today - datetime.timedelta(days=12)).strftime('%m/%d/%Y')}
-        rows.append('<Row ss:StyleID="%s">' % ('xs1' if i % 2 == 0 else 'xs2') + ''.join(cell(values.get(c, '')) for c in COLUMNS) + '</Row>')
+        if ro == args.no_created:
+            values['Created Date'] = ''
+        rows.append('<Row ss:StyleID="%s">' % ('xs1' if i % 2 == 0 else 'xs2') + ''.join(cell(values.get(c, '')) for c in columns) + '</Row>')
     xml = ('<?xml version="1.0"?>\n<?mso-application progid="Excel.Sheet"?>\n'
            '<Workbook xmlns="urn:schemas-microsoft-com:office:spreadsheet" xmlns:ss="urn:schemas-microsoft-com:office:spreadsheet">\n'
            '<Styles><Style ss:ID="xsHeader"/><Style ss:ID="xs1"/><Style ss:ID="xs2"/></Styles>\n'
