@@ -361,10 +361,10 @@ Partial Public Class FrmMain
                 Next
             End If
 
-            ' Detail and Go List keep only ROs completed before tomorrow, and the title gains "
+            ' Detail and Go List keep only ROs completed through tomorrow, and the title gains "
             ' thru " with tomorrow as MM/dd.
             If sender.Text = "Detail" Or sender.Text = "Go List" Then
-                .InstanceFilter += " AND [Repairs Completed] < " & Common.WSQ(DateAdd(DateInterval.Day, 1, Today))
+                .InstanceFilter += " AND [Repairs Completed] < " & Common.WSQ(DateAdd(DateInterval.Day, 2, Today))
                 .Title += " thru " & DateAdd(DateInterval.Day, 1, Today).ToString("MM/dd")
             End If
             BuildFilter(oSendSettings)
@@ -435,7 +435,7 @@ Partial Public Class FrmMain
             End If
 
             If sender.Text = "Detail" Or sender.Text = "Go List" Then
-                .InstanceFilter += " AND [Repairs Completed] < " & Common.WSQ(DateAdd(DateInterval.Day, 1, Today))
+                .InstanceFilter += " AND [Repairs Completed] < " & Common.WSQ(DateAdd(DateInterval.Day, 2, Today))
                 .Title += " thru " & DateAdd(DateInterval.Day, 1, Today).ToString("MM/dd")
             End If
             BuildFilter(oSendSettings)

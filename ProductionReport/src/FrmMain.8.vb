@@ -111,11 +111,11 @@ Partial Public Class FrmMain
 
             End If
 
-            ' "Detail" and "Go List" only show rows whose Repairs Completed is before tomorrow at
-            ' midnight. The title shows that same date as MM/dd.
+            ' "Detail" and "Go List" only show rows whose Repairs Completed is before midnight at
+            ' the end of tomorrow. The title shows tomorrow's date as MM/dd.
             If sender.Text = "Detail" Or sender.Text = "Go List" Then
                 'up thru tomorrow
-                .InstanceFilter += " AND [Repairs Completed] < " & WSQ(DateAdd(DateInterval.Day, 1, Today))
+                .InstanceFilter += " AND [Repairs Completed] < " & WSQ(DateAdd(DateInterval.Day, 2, Today))
                 .Title += " thru " & DateAdd(DateInterval.Day, 1, Today).ToString("MM/dd")
 
             End If

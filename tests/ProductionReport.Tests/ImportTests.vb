@@ -111,6 +111,9 @@ Public Class ImportTests
             Assert.Equal({"10101", "10103"}, GridROs(main))
             pick(main.tspPainters, "Ray Refinish")
             Assert.Equal({"10103", "10105"}, GridROs(main))
+            ' A painter's Go List runs through tomorrow.
+            pick(main.tspPainters.DropDownItems.OfType(Of ToolStripMenuItem).Single(Function(i) i.Text = "Pat Painter"), "Go List")
+            Assert.Equal({"10101", "10102"}, GridROs(main))
             pick(main.tspPhases, "Detail")
             Assert.Equal({"10105"}, GridROs(main))
             pick(main.tspIns, "Geico")
