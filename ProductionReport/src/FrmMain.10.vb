@@ -39,13 +39,14 @@ Partial Public Class FrmMain
                                 dlg2.ToText = String.Empty
                                 dlg2.Show()
                                 Application.DoEvents()
-                                ' Stays True for the whole batch and is cleared only after the
-                                ' sublet lists.
+                                ' Stays True for the whole batch and is cleared after the sublet
+                                ' lists, or at once when nothing is selected.
                                 oAutoPrinting = True
                                 ' The progress dialog is already showing at this point. Exiting
                                 ' here closes it through the Using block.
                                 If oClsProd.AutoPrintList.Count = 0 Then
                                     MsgBox("No AutoPrint items selected")
+                                    oAutoPrinting = False
                                     Exit Sub
                                 End If
                                 For SCn As SByte = 0 To oClsProd.AutoPrintList.Count - 1
@@ -69,7 +70,7 @@ Partial Public Class FrmMain
                                                     ' it with the group's own filter. If several groups
                                                     ' share the name, the last one wins.
                                                     oDD.InstanceFilter = "[Body Technician] = " & WSQ(oBodyList.Item(SCn2))
-                                                    If oTechGroups IsNot Nothing Then
+                                                    If oTechGroups IsNot Nothing AndAlso oTechGroups.fz.Count > 0 Then
                                                         For sCn3 As Byte = 0 To oTechGroups.fz.Count - 1
                                                             If oTechGroups.fz(sCn3).Name = oBodyList.Item(SCn2) Then
                                                                 oDD.InstanceFilter = oTechGroups.fz(sCn3).Filter
@@ -94,7 +95,7 @@ Partial Public Class FrmMain
                                             Case 16 'Refinish List
                                                 For SCn2 As Short = 0 To oPaintList.Count - 1
                                                     oDD.InstanceFilter = "[Paint Technician] = " & WSQ(oPaintList.Item(SCn2))
-                                                    If oPainterGroups IsNot Nothing Then
+                                                    If oPainterGroups IsNot Nothing AndAlso oPainterGroups.fz.Count > 0 Then
                                                         For sCn3 As Byte = 0 To oPainterGroups.fz.Count - 1
                                                             If oPainterGroups.fz(sCn3).Name = oPaintList.Item(SCn2) Then
                                                                 oDD.InstanceFilter = oPainterGroups.fz(sCn3).Filter
@@ -141,7 +142,7 @@ Partial Public Class FrmMain
                                                         ' this loop. The other writer loops use every entry.
                                                         If oWriterList(SCn2) IsNot Nothing Then
                                                             oDD.InstanceFilter = "[Estimator] = " & WSQ(oWriterList.Item(SCn2))
-                                                            If oWriterGroups IsNot Nothing Then
+                                                            If oWriterGroups IsNot Nothing AndAlso oWriterGroups.fz.Count > 0 Then
                                                                 For sCn3 As Byte = 0 To oWriterGroups.fz.Count - 1
                                                                     If oWriterGroups.fz(sCn3).Name = oWriterList.Item(SCn2) Then
                                                                         oDD.InstanceFilter = oWriterGroups.fz(sCn3).Filter
@@ -168,7 +169,7 @@ Partial Public Class FrmMain
                                                     oDD.WidList = oClsProd.DisplayDic(1).WidList
                                                     For SCn2 As Short = 0 To oWriterList.Count - 1
                                                         oDD.InstanceFilter = "[Estimator] = " & WSQ(oWriterList.Item(SCn2))
-                                                        If oWriterGroups IsNot Nothing Then
+                                                        If oWriterGroups IsNot Nothing AndAlso oWriterGroups.fz.Count > 0 Then
                                                             For sCn3 As Byte = 0 To oWriterGroups.fz.Count - 1
                                                                 If oWriterGroups.fz(sCn3).Name = oWriterList.Item(SCn2) Then
                                                                     oDD.InstanceFilter = oWriterGroups.fz(sCn3).Filter
@@ -208,7 +209,7 @@ Partial Public Class FrmMain
                                                     oDD.WidList = oClsProd.DisplayDic(1).WidList
                                                     For SCn2 As Short = 0 To oWriterList.Count - 1
                                                         oDD.InstanceFilter = "[Estimator] = " & WSQ(oWriterList.Item(SCn2))
-                                                        If oWriterGroups IsNot Nothing Then
+                                                        If oWriterGroups IsNot Nothing AndAlso oWriterGroups.fz.Count > 0 Then
                                                             For sCn3 As Byte = 0 To oWriterGroups.fz.Count - 1
                                                                 If oWriterGroups.fz(sCn3).Name = oWriterList.Item(SCn2) Then
                                                                     oDD.InstanceFilter = oWriterGroups.fz(sCn3).Filter
@@ -244,7 +245,7 @@ Partial Public Class FrmMain
                                                     oDD.WidList = oClsProd.DisplayDic(1).WidList
                                                     For SCn2 As Short = 0 To oWriterList.Count - 1
                                                         oDD.InstanceFilter = "[Estimator] = " & WSQ(oWriterList.Item(SCn2))
-                                                        If oWriterGroups IsNot Nothing Then
+                                                        If oWriterGroups IsNot Nothing AndAlso oWriterGroups.fz.Count > 0 Then
                                                             For sCn3 As Byte = 0 To oWriterGroups.fz.Count - 1
                                                                 If oWriterGroups.fz(sCn3).Name = oWriterList.Item(SCn2) Then
                                                                     oDD.InstanceFilter = oWriterGroups.fz(sCn3).Filter

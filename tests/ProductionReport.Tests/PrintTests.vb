@@ -76,10 +76,14 @@ Public Class PrintTests
         Using ui As New UiDriver, main = ImportTests.StartAndImport(ui)
             ChoosePdfPrinter(ui, main)
             ui.Answer(Of FrmAutoPrint)(Sub(f) UiDriver.Click(f.btnContinue))
+            ' The tech lists too (the unassigned ROs' one first), with the tech groups as the groups
+            ' page leaves them when it opens: none yet.
+            Crab.oClsProd.AutoPrintList.Add(New ClsProdSettings.AutoPrintItem With {.Type = "Techs", .Count = 1, .DataID = 6})
+            Crab.oTechGroups = New ClsGroups.Groups
             Dim since = Now.AddSeconds(-1)
             UiDriver.Click(main.btnAutoPrint)
-            Dim text = PrintedText(since, 3)
-            For Each title In {"Pre-Production List", "Production List", "Detail List"}
+            Dim text = PrintedText(since, 6)
+            For Each title In {"Pre-Production List", "Production List", "Detail List", "Tech List - Bob Body", "Tech List - Cal Frame"}
                 Assert.Contains(title, text)
             Next
         End Using
