@@ -49,16 +49,16 @@ Public Class FrmPaintSummary
             If rbnRef.Checked = True Then
                 For Each dr As DataRow In dt.Rows
                     If dr("Current Phase") Like "*Refinish" Then
-                        ' The count includes every row in the phase, but hours and sales totals
-                        ' only include rows whose technician is in the list.
+                        ' The totals include every row in the phase, whether or not its
+                        ' technician is in the list.
                         ctotal += 1
+                        If Not IsDBNull(dr("RO Hours")) Then ctotalHours += dr("RO Hours")
+                        If Not IsDBNull(dr("Sales $")) Then ctotalAmount += dr("Sales $")
                         For i As Int16 = 0 To oPaintList.Count - 1
                             If dr("Paint Technician").ToString = oPaintList(i) Then
                                 aCount(i) += 1
                                 If Not IsDBNull(dr("RO Hours")) Then aHours(i) += dr("RO Hours")
                                 If Not IsDBNull(dr("Sales $")) Then aAmount(i) += dr("Sales $")
-                                If Not IsDBNull(dr("RO Hours")) Then ctotalHours += dr("RO Hours")
-                                If Not IsDBNull(dr("Sales $")) Then ctotalAmount += dr("Sales $")
                             End If
                         Next
                     End If
@@ -67,13 +67,13 @@ Public Class FrmPaintSummary
                 For Each dr As DataRow In dt.Rows
                     If dr("Current Phase") Like "*Refinish" Or dr("Current Phase") Like "*Body" Then
                         ctotal += 1
+                        If Not IsDBNull(dr("RO Hours")) Then ctotalHours += dr("RO Hours")
+                        If Not IsDBNull(dr("Sales $")) Then ctotalAmount += dr("Sales $")
                         For i As Int16 = 0 To oPaintList.Count - 1
                             If dr("Paint Technician").ToString = oPaintList(i) Then
                                 aCount(i) += 1
                                 If Not IsDBNull(dr("RO Hours")) Then aHours(i) += dr("RO Hours")
                                 If Not IsDBNull(dr("Sales $")) Then aAmount(i) += dr("Sales $")
-                                If Not IsDBNull(dr("RO Hours")) Then ctotalHours += dr("RO Hours")
-                                If Not IsDBNull(dr("Sales $")) Then ctotalAmount += dr("Sales $")
                             End If
                         Next
                     End If

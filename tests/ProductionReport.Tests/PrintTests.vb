@@ -184,15 +184,23 @@ Public Class PrintTests
                                      UiDriver.Click(f.btnPrint)
                                      f.Close()
                                  End Sub)
+            Dim paintTotals As String = Nothing
             ui.Answer(Of FrmPaintSummary)(Sub(f)
+                                              ' Refinish and body, where 10201 has no painter.
+                                              f.rbnBody.Checked = True
+                                              UiDriver.MouseUp(f.rbnBody)
+                                              paintTotals = f.tlpPaint.GetControlFromPosition(1, 3).Text & " " & f.tlpPaint.GetControlFromPosition(4, 3).Text
                                                        UiDriver.Click(f.btnPrint)
                                               f.Close()
                                           End Sub)
             Dim since = Now.AddSeconds(-1)
             main.tsmViewInsSummary.PerformClick()
             Assert.Contains("Geico", insurers)
+            Crab.oDt.Select("[RO Number] = 10201")(0)("Paint Technician") = ""
             main.tsmViewRefinishSummary.PerformClick()
             Assert.Equal(2, PrintedImages(since, 2))
+            ' All paint counts every RO with its hours: 22.5 + 11.5.
+            Assert.Equal("2 34", paintTotals)
             UiDriver.Click(main.btnAll)
             main.tsmViewFilter.PerformClick()
             Assert.Contains("MessageBox: obroRa Production (Crab) Current Filter", ui.Seen)
