@@ -116,6 +116,7 @@ Partial Public Class FrmOptions
             cbxSortCols.SelectedIndex = 0
             LoadPage10Done = True
         End If
+        LbxSortInsAvail.Items.Clear()
         LbxSortInsAvail.Items.AddRange(oInsList.ToArray)
 
         CbxReportTypes.Focus()
@@ -208,18 +209,18 @@ Partial Public Class FrmOptions
                 TabReports.TabPages(1).Enabled = True
         End Select
 
-        ' Both column lists are filled only when the report has saved columns; an empty ColList
-        ' leaves both lists empty.
+        For Each kvp As KeyValuePair(Of String, String) In oClsProd.ColumnNamesDic
+            'From existing column names to add, if it is not in our list
+            'Then add it to the complete list of ALL column options. 
+            Dim oItem As New ListViewItem With {.Text = kvp.Key}
+            oItem.SubItems.Add(kvp.Value)
+            ' A column goes to the hidden list only if it is not shown, so each key appears in
+            ' exactly one of the two lists.
+            If Not oDisplayData.ColList.Contains(kvp.Key) Then lvwHideCol.Items.Add(oItem)
+        Next
+        ' The shown list is filled only when the report has saved columns; with none, every
+        ' column is in the hidden list to choose from.
         If oDisplayData.ColList.Count > 0 Then
-            For Each kvp As KeyValuePair(Of String, String) In oClsProd.ColumnNamesDic
-                'From existing column names to add, if it is not in our list
-                'Then add it to the complete list of ALL column options. 
-                Dim oItem As New ListViewItem With {.Text = kvp.Key}
-                oItem.SubItems.Add(kvp.Value)
-                ' A column goes to the hidden list only if it is not shown, so each key appears in
-                ' exactly one of the two lists.
-                If Not oDisplayData.ColList.Contains(kvp.Key) Then lvwHideCol.Items.Add(oItem)
-            Next
             ' The SByte counter limits this loop to 128 columns; more raise an overflow.
             For i1 As SByte = 0 To oDisplayData.ColList.Count - 1
                 Dim oItem As New ListViewItem

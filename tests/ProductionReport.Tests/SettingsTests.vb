@@ -139,17 +139,27 @@ Public Class SettingsTests
     <Fact>
     Public Sub EveryPageOfTheUserAndShopSectionsOpens()
         Using ui As New UiDriver, main = ImportTests.StartAndImport(ui)
+            ' The painter list has no saved columns yet.
+            Crab.oClsProd.DisplayDic(16).ColList.Clear()
             Dim opened As New List(Of String)
+            Dim insurersToSort, columnsToAdd As Integer
             OnSettingsPage(ui, main, "18", Sub(f)
                                                For Each node In AllNodes(f.tvwOptions.Nodes).Where(Function(n) n.Parent IsNot Nothing AndAlso {"User Settings", "Shop Settings"}.Contains(n.Parent.Text)).ToList
                                                    f.tvwOptions.SelectedNode = node
                                                    Application.DoEvents()
                                                    opened.Add(node.Text)
                                                Next
+                                               ' The reports page again.
+                                               f.tvwOptions.SelectedNode = AllNodes(f.tvwOptions.Nodes).First(Function(n) CStr(n.Tag) = "10")
+                                               insurersToSort = f.LbxSortInsAvail.Items.Count
+                                               f.CbxReportTypes.SelectedValue = CByte(16)
+                                               columnsToAdd = f.lvwHideCol.Items.Count
                                            End Sub)
             Assert.Equal(16, opened.Count)
             ' No page's loader raised an error or a message.
             Assert.Equal("FrmLogin", ui.Seen.Last)
+            Assert.Equal(Crab.oInsList.Count, insurersToSort)
+            Assert.Equal(Crab.oClsProd.ColumnNamesDic.Count, columnsToAdd)
         End Using
     End Sub
 End Class
