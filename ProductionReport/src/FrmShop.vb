@@ -173,6 +173,7 @@ Public Class FrmShop
             End If
         Else
             MsgBox("Invalid entry. Must be a valid 2 letter state code.", vbOKOnly, "Invalid Entry")
+            sender.Text = sender.Tag
         End If
         If oVerified = True Then Verify()
     End Sub

@@ -29,7 +29,11 @@ Public Class ShopFormTests
             shop.tbxContactEmail.Text = "Owner@MainStreet.example"
             Leave(shop, "TbxEmails_Leave", shop.tbxContactEmail)
             Assert.Equal("owner@mainstreet.example", shop.tbxContactEmail.Text)
-            Assert.Equal({"MessageBox: Zip code validation", "MessageBox: Phone number validation", "MessageBox: Verify Email Address"},
+            Dim state = shop.tbxState.Text
+            shop.tbxState.Text = "ILL"
+            Leave(shop, "TbxState_Leave", shop.tbxState)
+            Assert.Equal(state, shop.tbxState.Text)
+            Assert.Equal({"MessageBox: Zip code validation", "MessageBox: Phone number validation", "MessageBox: Verify Email Address", "MessageBox: Invalid Entry"},
                          ui.Seen.ToArray)
         End Using
     End Sub
