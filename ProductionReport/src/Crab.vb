@@ -141,6 +141,9 @@ Module Crab
                             Email.TextSupport(New ClsEmail With {.Body = "Failed to copy system row to company on table " & oTable})
                             Return False
                         End If
+                    Else
+                        SendFatal("db error - CreateNewSettings" & WP(oTable) & " from system settings", If(ret.ErrorFound, ret.ErrorInfo, "No system settings row to copy"))
+                        Return False
                     End If
                 End If
             Loop
