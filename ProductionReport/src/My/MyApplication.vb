@@ -452,8 +452,8 @@ Partial Class MyApplication
 		End Try
 	End Function
 	''' <summary>
-	''' The ping waits up to 3 seconds. HTTP is tried only if Ping throws. A non-success reply
-	''' returns False without trying HTTP.
+	''' The ping waits up to 3 seconds. HTTP is tried when Ping throws or gets a non-success
+	''' reply.
 	''' </summary>
 	Private Function IsInternetAvailable() As Boolean
 		Try
@@ -463,6 +463,7 @@ Partial Class MyApplication
 				If reply.Status = System.Net.NetworkInformation.IPStatus.Success Then
 					Return True
 				End If
+				Throw New System.Net.NetworkInformation.PingException(reply.Status.ToString)
 			End Using
 		Catch
 			Try
