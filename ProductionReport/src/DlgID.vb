@@ -33,7 +33,7 @@ Public Class DlgID
             Else
                 MsgBox("Invalid user ID")
             End If
-        ElseIf tbxID.Text = "3217admin" Then
+        ElseIf String.Equals(tbxID.Text, My.Settings.Default.AdminID) Then
             S.IsAdmin = True
             Me.DialogResult = DialogResult.Yes
             Me.Close()

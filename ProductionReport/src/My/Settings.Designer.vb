@@ -41,6 +41,15 @@ Namespace My
                 Return defaultInstance
             End Get
         End Property
+
+        ' The ID that opens the administrator's user setup in DlgID, read from App.config only.
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
+        Public ReadOnly Property AdminID() As String
+            Get
+                Return CType(Me("AdminID"),String)
+            End Get
+        End Property
     End Class
 End Namespace
 
